@@ -1,0 +1,166 @@
+Imports System.Drawing.Printing
+Imports System.Drawing
+Imports System.Data.OleDb
+Imports IMAPI_CDBurner.CDBurner
+
+Partial Public Class Converter
+    Inherits System.Windows.Forms.Form
+
+    Dim oBrowseFolder As System.Windows.Forms.FolderBrowserDialog
+    Dim ClipBoard As String
+
+#Region "Convert"
+
+    Private Sub btnBrowseDirectory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        BrowseFolderDialog(oBrowseFolder)
+        ChangeLanguage(LanguageDir, GetRegistry(oBrowseFolder.SelectedPath, "English.xml"))
+    End Sub
+
+    ''' <summary>
+    ''' Every preset also resets the slice range to 1 through 9999 along with the grid size.
+    ''' </summary>
+    Private Sub Mosaic1x1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 1
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 1
+    End Sub
+
+    Private Sub Mosaic1x2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 1
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 2
+    End Sub
+
+    Private Sub Mosaic2x2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 2
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 2
+    End Sub
+
+    Private Sub Mosaic3x3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 3
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 3
+    End Sub
+
+    Private Sub Mosaic4x4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 4
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 4
+    End Sub
+
+    Private Sub Mosaic5x5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 5
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 5
+    End Sub
+
+    Private Sub Mosaic6x6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 6
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 6
+    End Sub
+
+    Private Sub Mosaic7x7_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 7
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 7
+    End Sub
+
+    Private Sub Mosaic8x8_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 8
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 8
+    End Sub
+
+    Private Sub Mosaic9x9_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCM.DCMmosaicRows = 9
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = 9
+    End Sub
+
+    Private Sub MosaicCustom_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' CInt throws on empty or non-numeric text; if only the columns box is bad, rows are
+        ' already changed when the exception leaves.
+        DCM.DCMmosaicRows = CInt(MosaicRowsText.Text)
+        DCM.DCMmosaicFirstSlice = 1
+        DCM.DCMmosaicLastSlice = 9999
+        DCM.DCMmosaicCols = CInt(MosaicColsText.Text)
+    End Sub
+
+    Private Sub DCMtool_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The combo text must match exactly; any other text leaves DCMtool as it was.
+        If cboDCMtool.Text = "None" Then
+            DCM.DCMtool = 4
+        End If
+        If cboDCMtool.Text = "Differential Level Only" Then
+            DCM.DCMtool = 3
+        End If
+        If cboDCMtool.Text = "Auto" Then
+            DCM.DCMtool = 1
+        End If
+        If cboDCMtool.Text = "Window Level Only" Then
+            DCM.DCMtool = 2
+        End If
+        If cboDCMtool.Text = "Window Level Slice" Then
+            DCM.DCMtool = 5
+        End If
+    End Sub
+
+    Private Sub DCMColors_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Any exception is swallowed, so a failed assignment leaves the scheme silently partly
+        ' applied.
+        Try
+            If cboDCMcolors.Text = "Invert" Then
+                DCM.DCMcolorScheme = 1
+                DCM.DCMoverlayColor = 0
+            End If
+            If cboDCMcolors.Text = "Invert Monochrome" Then
+                ' The monochrome choices use negative scheme values and overlay colour 1; the
+                ' plain ones use positive values and 0.
+                DCM.DCMcolorScheme = -1
+                DCM.DCMoverlayColor = 1
+            End If
+            If cboDCMcolors.Text = "No Invert" Then
+                DCM.DCMcolorScheme = 2
+                DCM.DCMoverlayColor = 0
+            End If
+            If cboDCMcolors.Text = "No Invert Monochrome" Then
+                DCM.DCMcolorScheme = -2
+                DCM.DCMoverlayColor = 1
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub DCMhotKeys_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Resetting the slice before building the text means the shown slice number is always 1.
+        DCM.DCMslice = 1
+        ' Builds text such as "1/24 W: 400 C: 40 X: 10 Y: 20 Z: 5" for a 24-slice image.
+        ClipBoard = DCM.DCMslice & "/" & DCM.DCMimageSlices
+        ClipBoard = ClipBoard & " W: " & DCM.DCMwinWidth & " C: " & DCM.DCMwinCenter
+        ' The position is read only when the cursor has one; otherwise LastPosition takes the
+        ' previous CurrentPosition, so X, Y and Z may describe an earlier point.
+        If HasPosition(DCMcursor.Position) Then
+            DicomData.CurrentPosition = ToPosition(DCMcursor.Position)
+        End If
+        DicomData.LastPosition = DicomData.CurrentPosition
+        ClipBoard &= " X: " & DicomData.LastPosition.X
+        ClipBoard &= " Y: " & DicomData.LastPosition.Y
+        ClipBoard &= " Z: " & DicomData.LastPosition.Z
+        txtInfo.Text = ClipBoard
+    End Sub
+
+#End Region
+
+End Class

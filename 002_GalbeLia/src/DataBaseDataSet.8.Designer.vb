@@ -1,0 +1,176 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Partial Public Class DataBaseDataSet
+    Inherits Global.System.Data.DataSet
+    
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class StudyDataTable
+        Inherits Global.System.Data.TypedTableBase(Of StudyRow)
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnStudyUID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F1A), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudyUID)
+            Me.columnStudyID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F32), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudyID)
+            Me.columnPatientName = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F46), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPatientName)
+            Me.columnPatientID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F62), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPatientID)
+            Me.columnPatientDOB = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F6C), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPatientDOB)
+            Me.columnPatientGender = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F84), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPatientGender)
+            Me.columnStudyDesc = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FA2), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudyDesc)
+            Me.columnAccNum = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FC8), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAccNum)
+            Me.columnStudyDate = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FE4), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudyDate)
+            Me.columnStudyMRName = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FFC), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudyMRName)
+            Me.columnStudyUID.AllowDBNull = false
+            Me.columnStudyUID.MaxLength = Integer.MaxValue
+            Me.columnStudyID.MaxLength = Integer.MaxValue
+            Me.columnPatientName.MaxLength = Integer.MaxValue
+            Me.columnPatientID.MaxLength = Integer.MaxValue
+            Me.columnPatientDOB.MaxLength = Integer.MaxValue
+            Me.columnPatientGender.MaxLength = Integer.MaxValue
+            Me.columnStudyDesc.MaxLength = Integer.MaxValue
+            Me.columnAccNum.MaxLength = Integer.MaxValue
+            Me.columnStudyDate.MaxLength = Integer.MaxValue
+            Me.columnStudyMRName.MaxLength = Integer.MaxValue
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewStudyRow() As StudyRow
+            Return CType(Me.NewRow,StudyRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New StudyRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(StudyRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent StudyRowChanged(Me, New StudyRowChangeEvent(CType(e.Row,StudyRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent StudyRowChanging(Me, New StudyRowChangeEvent(CType(e.Row,StudyRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent StudyRowDeleted(Me, New StudyRowChangeEvent(CType(e.Row,StudyRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent StudyRowDeleting(Me, New StudyRowChangeEvent(CType(e.Row,StudyRow), e.Action))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub RemoveStudyRow(ByVal row As StudyRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As DataBaseDataSet = New DataBaseDataSet()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H6006)
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H604A)
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H60A0)
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H60B6)
+            attribute2.FixedValue = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H60D4)
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+End Class

@@ -1,0 +1,6 @@
+Partial Class DataBaseDataSet
+    Partial Public Class FileDataTable
+
+    End Class
+
+End Class

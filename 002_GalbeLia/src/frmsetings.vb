@@ -1,0 +1,112 @@
+Public Class frmsetings
+    Dim myStream As System.IO.FileStream
+    Dim sWriter As System.IO.StreamWriter
+    Dim sReader As System.IO.StreamReader
+    ''' <summary>
+    ''' One dialog serves both browse buttons, so the folder picked in one becomes the starting
+    ''' selection of the other.
+    ''' </summary>
+    Dim fd As New FolderBrowserDialog
+    Dim path As String
+    Dim FileName As String
+    Dim sText As String
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+    '---------------------------------------------------Form Load------------------------------------------------------------------------------------------------------------------------------------
+
+    Private Sub frmsetings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        lblport.Text = CStr(AEPort)
+        lblpath.Text = StorePath
+        lblAE.Text = AETitle
+        SVstate.Text = ServiceState
+        TextBox1.Text = StorePath
+        TextBox2.Text = CStr(AEPort)
+        TextBox3.Text = AETitle
+        TextBox5.Text = DisplayName
+        ' Only the exact text "Running" counts as started; any other state, including empty,
+        ' offers Install && Start.
+        If SVstate.Text = "Running" Then
+            SimpleButton4.Text = "&Browse"
+        Else
+            SimpleButton4.Text = "Install && Start"
+        End If
+        '---------server AE details-----------
+        TextBox4.Text = CStr(My.Computer.Registry.GetValue("Software\My_PACS", "AEtitle", ""))
+    End Sub
+    '------------------------------------------Dicom Settings-----------------------------------------------
+    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+        ' The three panels fill the same Panel1, so each switch handler sets all three flags to
+        ' leave exactly one visible.
+        GB1.Visible = True
+        gb2.Visible = False
+        gb3.Visible = False
+    End Sub
+    '------------------------------------------Rename Stand-----------------------------------------------
+    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
+        GB1.Visible = False
+        gb2.Visible = True
+        gb3.Visible = False
+    End Sub
+    '-----------------------------------------File based storage configuration------------------------------------------------------
+
+    Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
+        GB1.Visible = False
+        gb2.Visible = False
+        gb3.Visible = True
+    End Sub
+
+    Private Sub SimpleButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton4.Click
+        ' The caption doubles as the service state flag, so it must match the strings set in Load
+        ' exactly; "&&" shows one ampersand.
+        If SimpleButton4.Text = "Install && Start" Then
+            StartService()
+            SimpleButton4.Text = "&Browse"
+        Else
+            StopService()
+            SimpleButton4.Text = "Install && Start"
+        End If
+    End Sub
+    '--------------------------------------------------------------Browse----------------------------------------------------------
+
+    Private Sub SimpleButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton5.Click
+        fd.ShowDialog()
+        TextBox1.Text = fd.SelectedPath
+    End Sub
+
+    Private Sub SimpleButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton6.Click
+        ' These values change before the Try, so they keep the new text even when saving fails.
+        sPort = TextBox2.Text
+        sAETitle = TextBox3.Text
+        sPath = TextBox1.Text
+        ' Writes run in order; an exception skips the later ones, and earlier ones stay written.
+        Try
+            My.Computer.Registry.SetValue("Software\My_PACS", "AEtitle", sPort)
+            My.Computer.Registry.SetValue("Software\My_PACS", "AEport", sAETitle)
+            My.Computer.Registry.SetValue("Software\My_PACS", "SVpath", sPath)
+            SaveTemplate(TextBox4.Text)
+            My.Computer.Registry.SetValue("Software\My_PACS", "displayname", TextBox5.Text)
+        Catch ex As Exception
+            ' The message is appended, so earlier text on the shared error form remains.
+            My.Forms.frmerror.txtError.Text &= ex.Message
+            My.Forms.frmerror.ShowDialog()
+        Finally
+            ' Finally runs on success and on error, so this dialog always follows.
+            My.Forms.DInfo.txtInfo.Text = "error"
+            My.Forms.DInfo.ShowDialog()
+        End Try
+
+    End Sub
+    '---------------------------------------------------------------------------cancel-----------------------------------------------------
+
+    Private Sub SimpleButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton7.Click
+        Me.Close()
+    End Sub
+
+    Private Sub SimpleButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton8.Click
+        fd.ShowDialog()
+        TextBox5.Text = fd.SelectedPath
+    End Sub
+
+End Class

@@ -1,0 +1,6 @@
+Partial Class webDataBaseDataSet
+    Partial Public Class SeriesDesDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,290 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraBars
+Imports SegmentParsing
+Imports Licensing
+Namespace BradaRix
+Partial Public Class frmDicom
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    ''' <summary>
+    ''' Loads the file picked in cmbDicom and fills the header boxes from it. Any exception is
+    ''' swallowed, so a failure leaves the boxes as far as they got.
+    ''' </summary>
+    Private Sub PopulateHeaderFields(sender As Object, e As EventArgs)
+        Try
+            dcm.DCMfilename = cmbDicom.SelectedItem.ToString()
+
+            ' Best fit is switched on before the zoom is read, so tbZoomPct shows the fitted
+            ' percentage.
+            dcm.DCMbestFitZoom = True
+            tbZoomPct.EditValue = dcm.DCMzoomPct
+            ' Reapplies the scheme kept in gblDCMcolorScheme, so a reset or chosen scheme carries
+            ' over to each newly loaded file.
+            dcm.DCMcolorScheme = gblDCMcolorScheme
+
+            Dim retcode As Boolean = True
+            ' The header reaches this form only through the clipboard. The return value is not
+            ' checked.
+            retcode = dcm.DCMcopyHeader2Clipboard
+
+            ' If the clipboard holds no text, gblUri keeps its earlier value, and that earlier
+            ' text is what gets parsed.
+            If My.Computer.Clipboard.ContainsText() Then
+                gblUri = My.Computer.Clipboard.GetText()
+            End If
+            gblHeaderText = gblUri
+
+            ' Boxes are blanked first so an exception partway through leaves blanks rather than
+            ' values from the previous file.
+            txtSeriesInstanceUID.Text = ""
+            txtSeriesNumber.Text = ""
+            txtImageType.Text = ""
+            txtXCineRateAve.Text = ""
+            txtModality.Text = ""
+            txtBodyPartExamined.Text = ""
+            txtProtocolName.Text = ""
+            txtAccessNumber.Text = ""
+            txtSeriesDate.Text = ""
+            txtSeriesTime.Text = ""
+            txtActualCardiacTriggerTimePriortoRPeak.Text = ""
+            txtLongitudinalPosition.Text = ""
+            txtPatientOrientation.Text = ""
+            txtReferencedImageSequence.Text = ""
+
+            ' Each field follows the same rule: an empty result means no header, and a result
+            ' equal to gblNotFound means the tag is absent.
+            txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(gblHeaderText)
+
+            If txtReferencedImageSequence.Text = "" Then
+                txtReferencedImageSequence.Text = "No DICOM Header Found."
+            ElseIf txtReferencedImageSequence.Text = gblNotFound Then
+                txtReferencedImageSequence.Text = "Field Not Present In File"
+            End If
+
+            txtSeriesInstanceUID.Text = SegmentExtractor.ExtractSeriesInstanceUID(gblHeaderText)
+
+            If txtSeriesInstanceUID.Text = "" Then
+                txtSeriesInstanceUID.Text = "No DICOM Header Found."
+            ElseIf txtSeriesInstanceUID.Text = gblNotFound Then
+                txtSeriesInstanceUID.Text = "Field Not Present In File"
+            End If
+
+
+            txtSeriesNumber.Text = SegmentExtractor.ExtractReplacedSegment(gblHeaderText)
+
+            If txtSeriesNumber.Text = "" Then
+                txtSeriesNumber.Text = "No DICOM Header Found."
+            ElseIf txtSeriesNumber.Text = gblNotFound Then
+                txtSeriesNumber.Text = "Field Not Present In File"
+            End If
+
+
+            txtImageType.Text = SegmentExtractor.ExtractSixthSegment(gblHeaderText)
+
+            If txtImageType.Text = "" Then
+                txtImageType.Text = "No DICOM Header Found."
+            ElseIf txtImageType.Text = gblNotFound Then
+                txtImageType.Text = "Field Not Present In File"
+            End If
+
+
+            txtXCineRateAve.Text = SegmentExtractor.ExtractUnsignedSegment(gblHeaderText)
+
+            If txtXCineRateAve.Text = "" Then
+                txtXCineRateAve.Text = "No DICOM Header Found."
+            ElseIf txtXCineRateAve.Text = gblNotFound Then
+                txtXCineRateAve.Text = "Field Not Present In File"
+            End If
+
+
+            ' The result is converted to text, and the "" & guarantees a String for the
+            ' comparisons below.
+            txtModality.Text = "" & SegmentExtractor.ExtractDoubleSegment(gblHeaderText).ToString
+
+            If txtModality.Text = "" Then
+                txtModality.Text = "No DICOM Header Found."
+            ElseIf txtModality.Text = gblNotFound Then
+                txtModality.Text = "Field Not Present In File"
+            End If
+
+
+            txtBodyPartExamined.Text = ""
+
+            If txtBodyPartExamined.Text = "" Then
+                txtBodyPartExamined.Text = "No DICOM Header Found."
+            ElseIf txtBodyPartExamined.Text = gblNotFound Then
+                txtBodyPartExamined.Text = "Field Not Present In File"
+            End If
+
+
+            txtBodyPartExamined.Text = SegmentExtractor.ExtractFourteenthSegment(gblHeaderText)
+
+            If txtBodyPartExamined.Text = "" Then
+                txtBodyPartExamined.Text = "No DICOM Header Found."
+            ElseIf txtBodyPartExamined.Text = gblNotFound Then
+                txtBodyPartExamined.Text = "Field Not Present In File"
+            End If
+
+
+            txtProtocolName.Text = "" & SegmentExtractor.ExtractFifteenthSegment(gblHeaderText)
+
+            If txtProtocolName.Text = "" Then
+                txtProtocolName.Text = "No DICOM Header Found."
+            ElseIf txtProtocolName.Text = gblNotFound Then
+                txtProtocolName.Text = "Field Not Present In File"
+            End If
+
+
+            ' The prefix keeps the text from ever being empty, so the no-header message does not
+            ' appear for this box. A missing field shows the prefix followed by whatever the
+            ' extractor returned.
+            txtAccessNumber.Text = "Accession#-" & SegmentExtractor.ExtractSixteenthSegment(gblHeaderText)
+
+            If txtAccessNumber.Text = "" Then
+                txtAccessNumber.Text = "No DICOM Header Found."
+            ElseIf txtAccessNumber.Text = gblNotFound Then
+                txtAccessNumber.Text = "Field Not Present In File"
+            End If
+
+
+            txtSeriesDate.Text = "" & SegmentExtractor.ExtractSeventeenthSegment(gblHeaderText)
+
+            If txtSeriesDate.Text = "" Then
+                txtSeriesDate.Text = "No DICOM Header Found."
+            ElseIf txtSeriesDate.Text = gblNotFound Then
+                txtSeriesDate.Text = "Field Not Present In File"
+            End If
+
+
+            txtSeriesTime.Text = SegmentExtractor.ExtractEighteenthSegment(gblHeaderText)
+
+            If txtSeriesTime.Text = "" Then
+                txtSeriesTime.Text = "No DICOM Header Found."
+            ElseIf txtSeriesTime.Text = gblNotFound Then
+                txtSeriesTime.Text = "Field Not Present In File"
+            End If
+
+
+            ' The label prefix behaves the same way as the accession prefix above.
+            txtActualCardiacTriggerTimePriortoRPeak.Text = "Actual Cardiac Trigger Time-Prior to R-Peak" & SegmentExtractor.ExtractAlternateDoubleSegment(gblHeaderText)
+
+            If txtActualCardiacTriggerTimePriortoRPeak.Text = "" Then
+                txtActualCardiacTriggerTimePriortoRPeak.Text = "No DICOM Header Found."
+            ElseIf txtActualCardiacTriggerTimePriortoRPeak.Text = gblNotFound Then
+                txtActualCardiacTriggerTimePriortoRPeak.Text = "Field Not Present In File"
+            End If
+
+            txtLongitudinalPosition.Text = SegmentExtractor.ExtractFifthSegment(gblHeaderText)
+
+            If txtLongitudinalPosition.Text = "" Then
+                txtLongitudinalPosition.Text = "No DICOM Header Found."
+            ElseIf txtLongitudinalPosition.Text = gblNotFound Then
+                txtLongitudinalPosition.Text = "Field Not Present In File"
+            End If
+
+            txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(gblHeaderText)
+
+            If txtPatientOrientation.Text = "" Then
+                txtPatientOrientation.Text = "No DICOM Header Found."
+            ElseIf txtPatientOrientation.Text = gblNotFound Then
+                txtPatientOrientation.Text = "Field Not Present In File"
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The reset value is stored in the global as well, so the next file loaded in
+    ''' PopulateHeaderFields keeps it.
+    ''' </summary>
+    Private Sub ResetColorScheme(sender As Object, e As ItemClickEventArgs)
+        dcm.DCMoverlayColor = 1
+        dcm.DCMcolorScheme = -1
+        gblDCMcolorScheme = dcm.DCMcolorScheme
+    End Sub
+
+    Private Sub LaunchExternalTool(sender As Object, e As ItemClickEventArgs)
+        ' Shell returns at once without waiting for the editor to close.
+        Shell("notepad C:\MimetixSoftware\Help\Viewer\Dicom_Info_Pane_Help.rtf", AppWinStyle.MinimizedFocus)
+    End Sub
+
+    Private Sub HandlePlaceholderItemClick(sender As Object, e As ItemClickEventArgs)
+
+    End Sub
+
+    Private Sub rbdgb_Magnification_ItemClick(sender As Object, e As ItemClickEventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Validate commits the focused control's value before cmbList1 ends its edit.
+    ''' </summary>
+    Private Sub CommitPendingEdits(sender As Object, e As EventArgs)
+        Me.Validate()
+        cmbList1.EndEdit()
+
+    End Sub
+
+    ''' <summary>
+    ''' Re-parses the stored gblHeaderText without touching the clipboard. Raw extractor results are
+    ''' shown, with no missing-field messages, and txtSeriesInstanceUID is left as it is.
+    ''' </summary>
+    Private Sub RefreshHeaderDisplay(sender As Object, e As EventArgs)
+        Try
+            txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(gblHeaderText)
+
+            txtSeriesNumber.Text = SegmentExtractor.ExtractReplacedSegment(gblHeaderText)
+
+            txtImageType.Text = SegmentExtractor.ExtractSixthSegment(gblHeaderText)
+
+            txtXCineRateAve.Text = SegmentExtractor.ExtractUnsignedSegment(gblHeaderText)
+
+            txtModality.Text = "" & SegmentExtractor.ExtractDoubleSegment(gblHeaderText)
+
+            txtBodyPartExamined.Text = ""
+
+            txtBodyPartExamined.Text = SegmentExtractor.ExtractFourteenthSegment(gblHeaderText)
+
+            txtProtocolName.Text = "" & SegmentExtractor.ExtractFifteenthSegment(gblHeaderText)
+
+            txtAccessNumber.Text = "Accession#-" & SegmentExtractor.ExtractSixteenthSegment(gblHeaderText)
+
+            txtSeriesDate.Text = "" & SegmentExtractor.ExtractSeventeenthSegment(gblHeaderText)
+
+            txtSeriesTime.Text = SegmentExtractor.ExtractEighteenthSegment(gblHeaderText)
+
+            txtActualCardiacTriggerTimePriortoRPeak.Text = "Actual Cardiac Trigger Time-Prior to R-Peak" & SegmentExtractor.ExtractAlternateDoubleSegment(gblHeaderText)
+
+            txtLongitudinalPosition.Text = SegmentExtractor.ExtractFifthSegment(gblHeaderText)
+
+            txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(gblHeaderText)
+
+            txtWindowWidth.Text = "Image Presentation Oreintation:" & dcm.DCMzoomPct
+            ' Shows width then centre; for example, 400 and 40 give "...400:40".
+            txtWindowCenter.Text = "Image Bit Depth and Contrast Information:" & dcm.DCMwinWidth & ":" & dcm.DCMwinCenter
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Colour, tool and zoom are read before the selection changes so they can be restored after
+    ''' it. PopulateHeaderFields, if it handles that change, switches to best-fit zoom and the
+    ''' global scheme.
+    ''' </summary>
+    Private Sub SyncFrameSelection(sender As Object, e As EventArgs)
+        Try
+            Dim Color As Integer = dcm.DCMcolorScheme
+            Dim Zoom As Integer
+            Dim Tool As Integer = dcm.DCMtool
+            Zoom = dcm.DCMzoomPct
+            ' The spin edit counts from 1 and the combo from 0, so a value of 3 selects index 2.
+            ' An out-of-range value throws before anything is restored.
+            cmbDicom.SelectedIndex = CInt(speCurrentDICOM.Value - 1)
+            dcm.DCMcolorScheme = Color
+            dcm.DCMtool = Tool
+            dcm.DCMzoomPct = Zoom
+        Catch ex As Exception
+        End Try
+    End Sub
+End Class
+End Namespace

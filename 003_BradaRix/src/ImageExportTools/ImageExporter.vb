@@ -1,0 +1,23 @@
+Imports System.Drawing.Imaging
+Namespace ImageExportTools
+Module ImageExporter
+    Function SaveImageCopy(ByVal img As String, ByVal imgFormat As ImageFormat) As Boolean
+        Try
+            Dim myBitmap As New Bitmap(img)
+            Dim MySaveFileName As String
+            MySaveFileName = IO.Path.GetDirectoryName(img)
+            MySaveFileName = MySaveFileName & "\" & IO.Path.GetFileNameWithoutExtension(img)
+            ' The extension is the format name, so photo.jpg saved as Png becomes photo.Png beside
+            ' it.
+            MySaveFileName = MySaveFileName & "." & imgFormat.ToString
+            myBitmap.Save(MySaveFileName, imgFormat)
+            Return True
+        Catch ex As Exception
+            ' Appends to any error text already shown.
+            My.Forms.frmerror.txtError.Text = My.Forms.frmerror.txtError.Text & ex.Message
+            My.Forms.frmerror.ShowDialog()
+            Return False
+        End Try
+    End Function
+End Module
+End Namespace

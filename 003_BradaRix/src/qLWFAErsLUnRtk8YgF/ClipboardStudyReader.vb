@@ -1,0 +1,15 @@
+Namespace qLWFAErsLUnRtk8YgF
+Module ClipboardStudyReader
+    Function LoadClipboardText(ByVal strstudyid As String)
+        Dim chbcopyHeader As Boolean = True
+        chbcopyHeader = My.Forms.frmDicom.ConfigUserControl1.DCMcopyHeader2Clipboard
+        If My.Computer.Clipboard.ContainsText() Then
+            ' Clipboard text, when present, overrides the passed id; otherwise the argument is
+            ' stored.
+            strstudyid = My.Computer.Clipboard.GetText()
+        End If
+        Licensing.ViewerState.StudyId = strstudyid
+        Return Nothing
+    End Function
+End Module
+End Namespace
