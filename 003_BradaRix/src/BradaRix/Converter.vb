@@ -65,7 +65,7 @@ Public Class Converter
                 ViewerState.ClipboardText = My.Computer.Clipboard.GetText
             End If
             ViewerState.HeaderText = ViewerState.ClipboardText
-            openf += vbCrLf & "PName:" & SegmentExtractor.getName(ViewerState.HeaderText)
+            openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
             openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
             openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -139,7 +139,7 @@ Public Class Converter
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
                 ViewerState.HeaderText = ViewerState.ClipboardText
-                openf += vbCrLf & "PName:" & SegmentExtractor.getName(ViewerState.HeaderText)
+                openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
                 openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
                 openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -307,7 +307,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.getName(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -327,7 +327,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.getName(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -345,7 +345,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.getName(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -363,7 +363,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.getName(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -465,9 +465,9 @@ Public Class Converter
                                         Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                     End If
                                 Catch ex As Exception
-                                    ' Messages accumulate in frmerror.TextBox1 across failures.
+                                    ' Messages accumulate in frmerror.err across failures.
                                     ' Pgrconvert1 is closed after the dialog returns.
-                                    frmerror.TextBox1.Text = frmerror.TextBox1.Text + ex.Message
+                                    frmerror.err.Text = frmerror.err.Text + ex.Message
                                     frmerror.ShowDialog()
                                     Pgrconvert1.Close()
                                 End Try
@@ -503,7 +503,7 @@ Public Class Converter
                                             Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                         End If
                                     Catch ex As Exception
-                                        frmerror.TextBox1.Text = frmerror.TextBox1.Text + ex.Message
+                                        frmerror.err.Text = frmerror.err.Text + ex.Message
                                         frmerror.ShowDialog()
                                         Pgrconvert1.Close()
                                     End Try
@@ -535,7 +535,7 @@ Public Class Converter
                                                 Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                             End If
                                         Catch ex As Exception
-                                            frmerror.TextBox1.Text = frmerror.TextBox1.Text + ex.Message
+                                            frmerror.err.Text = frmerror.err.Text + ex.Message
                                             frmerror.ShowDialog()
                                             Pgrconvert1.Close()
                                         End Try
@@ -570,7 +570,7 @@ Public Class Converter
                                                     Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                                 End If
                                             Catch ex As Exception
-                                                frmerror.TextBox1.Text = frmerror.TextBox1.Text + ex.Message
+                                                frmerror.err.Text = frmerror.err.Text + ex.Message
                                                 frmerror.ShowDialog()
                                                 Pgrconvert1.Close()
                                             End Try
@@ -606,7 +606,7 @@ Public Class Converter
                                                         Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                                     End If
                                                 Catch ex As Exception
-                                                    frmerror.TextBox1.Text = frmerror.TextBox1.Text + ex.Message
+                                                    frmerror.err.Text = frmerror.err.Text + ex.Message
                                                     frmerror.ShowDialog()
                                                     Pgrconvert1.Close()
                                                 End Try
@@ -642,7 +642,7 @@ Public Class Converter
                                                             Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                                         End If
                                                     Catch ex As Exception
-                                                        frmerror.TextBox1.Text = frmerror.TextBox1.Text + ex.Message
+                                                        frmerror.err.Text = frmerror.err.Text + ex.Message
                                                         frmerror.ShowDialog()
                                                         Pgrconvert1.Close()
                                                     End Try
@@ -662,7 +662,7 @@ Public Class Converter
             End If
 
         Else
-            frmerror.TextBox1.Text = errorText
+            frmerror.err.Text = errorText
             frmerror.ShowDialog()
             ' Cleared so that the next click does not repeat these messages.
             errorText = ""

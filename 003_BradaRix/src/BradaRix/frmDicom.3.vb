@@ -39,18 +39,18 @@ Partial Public Class frmDicom
                 ' no text, copftest keeps its earlier value, so the fields can show the header of
                 ' the previous file.
                 If My.Computer.Clipboard.ContainsText = True Then
-                    ViewerState.copftest = My.Computer.Clipboard.GetText
+                    ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
-                ViewerState.DCMFH = ViewerState.copftest
+                ViewerState.HeaderText = ViewerState.ClipboardText
 
-                TextBox1.Text = SegmentExtractor.lamefunc(ViewerState.DCMFH)
-                TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.DCMFH)
-                TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.DCMFH)
-                TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.DCMFH)
+                TextBox1.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+                TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
+                TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)
             End If
         Catch ex As Exception
             ' Each error message is added to the end of the text already in the error box.
-            frmerror.TextBox1.Text = frmerror.TextBox1.Text & ex.Message
+            frmerror.err.Text = frmerror.err.Text & ex.Message
             frmerror.ShowDialog()
         End Try
     End Sub
@@ -104,14 +104,14 @@ Partial Public Class frmDicom
                     Dim hdr As Boolean = True
                     hdr = AxezDICOMX1.DCMcopyHeader2Clipboard
                     If My.Computer.Clipboard.ContainsText = True Then
-                        ViewerState.copftest = My.Computer.Clipboard.GetText
+                        ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                     End If
-                    ViewerState.DCMFH = ViewerState.copftest
+                    ViewerState.HeaderText = ViewerState.ClipboardText
 
-                    TextBox1.Text = SegmentExtractor.lamefunc(ViewerState.DCMFH)
-                    TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.DCMFH)
-                    TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.DCMFH)
-                    TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.DCMFH)
+                    TextBox1.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                    TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+                    TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
+                    TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)
                 Else
                     ' With no argument there is nothing to show, so the app reports it and ends.
                     MsgBox(p_Launch_Error)
@@ -126,7 +126,7 @@ Partial Public Class frmDicom
                 Dim hdr2 As Boolean = True
                 hdr2 = AxezDICOMX1.DCMcopyHeader2Clipboard
                 If My.Computer.Clipboard.ContainsText = True Then
-                    ViewerState.copftest = My.Computer.Clipboard.GetText
+                    ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
             Catch ex As Exception
             End Try
@@ -149,7 +149,7 @@ Partial Public Class frmDicom
               & p_Help_File
 
         Catch ex As Exception
-            frmerror.TextBox1.Text = frmerror.TextBox1.Text & ex.Message
+            frmerror.err.Text = frmerror.err.Text & ex.Message
             frmerror.ShowDialog()
         End Try
 
@@ -228,7 +228,7 @@ Partial Public Class frmDicom
             Process.Start(My.Application.Info.DirectoryPath & p_Help_File)
         Catch ex As Exception
             ' This replaces the error box text rather than adding to it as the other handlers do.
-            frmerror.TextBox1.Text = p_frmDicom_Cant_Find_Readme
+            frmerror.err.Text = p_frmDicom_Cant_Find_Readme
             frmerror.ShowDialog()
         End Try
 
@@ -318,7 +318,7 @@ Partial Public Class frmDicom
         ' An empty row or column box shows the user-error dialog and leaves the layout as it was.
         ' Any other text is converted implicitly when it is assigned below.
         If ((TEXTBOXR.EditValue = "") Or (TEXTBOXC.EditValue = "")) Then
-            DInfo.TextBox4.Text = p_User_Error
+            DInfo.infotext.Text = p_User_Error
             DInfo.ShowDialog()
         Else
             Me.AxezDICOMX1.DCMmosaicRows = TEXTBOXR.EditValue

@@ -124,20 +124,20 @@ Partial Public Class frmDicom
             ' Any exception stops the copy partway and is swallowed, which can leave the converter
             ' partly updated.
             Try
-                My.Forms.Converter.frm_filename.Text = AxezDICOMax1.DCMfilename
-                My.Forms.Converter.AxezDICOMax1.DCMslice = AxezDICOMax1.DCMslice
-                My.Forms.Converter.AxezDICOMax1.DCMfilename = AxezDICOMax1.DCMfilename
-                My.Forms.Converter.AxezDICOMax1.DCMcolorScheme = AxezDICOMax1.DCMcolorScheme
-                My.Forms.Converter.AxezDICOMax1.DCMzoomPct = AxezDICOMax1.DCMzoomPct
-                My.Forms.Converter.TrackBarControl1.Value = AxezDICOMax1.DCMzoomPct
-                My.Forms.Converter.AxezDICOMax1.DCMtool = AxezDICOMax1.DCMtool
+                My.Forms.Converter.TextBox1.Text = AxezDICOMax1.DCMfilename
+                My.Forms.Converter.DalmerixDicomConversion.DCMslice = AxezDICOMax1.DCMslice
+                My.Forms.Converter.DalmerixDicomConversion.DCMfilename = AxezDICOMax1.DCMfilename
+                My.Forms.Converter.DalmerixDicomConversion.DCMcolorScheme = AxezDICOMax1.DCMcolorScheme
+                My.Forms.Converter.DalmerixDicomConversion.DCMzoomPct = AxezDICOMax1.DCMzoomPct
+                My.Forms.Converter.zoom.Value = AxezDICOMax1.DCMzoomPct
+                My.Forms.Converter.DalmerixDicomConversion.DCMtool = AxezDICOMax1.DCMtool
                 My.Forms.Converter.ShowDialog()
                 ' These run only after the modal dialog has closed, so the mosaic rows and columns
                 ' reach the converter for its next showing, not this one.
-                My.Forms.Converter.frm_rows.Text = AxezDICOMax1.DCMmosaicRows
-                My.Forms.Converter.frm_cols.Text = AxezDICOMax1.DCMmosaicCols
-                My.Forms.Converter.AxezDICOMax1.DCMmosaicCols = AxezDICOMax1.DCMmosaicCols
-                My.Forms.Converter.AxezDICOMax1.DCMmosaicRows = AxezDICOMax1.DCMmosaicRows
+                My.Forms.Converter.row.Text = AxezDICOMax1.DCMmosaicRows
+                My.Forms.Converter.cols.Text = AxezDICOMax1.DCMmosaicCols
+                My.Forms.Converter.DalmerixDicomConversion.DCMmosaicCols = AxezDICOMax1.DCMmosaicCols
+                My.Forms.Converter.DalmerixDicomConversion.DCMmosaicRows = AxezDICOMax1.DCMmosaicRows
             Catch ex As Exception
 
             End Try
@@ -168,13 +168,13 @@ Partial Public Class frmDicom
                 ' If the clipboard holds no text, RecentFile keeps its earlier value, so the
                 ' fields below show the previously opened file.
                 If My.Computer.Clipboard.ContainsText Then
-                    ViewerState.RecentFile = My.Computer.Clipboard.GetText
+                    ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
-                ViewerState.SendFile = ViewerState.RecentFile
-                rbName.Text = SegmentExtractor.xDFilename(ViewerState.SendFile)
-                rbPatient.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.SendFile)
-                rbModality.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.SendFile)
-                rbSeriesDescription.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.SendFile)
+                ViewerState.HeaderText = ViewerState.ClipboardText
+                rbName.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                rbPatient.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+                rbModality.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
+                rbSeriesDescription.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)
 
             End If
             ' This is also reached when the dialog was cancelled; only an empty FileName skips the
@@ -189,7 +189,7 @@ Partial Public Class frmDicom
 
         Catch ex As Exception
             ' Messages are appended, so the error form shows every error reported so far.
-            My.Forms.frmerror.tbError.Text = My.Forms.frmerror.tbError.Text & ex.Message
+            My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
             My.Forms.frmerror.ShowDialog()
 
         End Try
@@ -203,18 +203,18 @@ Partial Public Class frmDicom
             Exit Sub
         Else
             Try
-                My.Forms.Converter.frm_filename.Text = AxezDICOMax1.DCMfilename
-                My.Forms.Converter.AxezDICOMax1.DCMslice = AxezDICOMax1.DCMslice
-                My.Forms.Converter.AxezDICOMax1.DCMfilename = AxezDICOMax1.DCMfilename
-                My.Forms.Converter.AxezDICOMax1.DCMcolorScheme = AxezDICOMax1.DCMcolorScheme
-                My.Forms.Converter.AxezDICOMax1.DCMzoomPct = AxezDICOMax1.DCMzoomPct
-                My.Forms.Converter.TrackBarControl1.Value = AxezDICOMax1.DCMzoomPct
-                My.Forms.Converter.AxezDICOMax1.DCMtool = AxezDICOMax1.DCMtool
+                My.Forms.Converter.TextBox1.Text = AxezDICOMax1.DCMfilename
+                My.Forms.Converter.DalmerixDicomConversion.DCMslice = AxezDICOMax1.DCMslice
+                My.Forms.Converter.DalmerixDicomConversion.DCMfilename = AxezDICOMax1.DCMfilename
+                My.Forms.Converter.DalmerixDicomConversion.DCMcolorScheme = AxezDICOMax1.DCMcolorScheme
+                My.Forms.Converter.DalmerixDicomConversion.DCMzoomPct = AxezDICOMax1.DCMzoomPct
+                My.Forms.Converter.zoom.Value = AxezDICOMax1.DCMzoomPct
+                My.Forms.Converter.DalmerixDicomConversion.DCMtool = AxezDICOMax1.DCMtool
                 My.Forms.Converter.ShowDialog()
-                My.Forms.Converter.frm_rows.Text = AxezDICOMax1.DCMmosaicRows
-                My.Forms.Converter.frm_cols.Text = AxezDICOMax1.DCMmosaicCols
-                My.Forms.Converter.AxezDICOMax1.DCMmosaicCols = AxezDICOMax1.DCMmosaicCols
-                My.Forms.Converter.AxezDICOMax1.DCMmosaicRows = AxezDICOMax1.DCMmosaicRows
+                My.Forms.Converter.row.Text = AxezDICOMax1.DCMmosaicRows
+                My.Forms.Converter.cols.Text = AxezDICOMax1.DCMmosaicCols
+                My.Forms.Converter.DalmerixDicomConversion.DCMmosaicCols = AxezDICOMax1.DCMmosaicCols
+                My.Forms.Converter.DalmerixDicomConversion.DCMmosaicRows = AxezDICOMax1.DCMmosaicRows
             Catch ex As Exception
 
             End Try
@@ -253,7 +253,7 @@ Partial Public Class frmDicom
             AxezDICOMax1.DCMbestFitZoom = True
             ZoomTrackBarControl1.EditValue = AxezDICOMax1.DCMzoomPct
 
-            AxezDICOMax1.DCMcolorScheme = ViewerState.po
+            AxezDICOMax1.DCMcolorScheme = ViewerState.loadme
         Catch ex As Exception
 
         End Try

@@ -18,21 +18,21 @@ Partial Public Class frmDicom
             ' percentage.
             dcm.DCMbestFitZoom = True
             tbZoomPct.EditValue = dcm.DCMzoomPct
-            ' Reapplies the scheme kept in gblDCMcolorScheme, so a reset or chosen scheme carries
+            ' Reapplies the scheme kept in loadme, so a reset or chosen scheme carries
             ' over to each newly loaded file.
-            dcm.DCMcolorScheme = gblDCMcolorScheme
+            dcm.DCMcolorScheme = loadme
 
             Dim retcode As Boolean = True
             ' The header reaches this form only through the clipboard. The return value is not
             ' checked.
             retcode = dcm.DCMcopyHeader2Clipboard
 
-            ' If the clipboard holds no text, gblUri keeps its earlier value, and that earlier
+            ' If the clipboard holds no text, ClipboardText keeps its earlier value, and that earlier
             ' text is what gets parsed.
             If My.Computer.Clipboard.ContainsText() Then
-                gblUri = My.Computer.Clipboard.GetText()
+                ClipboardText = My.Computer.Clipboard.GetText()
             End If
-            gblHeaderText = gblUri
+            HeaderText = ClipboardText
 
             ' Boxes are blanked first so an exception partway through leaves blanks rather than
             ' values from the previous file.
@@ -53,7 +53,7 @@ Partial Public Class frmDicom
 
             ' Each field follows the same rule: an empty result means no header, and a result
             ' equal to gblNotFound means the tag is absent.
-            txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(gblHeaderText)
+            txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(HeaderText)
 
             If txtReferencedImageSequence.Text = "" Then
                 txtReferencedImageSequence.Text = "No DICOM Header Found."
@@ -61,7 +61,7 @@ Partial Public Class frmDicom
                 txtReferencedImageSequence.Text = "Field Not Present In File"
             End If
 
-            txtSeriesInstanceUID.Text = SegmentExtractor.ExtractSeriesInstanceUID(gblHeaderText)
+            txtSeriesInstanceUID.Text = SegmentExtractor.ExtractFirstSegment(HeaderText)
 
             If txtSeriesInstanceUID.Text = "" Then
                 txtSeriesInstanceUID.Text = "No DICOM Header Found."
@@ -70,7 +70,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtSeriesNumber.Text = SegmentExtractor.ExtractReplacedSegment(gblHeaderText)
+            txtSeriesNumber.Text = SegmentExtractor.ExtractReplacedSegment(HeaderText)
 
             If txtSeriesNumber.Text = "" Then
                 txtSeriesNumber.Text = "No DICOM Header Found."
@@ -79,7 +79,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtImageType.Text = SegmentExtractor.ExtractSixthSegment(gblHeaderText)
+            txtImageType.Text = SegmentExtractor.ExtractSixthSegment(HeaderText)
 
             If txtImageType.Text = "" Then
                 txtImageType.Text = "No DICOM Header Found."
@@ -88,7 +88,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtXCineRateAve.Text = SegmentExtractor.ExtractUnsignedSegment(gblHeaderText)
+            txtXCineRateAve.Text = SegmentExtractor.ExtractUnsignedSegment(HeaderText)
 
             If txtXCineRateAve.Text = "" Then
                 txtXCineRateAve.Text = "No DICOM Header Found."
@@ -99,7 +99,7 @@ Partial Public Class frmDicom
 
             ' The result is converted to text, and the "" & guarantees a String for the
             ' comparisons below.
-            txtModality.Text = "" & SegmentExtractor.ExtractDoubleSegment(gblHeaderText).ToString
+            txtModality.Text = "" & SegmentExtractor.ExtractDoubleSegment(HeaderText).ToString
 
             If txtModality.Text = "" Then
                 txtModality.Text = "No DICOM Header Found."
@@ -117,7 +117,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtBodyPartExamined.Text = SegmentExtractor.ExtractFourteenthSegment(gblHeaderText)
+            txtBodyPartExamined.Text = SegmentExtractor.ExtractFourteenthSegment(HeaderText)
 
             If txtBodyPartExamined.Text = "" Then
                 txtBodyPartExamined.Text = "No DICOM Header Found."
@@ -126,7 +126,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtProtocolName.Text = "" & SegmentExtractor.ExtractFifteenthSegment(gblHeaderText)
+            txtProtocolName.Text = "" & SegmentExtractor.ExtractFifteenthSegment(HeaderText)
 
             If txtProtocolName.Text = "" Then
                 txtProtocolName.Text = "No DICOM Header Found."
@@ -138,7 +138,7 @@ Partial Public Class frmDicom
             ' The prefix keeps the text from ever being empty, so the no-header message does not
             ' appear for this box. A missing field shows the prefix followed by whatever the
             ' extractor returned.
-            txtAccessNumber.Text = "Accession#-" & SegmentExtractor.ExtractSixteenthSegment(gblHeaderText)
+            txtAccessNumber.Text = "Accession#-" & SegmentExtractor.ExtractSixteenthSegment(HeaderText)
 
             If txtAccessNumber.Text = "" Then
                 txtAccessNumber.Text = "No DICOM Header Found."
@@ -147,7 +147,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtSeriesDate.Text = "" & SegmentExtractor.ExtractSeventeenthSegment(gblHeaderText)
+            txtSeriesDate.Text = "" & SegmentExtractor.ExtractSeventeenthSegment(HeaderText)
 
             If txtSeriesDate.Text = "" Then
                 txtSeriesDate.Text = "No DICOM Header Found."
@@ -156,7 +156,7 @@ Partial Public Class frmDicom
             End If
 
 
-            txtSeriesTime.Text = SegmentExtractor.ExtractEighteenthSegment(gblHeaderText)
+            txtSeriesTime.Text = SegmentExtractor.ExtractEighteenthSegment(HeaderText)
 
             If txtSeriesTime.Text = "" Then
                 txtSeriesTime.Text = "No DICOM Header Found."
@@ -166,7 +166,7 @@ Partial Public Class frmDicom
 
 
             ' The label prefix behaves the same way as the accession prefix above.
-            txtActualCardiacTriggerTimePriortoRPeak.Text = "Actual Cardiac Trigger Time-Prior to R-Peak" & SegmentExtractor.ExtractAlternateDoubleSegment(gblHeaderText)
+            txtActualCardiacTriggerTimePriortoRPeak.Text = "Actual Cardiac Trigger Time-Prior to R-Peak" & SegmentExtractor.ExtractAlternateDoubleSegment(HeaderText)
 
             If txtActualCardiacTriggerTimePriortoRPeak.Text = "" Then
                 txtActualCardiacTriggerTimePriortoRPeak.Text = "No DICOM Header Found."
@@ -174,7 +174,7 @@ Partial Public Class frmDicom
                 txtActualCardiacTriggerTimePriortoRPeak.Text = "Field Not Present In File"
             End If
 
-            txtLongitudinalPosition.Text = SegmentExtractor.ExtractFifthSegment(gblHeaderText)
+            txtLongitudinalPosition.Text = SegmentExtractor.ExtractFifthSegment(HeaderText)
 
             If txtLongitudinalPosition.Text = "" Then
                 txtLongitudinalPosition.Text = "No DICOM Header Found."
@@ -182,7 +182,7 @@ Partial Public Class frmDicom
                 txtLongitudinalPosition.Text = "Field Not Present In File"
             End If
 
-            txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(gblHeaderText)
+            txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(HeaderText)
 
             If txtPatientOrientation.Text = "" Then
                 txtPatientOrientation.Text = "No DICOM Header Found."
@@ -200,7 +200,7 @@ Partial Public Class frmDicom
     Private Sub ResetColorScheme(sender As Object, e As ItemClickEventArgs)
         dcm.DCMoverlayColor = 1
         dcm.DCMcolorScheme = -1
-        gblDCMcolorScheme = dcm.DCMcolorScheme
+        loadme = dcm.DCMcolorScheme
     End Sub
 
     Private Sub LaunchExternalTool(sender As Object, e As ItemClickEventArgs)
@@ -226,38 +226,38 @@ Partial Public Class frmDicom
     End Sub
 
     ''' <summary>
-    ''' Re-parses the stored gblHeaderText without touching the clipboard. Raw extractor results are
+    ''' Re-parses the stored HeaderText without touching the clipboard. Raw extractor results are
     ''' shown, with no missing-field messages, and txtSeriesInstanceUID is left as it is.
     ''' </summary>
     Private Sub RefreshHeaderDisplay(sender As Object, e As EventArgs)
         Try
-            txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(gblHeaderText)
+            txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(HeaderText)
 
-            txtSeriesNumber.Text = SegmentExtractor.ExtractReplacedSegment(gblHeaderText)
+            txtSeriesNumber.Text = SegmentExtractor.ExtractReplacedSegment(HeaderText)
 
-            txtImageType.Text = SegmentExtractor.ExtractSixthSegment(gblHeaderText)
+            txtImageType.Text = SegmentExtractor.ExtractSixthSegment(HeaderText)
 
-            txtXCineRateAve.Text = SegmentExtractor.ExtractUnsignedSegment(gblHeaderText)
+            txtXCineRateAve.Text = SegmentExtractor.ExtractUnsignedSegment(HeaderText)
 
-            txtModality.Text = "" & SegmentExtractor.ExtractDoubleSegment(gblHeaderText)
+            txtModality.Text = "" & SegmentExtractor.ExtractDoubleSegment(HeaderText)
 
             txtBodyPartExamined.Text = ""
 
-            txtBodyPartExamined.Text = SegmentExtractor.ExtractFourteenthSegment(gblHeaderText)
+            txtBodyPartExamined.Text = SegmentExtractor.ExtractFourteenthSegment(HeaderText)
 
-            txtProtocolName.Text = "" & SegmentExtractor.ExtractFifteenthSegment(gblHeaderText)
+            txtProtocolName.Text = "" & SegmentExtractor.ExtractFifteenthSegment(HeaderText)
 
-            txtAccessNumber.Text = "Accession#-" & SegmentExtractor.ExtractSixteenthSegment(gblHeaderText)
+            txtAccessNumber.Text = "Accession#-" & SegmentExtractor.ExtractSixteenthSegment(HeaderText)
 
-            txtSeriesDate.Text = "" & SegmentExtractor.ExtractSeventeenthSegment(gblHeaderText)
+            txtSeriesDate.Text = "" & SegmentExtractor.ExtractSeventeenthSegment(HeaderText)
 
-            txtSeriesTime.Text = SegmentExtractor.ExtractEighteenthSegment(gblHeaderText)
+            txtSeriesTime.Text = SegmentExtractor.ExtractEighteenthSegment(HeaderText)
 
-            txtActualCardiacTriggerTimePriortoRPeak.Text = "Actual Cardiac Trigger Time-Prior to R-Peak" & SegmentExtractor.ExtractAlternateDoubleSegment(gblHeaderText)
+            txtActualCardiacTriggerTimePriortoRPeak.Text = "Actual Cardiac Trigger Time-Prior to R-Peak" & SegmentExtractor.ExtractAlternateDoubleSegment(HeaderText)
 
-            txtLongitudinalPosition.Text = SegmentExtractor.ExtractFifthSegment(gblHeaderText)
+            txtLongitudinalPosition.Text = SegmentExtractor.ExtractFifthSegment(HeaderText)
 
-            txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(gblHeaderText)
+            txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(HeaderText)
 
             txtWindowWidth.Text = "Image Presentation Oreintation:" & dcm.DCMzoomPct
             ' Shows width then centre; for example, 400 and 40 give "...400:40".

@@ -21,20 +21,20 @@ Partial Public Class frmDicom
 
             ' If the clipboard holds no text, uriDICOM keeps its earlier value and the title shows
             ' the previous file's details.
-            If My.Computer.Clipboard.ContainsText Then ViewerState.uriDICOM = My.Computer.Clipboard.GetText
+            If My.Computer.Clipboard.ContainsText Then ViewerState.ClipboardText = My.Computer.Clipboard.GetText
 
-            ViewerState.uriCurrent = ViewerState.uriDICOM
+            ViewerState.HeaderText = ViewerState.ClipboardText
 
             Me.DICOMax1.DCMbestFitZoom = True
             ' The slider is synced after best-fit so it shows the percentage best-fit actually
             ' chose.
             Me.sldrzoom.EditValue = Me.DICOMax1.DCMzoomPct
 
-            Me.frm.Text = StringTable.GetString(38020) & Me.lsPic.Items.Count & StringTable.GetString(38072) & StringTable.GetString(38080) & StringTable.GetString(38110) & Me.prg1.Value & StringTable.GetString(38118) & StringTable.GetString(38126) & SegmentExtractor.ExtractEighthSegment(ViewerState.uriCurrent)
+            Me.frm.Text = StringTable.GetString(38020) & Me.lsPic.Items.Count & StringTable.GetString(38072) & StringTable.GetString(38080) & StringTable.GetString(38110) & Me.prg1.Value & StringTable.GetString(38118) & StringTable.GetString(38126) & SegmentExtractor.ExtractEighthSegment(ViewerState.HeaderText)
 
         Catch x As Exception
             ' Messages are appended, so the error box keeps earlier errors as well.
-            frmerror.txterror.Text = frmerror.txterror.Text & x.Message
+            frmerror.err.Text = frmerror.err.Text & x.Message
             frmerror.ShowDialog()
         End Try
 

@@ -10,7 +10,7 @@ Public Class frmlicense
         ' and buy button.
         MachineIdLabel.Text = Licensing.ViewerState.SerialNumber
 
-        If Licensing.ViewerState.IsDemoVersion = True Then
+        If Licensing.ViewerState.IsDemoVersion = False Then
             ' A missing key or value gives an empty key label.
             Dim keys As String = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Selrelio\", "SerialNumber", ""))
             KeyLabel.Text = keys

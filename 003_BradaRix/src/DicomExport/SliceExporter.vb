@@ -9,7 +9,7 @@ Friend Module SliceExporter
     ''' Module fields are set once, on first use of the module, so this total is the slice count at
     ''' that moment and later calls keep it even if another series is loaded.
     ''' </summary>
-    Dim iTotalFileCount As Int32 = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices
+    Dim iTotalFileCount As Int32 = My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices
     ''' <summary>
     ''' fileCount is never reset in this module, so numbering goes on across calls. It starts at 0,
     ''' so with base "scan" the first BMP file is "scan0.BMP".
@@ -20,8 +20,8 @@ Friend Module SliceExporter
     ''' The base name is also read only once, so later edits to the FileName box do not reach later
     ''' exports.
     ''' </summary>
-    Dim sSaveFileName As String = ApplicationServices.AppHost.AppForms.Converter.FileName.Text
-    Dim FName As String = ApplicationServices.AppHost.AppInfo.Info.DirectoryPath + "\"
+    Dim sSaveFileName As String = My.Forms.Converter.TextBox1.Text
+    Dim FName As String = My.Application.Info.DirectoryPath + "\"
     Dim sFilePath As String
 
     ''' <summary>
@@ -32,16 +32,16 @@ Friend Module SliceExporter
     Public Function ExportSlices() As Object
         Dim islCount As Int32
 
-        ApplicationServices.AppHost.AppForms.Pgrconvert1.Show()
+        My.Forms.Pgrconvert1.Show()
         ' TopMost keeps the progress window above the Converter form while the export runs.
-        ApplicationServices.AppHost.AppForms.Pgrconvert1.TopMost = True
+        My.Forms.Pgrconvert1.TopMost = True
         ' The title shows the control's current slice before any save, for example "1 of 40".
-        ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+        My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-        ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Properties.Maximum = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices
+        My.Forms.Pgrconvert1.pgb.Properties.Maximum = My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices
         ' Minimum 1 matches the loop counter, which starts at 1 and is written into the bar text
         ' on each pass.
-        ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Properties.Minimum = 1
+        My.Forms.Pgrconvert1.pgb.Properties.Minimum = 1
         Try
 
             ' With a total of 0 the loop makes no pass.
@@ -50,82 +50,82 @@ Friend Module SliceExporter
 
                 ' The loop runs on the UI thread without pumping messages, so Refresh forces the
                 ' progress window to repaint now.
-                ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                My.Forms.Pgrconvert1.Refresh()
                 ' Format names are compared case-sensitively against exact strings. Any other text
                 ' matches no branch, so that pass saves nothing, does not advance the slice and
                 ' leaves the progress text unchanged.
-                If (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "BMP") Then
+                If (My.Forms.Converter.comboBox1.Text = "BMP") Then
                     Try
                         ' The extension is the combo text as typed, so base "scan", count 3 and
                         ' BMP give "scan3.BMP".
-                        ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text
+                        My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + My.Forms.Converter.comboBox1.Text
 
                     Catch ex As Exception
                         ' Messages are appended to the existing text, so errors from earlier
                         ' slices stay visible.
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
 
                         ' ShowDialog is modal, so the loop waits until the user closes the error
                         ' window. After that, the loop goes on with the next slice.
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.ShowDialog()
 
                     End Try
 
                     fileCount = fileCount + 1
 
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = CStr(ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice) & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.Text = CStr(My.Forms.Converter.DalmerixDicomConversion.DCMslice) & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
                     ' The slice is advanced only after the save and the title update, so each pass
                     ' writes and reports the slice the control held at the start of that pass.
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.Refresh()
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "GIF") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "GIF") Then
                     Try
-                        ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text
+                        My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + My.Forms.Converter.comboBox1.Text
 
                     Catch ex As Exception
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
 
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.ShowDialog()
 
                     End Try
 
                     fileCount = fileCount + 1
 
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = CStr(ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice) & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Pgrconvert1.Text = CStr(My.Forms.Converter.DalmerixDicomConversion.DCMslice) & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.Refresh()
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "ICO") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "ICO") Then
                     Try
-                        ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text
+                        My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + My.Forms.Converter.comboBox1.Text
 
                     Catch ex As Exception
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
 
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.ShowDialog()
 
                     End Try
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
                     fileCount = fileCount + 1
 
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = CStr(ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice) & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = CStr(My.Forms.Converter.DalmerixDicomConversion.DCMslice) & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.Refresh()
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "JPEG") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "JPEG") Then
                     Try
 ' If setting DCMsaveToFile throws, fileCount is bumped and the assignment is tried again under the
 ' next number until it succeeds. The GoTo to fourth1 is the only way out of this loop.
 third1:                 Try
 
-                            ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." : GoTo fourth1
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." : GoTo fourth1
 
                         Catch e1 As Exception
 
@@ -154,31 +154,31 @@ fourttry1:
                         End If
 
                         If (File.Exists(sSaveFileName + CStr(fileCount) + ".")) Then
-                            ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
+                            My.Forms.Pgrconvert1.Text = My.Forms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
 
                         End If
 
                     Catch ex As Exception
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+                        My.Forms.frmerror.ShowDialog()
                         ' The progress window closes here, but the loop still goes on to the next
                         ' slice.
-                        ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+                        My.Forms.Pgrconvert1.Close()
                     End Try
                     ' This increment runs even after the retries above, so each slice uses at
                     ' least one number.
                     fileCount = fileCount + 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.Refresh()
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "JPG") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "JPG") Then
                     Try
 third2:                 Try
 
-                            ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".jpg" : GoTo fourth2
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".jpg" : GoTo fourth2
 
                         Catch e1 As Exception
 
@@ -204,33 +204,33 @@ fourttry2:
                         End If
 
                         If (File.Exists(sSaveFileName + CStr(fileCount) + ".jpg")) Then
-                            ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
+                            My.Forms.Pgrconvert1.Text = My.Forms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
 
                         End If
 
                     Catch ex As Exception
 
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+                        My.Forms.frmerror.ShowDialog()
 
-                        ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+                        My.Forms.Pgrconvert1.Close()
 
                     End Try
 
                     fileCount = fileCount + 1
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.Refresh()
 
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "") Then
                     Try
 third3:                 Try
 
-                            ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "" : GoTo fourth3
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "" : GoTo fourth3
 
                         Catch e1 As Exception
 
@@ -257,31 +257,31 @@ fourttry3:
 
                         If (File.Exists(sSaveFileName + CStr(fileCount) + "")) Then
                             ' In this branch only the file number is appended to the title.
-                            ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Pgrconvert1.Text & "" & CStr(fileCount)
+                            My.Forms.Pgrconvert1.Text = My.Forms.Pgrconvert1.Text & "" & CStr(fileCount)
 
                         End If
 
                     Catch ex As Exception
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+                        My.Forms.frmerror.ShowDialog()
 
-                        ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+                        My.Forms.Pgrconvert1.Close()
                     End Try
                     fileCount = fileCount + 1
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.Refresh()
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "PNG") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "PNG") Then
                     Try
 third4:                 Try
 
                             ' The save uses ".PNG" and the steps below use ".png". Windows treats
                             ' both as the same file name.
-                            ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "PNG" : GoTo fourth4
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "PNG" : GoTo fourth4
 
                         Catch e1 As Exception
 
@@ -307,29 +307,29 @@ fourttry4:
                         End If
 
                         If (File.Exists(sSaveFileName + CStr(fileCount) + ".png")) Then
-                            ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
+                            My.Forms.Pgrconvert1.Text = My.Forms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
 
                         End If
 
                     Catch ex As Exception
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+                        My.Forms.frmerror.ShowDialog()
 
-                        ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+                        My.Forms.Pgrconvert1.Close()
                     End Try
                     fileCount = fileCount + 1
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.Refresh()
 
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "TIF") Then
+                ElseIf (My.Forms.Converter.comboBox1.Text = "TIF") Then
                     Try
 third5:                 Try
 
-                            ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".tif" : GoTo fourth5
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".tif" : GoTo fourth5
 
                         Catch e1 As Exception
 
@@ -354,29 +354,29 @@ fourttry5:
                         End If
 
                         If (File.Exists(sSaveFileName + CStr(fileCount) + ".tif")) Then
-                            ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
+                            My.Forms.Pgrconvert1.Text = My.Forms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
 
                         End If
 
                     Catch ex As Exception
 
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+                        My.Forms.frmerror.ShowDialog()
 
-                        ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+                        My.Forms.Pgrconvert1.Close()
 
                     End Try
                     fileCount = fileCount + 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
-                ElseIf (ApplicationServices.AppHost.AppForms.Converter.comboBox1.Text = "WMF") Then
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
+                    My.Forms.Pgrconvert1.Refresh()
+                ElseIf (My.Forms.Converter.comboBox1.Text = "WMF") Then
                     Try
 third6:                 Try
 
-                            ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".wmf" : GoTo fourth6
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".wmf" : GoTo fourth6
 
                         Catch e1 As Exception
 
@@ -402,22 +402,22 @@ fourttry6:
                         End If
 
                         If (File.Exists(sSaveFileName + CStr(fileCount) + ".wmf")) Then
-                            ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
+                            My.Forms.Pgrconvert1.Text = My.Forms.Pgrconvert1.Text & "Not able to Save the Image File format for the Image file " & CStr(fileCount)
 
                         End If
 
                     Catch ex As Exception
-                        ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-                        ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
-                        ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+                        My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+                        My.Forms.frmerror.ShowDialog()
+                        My.Forms.Pgrconvert1.Close()
                     End Try
                     fileCount = fileCount + 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Text = ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice & " of " & (ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMimageSlices)
+                    My.Forms.Pgrconvert1.Text = My.Forms.Converter.DalmerixDicomConversion.DCMslice & " of " & (My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices)
 
-                    ApplicationServices.AppHost.AppForms.Converter.AxezDICOMX1.DCMslice += 1
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text = CStr(islCount)
+                    My.Forms.Converter.DalmerixDicomConversion.DCMslice += 1
+                    My.Forms.Pgrconvert1.pgb.Text = CStr(islCount)
 
-                    ApplicationServices.AppHost.AppForms.Pgrconvert1.Refresh()
+                    My.Forms.Pgrconvert1.Refresh()
                 End If
 
 
@@ -425,14 +425,14 @@ fourttry6:
         Catch ex As Exception
             ' An exception that reaches this handler ends the loop, so later slices are not
             ' exported in this call.
-            ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text = ApplicationServices.AppHost.AppForms.frmerror.TextBox2.Text & ex.Message
-            ApplicationServices.AppHost.AppForms.frmerror.ShowDialog()
+            My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
+            My.Forms.frmerror.ShowDialog()
         End Try
         ' The window closes only when the bar text equals Maximum. Maximum is read live while the
         ' loop bound was read once. If the loop stops early, or the format matched no branch, the
         ' window stays open.
-        If (CDbl(ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Text) = ApplicationServices.AppHost.AppForms.Pgrconvert1.RepositoryItemProgressBar1.Properties.Maximum) Then
-            ApplicationServices.AppHost.AppForms.Pgrconvert1.Close()
+        If (CDbl(My.Forms.Pgrconvert1.pgb.Text) = My.Forms.Pgrconvert1.pgb.Properties.Maximum) Then
+            My.Forms.Pgrconvert1.Close()
         End If
 
         Return (Nothing)

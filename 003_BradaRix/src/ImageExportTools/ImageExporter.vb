@@ -14,7 +14,7 @@ Module ImageExporter
             Return True
         Catch ex As Exception
             ' Appends to any error text already shown.
-            My.Forms.frmerror.txtError.Text = My.Forms.frmerror.txtError.Text & ex.Message
+            My.Forms.frmerror.err.Text = My.Forms.frmerror.err.Text & ex.Message
             My.Forms.frmerror.ShowDialog()
             Return False
         End Try

@@ -983,5 +983,13 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+        '''<summary>
+        '''  Looks up a localized string similar to the viewer's version.
+        '''</summary>
+        Friend ReadOnly Property ViewerVersion() As String
+            Get
+                Return ResourceManager.GetString("ViewerVersion", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace
