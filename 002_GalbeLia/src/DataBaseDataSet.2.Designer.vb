@@ -1,9 +1,3 @@
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
@@ -11,6 +5,10 @@ Partial Public Class DataBaseDataSet
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class DCMFileDataTable
         Inherits Global.System.Data.TypedTableBase(Of DCMFileRow)
+        
+        Private columnPatient_ID As Global.System.Data.DataColumn
+        
+        Private columnFPath As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -1,12 +1,3 @@
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
@@ -15,7 +6,7 @@ Partial Public Class DataBaseDataSet
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class FileDataTable
+    Partial Public Class FileDataTable
         Inherits Global.System.Data.TypedTableBase(Of FileRow)
         
         Private columnPatient_ID As Global.System.Data.DataColumn

@@ -1,18 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class FileDataTable
+    Partial Public Class FileDataTable
         Inherits Global.System.Data.TypedTableBase(Of FileRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

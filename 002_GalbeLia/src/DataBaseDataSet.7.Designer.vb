@@ -1,15 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
@@ -17,6 +8,26 @@ Partial Public Class DataBaseDataSet
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class StudyDataTable
         Inherits Global.System.Data.TypedTableBase(Of StudyRow)
+        
+        Private columnPatient_ID As Global.System.Data.DataColumn
+        
+        Private columnModality As Global.System.Data.DataColumn
+        
+        Private columnPatient_Name As Global.System.Data.DataColumn
+        
+        Private columnDOB As Global.System.Data.DataColumn
+        
+        Private columnStudy_Date As Global.System.Data.DataColumn
+        
+        Private columnRefering_Phys As Global.System.Data.DataColumn
+        
+        Private columnStudy_Description As Global.System.Data.DataColumn
+        
+        Private columnAccession_No As Global.System.Data.DataColumn
+        
+        Private columnStudy_time As Global.System.Data.DataColumn
+        
+        Private columnSex As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -1,57 +1,35 @@
 Option Strict Off
 Option Explicit On
 
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class StudyDataTable
         Inherits Global.System.Data.TypedTableBase(Of StudyRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Private Sub InitClass()
-            Me.columnStudyUID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F1A), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnStudyUID)
-            Me.columnStudyID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F32), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnStudyID)
-            Me.columnPatientName = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F46), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPatientName)
-            Me.columnPatientID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F62), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPatientID)
-            Me.columnPatientDOB = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F6C), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPatientDOB)
-            Me.columnPatientGender = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5F84), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPatientGender)
-            Me.columnStudyDesc = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FA2), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnStudyDesc)
-            Me.columnAccNum = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FC8), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAccNum)
-            Me.columnStudyDate = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FE4), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnStudyDate)
-            Me.columnStudyMRName = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H5FFC), GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnStudyMRName)
-            Me.columnStudyUID.AllowDBNull = false
-            Me.columnStudyUID.MaxLength = Integer.MaxValue
-            Me.columnStudyID.MaxLength = Integer.MaxValue
-            Me.columnPatientName.MaxLength = Integer.MaxValue
-            Me.columnPatientID.MaxLength = Integer.MaxValue
-            Me.columnPatientDOB.MaxLength = Integer.MaxValue
-            Me.columnPatientGender.MaxLength = Integer.MaxValue
-            Me.columnStudyDesc.MaxLength = Integer.MaxValue
-            Me.columnAccNum.MaxLength = Integer.MaxValue
-            Me.columnStudyDate.MaxLength = Integer.MaxValue
-            Me.columnStudyMRName.MaxLength = Integer.MaxValue
+            Me.columnPatient_ID = New Global.System.Data.DataColumn(StringTable.GetString(24110), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPatient_ID)
+            Me.columnModality = New Global.System.Data.DataColumn(StringTable.GetString(24134), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnModality)
+            Me.columnPatient_Name = New Global.System.Data.DataColumn(StringTable.GetString(24154), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPatient_Name)
+            Me.columnDOB = New Global.System.Data.DataColumn(StringTable.GetString(24182), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDOB)
+            Me.columnStudy_Date = New Global.System.Data.DataColumn(StringTable.GetString(24192), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudy_Date)
+            Me.columnRefering_Phys = New Global.System.Data.DataColumn(StringTable.GetString(24216), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRefering_Phys)
+            Me.columnStudy_Description = New Global.System.Data.DataColumn(StringTable.GetString(24246), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudy_Description)
+            Me.columnAccession_No = New Global.System.Data.DataColumn(StringTable.GetString(24284), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAccession_No)
+            Me.columnStudy_time = New Global.System.Data.DataColumn(StringTable.GetString(24312), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStudy_time)
+            Me.columnSex = New Global.System.Data.DataColumn(StringTable.GetString(24336), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSex)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -1,24 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
-    '''<summary>
-    '''Represents the strongly named DataTable class.
-    '''</summary>
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class StudyDataTable
+    Partial Public Class StudyDataTable
         Inherits Global.System.Data.TypedTableBase(Of StudyRow)
         
     End Class
@@ -31,6 +17,26 @@ Partial Public Class DataBaseDataSet
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class SeriesDataTable
         Inherits Global.System.Data.TypedTableBase(Of SeriesRow)
+        
+        Private columnPatient_ID As Global.System.Data.DataColumn
+        
+        Private columnModality As Global.System.Data.DataColumn
+        
+        Private columnSeries_ID As Global.System.Data.DataColumn
+        
+        Private columnSeries_Description As Global.System.Data.DataColumn
+        
+        Private columnBody_part As Global.System.Data.DataColumn
+        
+        Private columnImage_Number As Global.System.Data.DataColumn
+        
+        Private columnTotal_Frames As Global.System.Data.DataColumn
+        
+        Private columnDCMFile As Global.System.Data.DataColumn
+        
+        Private columnStudyKey As Global.System.Data.DataColumn
+        
+        Private columnSeriesStorage As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -135,7 +141,7 @@ Partial Public Class DataBaseDataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property UNnumColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnUNnum
+                Return Me.columnStudyKey
             End Get
         End Property
         

@@ -1,20 +1,9 @@
 Option Strict Off
 Option Explicit On
 
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class SeriesDataTable
         Inherits Global.System.Data.TypedTableBase(Of SeriesRow)
         
@@ -25,6 +14,13 @@ Partial Public Class DataBaseDataSet
     '''</summary>
     Partial Public Class DCMFileRow
         Inherits Global.System.Data.DataRow
+        
+        Private tableDCMFile As DCMFileDataTable
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableDCMFile = CType(Me.Table,DCMFileDataTable)
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -98,6 +94,13 @@ Partial Public Class DataBaseDataSet
     Partial Public Class FileRow
         Inherits Global.System.Data.DataRow
         
+        Private tableFile As FileDataTable
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableFile = CType(Me.Table,FileDataTable)
+        End Sub
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property Patient_ID() As String
@@ -159,6 +162,13 @@ Partial Public Class DataBaseDataSet
     Partial Public Class SeriesDesRow
         Inherits Global.System.Data.DataRow
         
+        Private tableSeriesDes As SeriesDesDataTable
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSeriesDes = CType(Me.Table,SeriesDesDataTable)
+        End Sub
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property Patient_ID() As String
@@ -219,6 +229,13 @@ Partial Public Class DataBaseDataSet
     '''</summary>
     Partial Public Class StudyRow
         Inherits Global.System.Data.DataRow
+        
+        Private tableStudy As StudyDataTable
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableStudy = CType(Me.Table,StudyDataTable)
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -1,12 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DataBaseDataSet"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema")>  _
 Partial Public Class DataBaseDataSet
     Inherits Global.System.Data.DataSet
     
@@ -227,6 +221,13 @@ Partial Public Class DataBaseDataSet
     '''</summary>
     Partial Public Class SeriesRow
         Inherits Global.System.Data.DataRow
+        
+        Private tableSeries As SeriesDataTable
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSeries = CType(Me.Table,SeriesDataTable)
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

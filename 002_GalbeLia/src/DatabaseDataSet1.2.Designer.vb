@@ -1,12 +1,3 @@
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("DatabaseDataSet1"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class DatabaseDataSet1
     Inherits Global.System.Data.DataSet
     
@@ -17,6 +8,16 @@ Partial Public Class DatabaseDataSet1
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class SCUDataTable
         Inherits Global.System.Data.TypedTableBase(Of SCURow)
+        
+        Private columnID As Global.System.Data.DataColumn
+        
+        Private columnDevice_Name As Global.System.Data.DataColumn
+        
+        Private columnIP_Address As Global.System.Data.DataColumn
+        
+        Private columnPort_Number As Global.System.Data.DataColumn
+        
+        Private columnAE_Title As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -317,6 +318,11 @@ Partial Public Class DatabaseDataSet1
     '''</summary>
     Partial Public Class SCURow
         Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSCU = CType(Me.Table,SCUDataTable)
+        End Sub
         
         Private tableSCU As SCUDataTable
         

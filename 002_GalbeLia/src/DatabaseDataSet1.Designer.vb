@@ -13,6 +13,8 @@ Option Explicit On
 Partial Public Class DatabaseDataSet1
     Inherits Global.System.Data.DataSet
     
+    Private tableSCU As SCUDataTable
+    
     Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -267,6 +269,8 @@ Partial Public Class DatabaseDataSet1
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Partial Public Class SCURowChangeEvent
         Inherits Global.System.EventArgs
+        
+        Private eventRow As SCURow
         
         Private eventAction As Global.System.Data.DataRowAction
         

@@ -1,19 +1,16 @@
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategory("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("webDataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
-Public Class webDataBaseDataSet
+Partial Public Class webDataBaseDataSet
     Inherits Global.System.Data.DataSet
     
     
-    Public Class StudyRow
+    Partial Public Class StudyRow
         Inherits Global.System.Data.DataRow
+        
+        Private tableStudy As StudyDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
+            Me.tableStudy = CType(Me.Table,StudyDataTable)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _

@@ -1,15 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("webDataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class webDataBaseDataSet
     Inherits Global.System.Data.DataSet
     
@@ -17,6 +8,26 @@ Partial Public Class webDataBaseDataSet
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class SeriesDataTable
         Inherits Global.System.Data.TypedTableBase(Of SeriesRow)
+        
+        Private columnPatient_ID As Global.System.Data.DataColumn
+        
+        Private columnModality As Global.System.Data.DataColumn
+        
+        Private columnSeries_ID As Global.System.Data.DataColumn
+        
+        Private columnSeries_Description As Global.System.Data.DataColumn
+        
+        Private columnBody_part As Global.System.Data.DataColumn
+        
+        Private columnImage_Number As Global.System.Data.DataColumn
+        
+        Private columnTotal_Frames As Global.System.Data.DataColumn
+        
+        Private columnDCMFile As Global.System.Data.DataColumn
+        
+        Private columnUNnum As Global.System.Data.DataColumn
+        
+        Private columnSeriesStorage As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -2,59 +2,35 @@ Option Strict Off
 Option Explicit On
 
 
-'''<summary>
-'''Represents a strongly typed in-memory cache of data.
-'''</summary>
-<Global.System.Serializable()>  _
-<Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttribute("webDataBaseDataSet"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
 Partial Public Class webDataBaseDataSet
   Inherits Global.System.Data.DataSet
   
-  <Global.System.Serializable(),  _
-   Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
   Partial Public Class SeriesDataTable
     Inherits Global.System.Data.TypedTableBase(Of SeriesRow)
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Private Sub InitClass()
-      Me.columnID = New Global.System.Data.DataColumn("ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnID)
-      Me.columnSeriesNumber = New Global.System.Data.DataColumn("SeriesNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnSeriesNumber)
-      Me.columnStationAET = New Global.System.Data.DataColumn("StationAET", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnStationAET)
-      Me.columnAETAddress = New Global.System.Data.DataColumn("AETAddress", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnAETAddress)
-      Me.columnAETPort = New Global.System.Data.DataColumn("AETPort", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnAETPort)
-      Me.columnAETDescription = New Global.System.Data.DataColumn("AETDescription", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnAETDescription)
-      Me.columnAETlaterality = New Global.System.Data.DataColumn("AETlaterality", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnAETlaterality)
-      Me.columnStationName = New Global.System.Data.DataColumn("StationName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnStationName)
-      Me.columnPerfomedProcedureStepID = New Global.System.Data.DataColumn("PerfomedProcedureStepID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnPerfomedProcedureStepID)
-      Me.columnSeriesInstanceUID = New Global.System.Data.DataColumn("SeriesInstanceUID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-      MyBase.Columns.Add(Me.columnSeriesInstanceUID)
-      Me.columnID.AllowDBNull = false
-      Me.columnID.MaxLength = 2147483647
-      Me.columnSeriesNumber.MaxLength = 2147483647
-      Me.columnStationAET.MaxLength = 2147483647
-      Me.columnAETAddress.MaxLength = 2147483647
-      Me.columnAETPort.MaxLength = 2147483647
-      Me.columnAETDescription.MaxLength = 50
-      Me.columnAETlaterality.MaxLength = 2147483647
-      Me.columnStationName.MaxLength = 2147483647
-      Me.columnPerfomedProcedureStepID.AllowDBNull = false
-      Me.columnPerfomedProcedureStepID.MaxLength = 2147483647
-      Me.columnSeriesInstanceUID.AllowDBNull = false
-      Me.columnSeriesInstanceUID.MaxLength = 2147483647
+        Me.columnPatient_ID = New Global.System.Data.DataColumn("Patient_ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnPatient_ID)
+        Me.columnModality = New Global.System.Data.DataColumn("Modality", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnModality)
+        Me.columnSeries_ID = New Global.System.Data.DataColumn("Series_ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnSeries_ID)
+        Me.columnSeries_Description = New Global.System.Data.DataColumn("Series_Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnSeries_Description)
+        Me.columnBody_part = New Global.System.Data.DataColumn("Body_part", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnBody_part)
+        Me.columnImage_Number = New Global.System.Data.DataColumn("Image_Number", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnImage_Number)
+        Me.columnTotal_Frames = New Global.System.Data.DataColumn("Total_Frames", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnTotal_Frames)
+        Me.columnDCMFile = New Global.System.Data.DataColumn("DCMFile", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnDCMFile)
+        Me.columnUNnum = New Global.System.Data.DataColumn("UNnum", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnUNnum)
+        Me.columnSeriesStorage = New Global.System.Data.DataColumn("SeriesStorage", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+        MyBase.Columns.Add(Me.columnSeriesStorage)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

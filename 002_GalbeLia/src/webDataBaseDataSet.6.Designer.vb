@@ -1,17 +1,9 @@
 Option Strict Off
 Option Explicit On
 
-<Global.System.Serializable(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet"),  _
- Global.System.ComponentModel.ToolboxItem(true),  _
- Global.System.Xml.Serialization.XmlRootAttribute("webDataBaseDataSet"),  _
- Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema")>  _
 Partial Public Class webDataBaseDataSet
     Inherits Global.System.Data.DataSet
     
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class SeriesDesDataTable
         Inherits Global.System.Data.TypedTableBase(Of SeriesDesRow)
     End Class
@@ -23,6 +15,28 @@ Partial Public Class webDataBaseDataSet
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class StudyDataTable
         Inherits Global.System.Data.TypedTableBase(Of StudyRow)
+        
+        Private columnPatient_ID As Global.System.Data.DataColumn
+        
+        Private columnModality As Global.System.Data.DataColumn
+        
+        Private columnPatient_Name As Global.System.Data.DataColumn
+        
+        Private columnDOB As Global.System.Data.DataColumn
+        
+        Private columnStudy_Date As Global.System.Data.DataColumn
+        
+        Private columnRefering_Phys As Global.System.Data.DataColumn
+        
+        Private columnStudy_Description As Global.System.Data.DataColumn
+        
+        Private columnAccession_No As Global.System.Data.DataColumn
+        
+        Private columnStudy_time As Global.System.Data.DataColumn
+        
+        Private columnSex As Global.System.Data.DataColumn
+        
+        Private columnPic As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -143,7 +157,7 @@ Partial Public Class webDataBaseDataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property intrColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnintr
+                Return Me.columnPic
             End Get
         End Property
         

@@ -10,6 +10,12 @@
 Partial Public Class webDataBaseDataSet
     Inherits Global.System.Data.DataSet
     
+    Private tableSeries As SeriesDataTable
+    
+    Private tableSeriesDes As SeriesDesDataTable
+    
+    Private tableStudy As StudyDataTable
+    
     Private relationStudy_Series As Global.System.Data.DataRelation
     
     Private relationSeriesDes_Study As Global.System.Data.DataRelation
@@ -342,6 +348,8 @@ Partial Public Class webDataBaseDataSet
     Partial Public Class SeriesDesRowChangeEvent
         Inherits Global.System.EventArgs
         
+        Private eventRow As SeriesDesRow
+        
         Private eventAction As Global.System.Data.DataRowAction
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -376,6 +384,8 @@ Partial Public Class webDataBaseDataSet
     Partial Public Class SeriesRowChangeEvent
         Inherits Global.System.EventArgs
         
+        Private eventRow As SeriesRow
+        
         Private eventAction As Global.System.Data.DataRowAction
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -409,6 +419,8 @@ Partial Public Class webDataBaseDataSet
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
     Partial Public Class StudyRowChangeEvent
         Inherits Global.System.EventArgs
+        
+        Private eventRow As StudyRow
         
         Private eventAction As Global.System.Data.DataRowAction
         
