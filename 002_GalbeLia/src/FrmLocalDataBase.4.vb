@@ -28,21 +28,21 @@ Partial Public Class FrmLocalDataBase
         End Try
 
         Try
-            StrSql = "Update OutputDir set Value = @Value where KeyName = @KeyName"
-            Cmd.CommandText = StrSql
-            Cmd.Connection = Con
+            SqlText = "Update OutputDir set Value = @Value where KeyName = @KeyName"
+            SqlCmd.CommandText = SqlText
+            SqlCmd.Connection = SqlConn
             ' Cmd is shared with other code, so parameters left from an earlier use are removed
             ' before the two named ones are added again.
-            Cmd.Parameters.Clear()
-            Cmd.Parameters.AddWithValue("@Value", Value)
+            SqlCmd.Parameters.Clear()
+            SqlCmd.Parameters.AddWithValue("@Value", Value)
             ' The key is the two fields joined with nothing between them, e.g. "Out" and "Dir"
             ' give "OutDir".
-            Cmd.Parameters.AddWithValue("@KeyName", txtKeyName.Text & "" & txtKeyValue.Text)
+            SqlCmd.Parameters.AddWithValue("@KeyName", txtKeyName.Text & "" & txtKeyValue.Text)
 
             ' A failed update is reported here, but the directory update and the table refills
             ' below still run.
             Try
-                Cmd.ExecuteNonQuery()
+                SqlCmd.ExecuteNonQuery()
             Catch ex As Exception
                 ' Error text is appended rather than replaced, so messages build up in frmerror
                 ' across failures.
