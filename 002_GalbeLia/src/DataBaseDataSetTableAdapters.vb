@@ -17,7 +17,6 @@ Namespace DataBaseDataSetTableAdapters
 
         Public Property ClearBeforeFill As Boolean
 
-        ' Rows are read by position: the DataSet's own column names are hidden strings.
         Protected Function FillTable(ByVal dataTable As DataTable) As Integer
             OpenConnection()
             If Me.ClearBeforeFill Then dataTable.Clear()
@@ -35,7 +34,6 @@ Namespace DataBaseDataSetTableAdapters
             Return count
         End Function
 
-        ' Added rows are inserted; changed and deleted rows are found by their original values.
         Protected Function UpdateTable(ByVal dataTable As DataTable) As Integer
             OpenConnection()
             Dim count As Integer

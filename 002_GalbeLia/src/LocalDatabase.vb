@@ -8,8 +8,7 @@ Module LocalDatabase
     Public SqlText As String
 
     Public Sub OpenConnection()
-        If SqlConn.State = ConnectionState.Open Then Exit Sub
-        SqlConn.Open()
+        If SqlConn.State <> ConnectionState.Open Then SqlConn.Open()
         Using cmd As New SqliteCommand("select count(*) from sqlite_master", SqlConn)
             If CInt(cmd.ExecuteScalar()) = 0 Then
                 cmd.CommandText = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database", "schema.sql"))
