@@ -179,12 +179,8 @@ Namespace AxezDICOMax
             Set(value As String)
                 Dim ext = "*" & Path.GetExtension(value).ToUpperInvariant()
                 If ext = "*.ICO" Then
-                    Using png As New MemoryStream(), w As New BinaryWriter(IO.File.Create(value))
-                        Current().Save(png, ImageFormat.Png)
-                        w.Write(New Byte() {0, 0, 1, 0, 1, 0, CByte(Current().Width Mod 256), CByte(Current().Height Mod 256), 0, 0, 1, 0, 32, 0})
-                        w.Write(CInt(png.Length))
-                        w.Write(22)
-                        w.Write(png.ToArray())
+                    Using fs = IO.File.Create(value)
+                        Icon.FromHandle(Current().GetHicon()).Save(fs)
                     End Using
                     Return
                 End If
