@@ -80,7 +80,6 @@ Namespace DevExpress.XtraBars
             Return _caption
         End Function
 
-        ' A new menu entry for one link of this item.
         Friend Function NewEntry() As ToolStripItem
             Dim entry = CreateEntry()
             AddHandler entry.Click, Sub() OnEntryClick()
@@ -220,7 +219,6 @@ Namespace DevExpress.XtraBars
     Public Class PopupMenu
     End Class
 
-    ' The links of bar items in one menu.
     Public Class BarItemLinkCollection
         Private ReadOnly target As ToolStripItemCollection
 

@@ -43,7 +43,6 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
-    ' Text holds the position, kept within Properties.Minimum..Maximum.
     Public Class ProgressBarControl
         Inherits ProgressBar
 

@@ -14,7 +14,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Inherits Form
     End Class
 
-    ' Entries added here show in the given menu.
     Public Class RibbonMenuCollection(Of T As ToolStripItem)
         Inherits Collection(Of T)
 
