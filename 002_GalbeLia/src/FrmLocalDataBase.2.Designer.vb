@@ -7,21 +7,21 @@ Partial Class FrmLocalDataBase
     Friend WithEvents bVerifyRefData As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents gFixData As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents bDeletePatients As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents pnlCriteria As System.Windows.Forms.Panel
-    Friend WithEvents txtPName As System.Windows.Forms.TextBox
-    Friend WithEvents txtPID As System.Windows.Forms.TextBox
-    Friend WithEvents txtStudyID As System.Windows.Forms.TextBox
-    Friend WithEvents SearchBtn As System.Windows.Forms.Button
-    Friend WithEvents NoFilterBtn As System.Windows.Forms.Button
-    Friend WithEvents AllPatientsBtn As System.Windows.Forms.Button
-    Friend WithEvents txtAccessionNo As System.Windows.Forms.TextBox
-    Friend WithEvents bSearchDateDropdown As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents PanelTop As System.Windows.Forms.Panel
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents BarEditItemHeader2 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
     Friend WithEvents bMergePatients As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bDelOldPatients As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bReplicatePatientsHosp As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bUnlockPatient As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DeletePatients As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents bSearchText As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents BarEditItemHeader1 As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
 End Class

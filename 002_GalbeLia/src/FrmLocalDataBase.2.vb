@@ -1,21 +1,21 @@
 Partial Public Class FrmLocalDataBase
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents RibbonPageGroup15 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents Button7 As System.Windows.Forms.Button
-    Friend WithEvents Button6 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents RibbonGroupExtra As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents PanelTools As System.Windows.Forms.Panel
+    Friend WithEvents BtnScan As System.Windows.Forms.Button
+    Friend WithEvents BtnMeasure As System.Windows.Forms.Button
+    Friend WithEvents BtnContrast As System.Windows.Forms.Button
+    Friend WithEvents BtnBrightnessContrast As System.Windows.Forms.Button
+    Friend WithEvents BtnViewer As System.Windows.Forms.Button
 
-    Friend WithEvents Series_ID As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Series_Description As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Body_part As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Image_Number As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Total_Frames As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImportFile.ItemClick
         ' Clearing the name first means a cancelled dialog leaves it empty, so the previous file
         ' is not imported again.
         OpenFileDialog1.FileName = ""
@@ -26,7 +26,7 @@ Partial Public Class FrmLocalDataBase
         End If
     End Sub
 
-    Private Sub FrmLocalDataBase_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmLocalDataBase_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Update_Study_to_Local()
         UpdateImageData()
         ' Studies and image data are always saved, but image paths only when the database type is
@@ -36,7 +36,7 @@ Partial Public Class FrmLocalDataBase
         End If
     End Sub
 
-    Private Sub FrmLocalDataBase_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmLocalDataBase_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Update_Study_to_Local()
         UpdateImageData()
         If LoginForm.DBtype = 1 Then
@@ -44,19 +44,19 @@ Partial Public Class FrmLocalDataBase
         End If
     End Sub
 
-    Private Sub FrmLocalDataBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        objdaDCMFile.Fill(ds.DCMFile)
-        objdaImportedSeries.Fill(ds.Series)
-        objdaImportedFile.Fill(ds.Study)
+    Private Sub FrmLocalDataBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        DCMFileTableAdapter.Fill(DataBaseDataSet1.DCMFile)
+        SeriesTableAdapter.Fill(DataBaseDataSet1.Series)
+        StudyTableAdapter.Fill(DataBaseDataSet1.Study)
         Try
             ' Viewer setting errors are ignored so the form still loads without them.
-            AxEzDICOMx11.DCMtoolbar = False
-            AxEzDICOMx11.DCMbestFitZoom = True
-            AxEzDICOMx11.DCMoverlayOn = False
+            AxezDICOMX1.DCMtoolbar = False
+            AxezDICOMX1.DCMbestFitZoom = True
+            AxezDICOMX1.DCMoverlayOn = False
         Catch ex As Exception
         End Try
-        Me.oContinueTaskInfo.Caption = ResourceLanguage.GetString(48052) & rContinuedTask
-        Me.oDeleteUrl.Caption = ResourceLanguage.GetString(48070) & cLocal
+        Me.LblStatus1.Caption = ResourceLanguage.GetString(48052) & rContinuedTask
+        Me.LblStatus2.Caption = ResourceLanguage.GetString(48070) & cLocal
         ReadImagePaths()
         Get_ImportedFiles(LoginForm.userid)
     End Sub
@@ -65,16 +65,16 @@ Partial Public Class FrmLocalDataBase
     ''' This runs on every show and hide, refilling Series and Study each time; DCMFile is filled
     ''' only on Load.
     ''' </summary>
-    Private Sub FrmLocalDataBase_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmLocalDataBase_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         centerMe(Me)
-        objdaImportedSeries.Fill(ds.Series)
-        objdaImportedFile.Fill(ds.Study)
+        SeriesTableAdapter.Fill(DataBaseDataSet1.Series)
+        StudyTableAdapter.Fill(DataBaseDataSet1.Study)
     End Sub
 
     ''' <summary>
     ''' Every selection change reloads the file list for the chosen series.
     ''' </summary>
-    Private Sub grdImportedFiles_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grdImportedFiles_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView2.SelectionChanged
         Get_Files_ForSeries(LoginForm.UserName)
     End Sub
 

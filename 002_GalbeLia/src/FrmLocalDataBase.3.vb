@@ -6,16 +6,16 @@ Partial Public Class FrmLocalDataBase
     Inherits System.Windows.Forms.Form
 
 #Region "Viewer"
-    Private Sub OpenInViewer(ByVal sender As Object, ByVal e As System.EventArgs)
-        If txtLocation.Text <> "" Then
+    Private Sub OpenInViewer(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnViewer.Click
+        If txtPath.Text <> "" Then
             Try
-                frmDicom.DicomViewer.DCMbestFitZoom = True
-                frmDicom.ZoomEdit.EditValue = frmDicom.DicomViewer.DCMzoomPct
-                frmDicom.DicomViewer.DCMbestFitZoom = True
+                frmDicom.axDicomViewer.DCMbestFitZoom = True
+                frmDicom.barzoom.EditValue = frmDicom.axDicomViewer.DCMzoomPct
+                frmDicom.axDicomViewer.DCMbestFitZoom = True
             Catch ex As Exception
             End Try
-            frmDicom.DicomViewer.DCMcolorScheme = ColorScheme
-            frmDicom.DicomViewer.DCMfilename = txtLocation.Text
+            frmDicom.axDicomViewer.DCMcolorScheme = ColorScheme
+            frmDicom.axDicomViewer.DCMfilename = txtPath.Text
             If My.Computer.Clipboard.ContainsImage() Then
                 ClipboardImage = My.Computer.Clipboard.GetImage()
             End If
@@ -29,48 +29,48 @@ Partial Public Class FrmLocalDataBase
             Catch ex As Exception
             End Try
         Else
-            DInfo.LblMessage.Text = ""
+            DInfo.infotext.Text = ""
             DInfo.ShowDialog()
         End If
     End Sub
 #End Region
 
 #Region "Browser Form functions"
-    Private Sub AddFileToBrowser(ByVal sender As Object, ByVal e As System.EventArgs)
-        FrmNetworkBrowser.LstFiles.Items.Add(txtLocation.Text)
+    Private Sub AddFileToBrowser(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        FrmNetworkBrowser.LstFiles.Items.Add(txtPath.Text)
     End Sub
 
-    Private Sub ChangeRibbonFlag(ByVal sender As Object, ByVal e As EventArgs)
-        RepositoryItemDropDownRestoreClient.EditValue = FrmNetworkBrowser.LstFiles.Items.Count
-        RepositoryItemDropDownWhereClause.EditValue = NetworkMode
+    Private Sub ChangeRibbonFlag(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
+        BarEditItemHeader1.EditValue = FrmNetworkBrowser.LstFiles.Items.Count
+        BarEditItemHeader2.EditValue = NetworkMode
         If NetworkMode <> 0 Then
-            BarSubItem12.Visibility = BarItemVisibility.Always
+            BarButtonItem11.Visibility = BarItemVisibility.Always
         Else
-            BarSubItem12.Visibility = BarItemVisibility.Never
+            BarButtonItem11.Visibility = BarItemVisibility.Never
         End If
         Try
-            BarServerHeader.Caption = "" & ServerHeader
+            LblStatus3.Caption = "" & ServerHeader
         Catch ex As Exception
         End Try
     End Sub
 #End Region
 
 #Region "Rename"
-    Private Sub BtnPCNRename_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If txtLocation.Text <> "" Then
+    Private Sub BtnPCNRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExport2.ItemClick
+        If txtPath.Text <> "" Then
             Dim ff As New SaveFileDialog
             If ff.ShowDialog = DialogResult.OK Then
                 Try
-                    File.Move(txtLocation.Text, ff.FileName)
-                    DInfo.LblMessage.Text = ""
+                    File.Move(txtPath.Text, ff.FileName)
+                    DInfo.infotext.Text = ""
                     DInfo.ShowDialog()
                 Catch ex As Exception
-                    frmerror.TxtError.Text &= ex.Message
+                    frmerror.err.Text &= ex.Message
                     frmerror.ShowDialog()
                 End Try
             End If
         Else
-            DInfo.LblMessage.Text = ""
+            DInfo.infotext.Text = ""
             DInfo.ShowDialog()
         End If
     End Sub
@@ -82,7 +82,7 @@ Partial Public Class FrmLocalDataBase
         Try
             Dim filePath As String
             Dim folder As String = ""
-            filePath = txtLocation.Text
+            filePath = txtPath.Text
             folder = Path.GetDirectoryName(filePath)
             searchFolder = folder
             FrmNetworkBrowser.LstFiles.Items.AddRange(Directory.GetFiles(searchFolder & "", "", SearchOption.AllDirectories))
@@ -92,7 +92,7 @@ Partial Public Class FrmLocalDataBase
             FrmNetworkBrowser.LstFiles.Items.AddRange(Directory.GetFiles(searchFolder & "", "", SearchOption.AllDirectories))
             FrmNetworkBrowser.LstFiles.Items.AddRange(Directory.GetFiles(searchFolder & "", "", SearchOption.AllDirectories))
         Catch ex As Exception
-            frmerror.TxtError.Text &= ex.Message
+            frmerror.err.Text &= ex.Message
             frmerror.ShowDialog()
         End Try
     End Sub
@@ -118,7 +118,7 @@ Partial Public Class FrmLocalDataBase
                 Try
                     SqlCmd.ExecuteNonQuery()
                 Catch ex As Exception
-                    frmerror.TxtError.Text &= ex.Message
+                    frmerror.err.Text &= ex.Message
                     frmerror.ShowDialog()
                 End Try
                 SqlText = "" & dbName & ""
@@ -127,24 +127,24 @@ Partial Public Class FrmLocalDataBase
                 Try
                     SqlCmd.ExecuteNonQuery()
                 Catch ex As Exception
-                    frmerror.TxtError.Text &= ex.Message
+                    frmerror.err.Text &= ex.Message
                     frmerror.ShowDialog()
                 End Try
                 Me.Refresh()
-                SeriesTableAdapter.Fill(LocalDataSet.Series)
-                StudyTableAdapter.Fill(LocalDataSet.Study)
+                SeriesTableAdapter.Fill(DataBaseDataSet1.Series)
+                StudyTableAdapter.Fill(DataBaseDataSet1.Study)
             Catch ex As Exception
-                frmerror.TxtError.Text &= ex.Message
+                frmerror.err.Text &= ex.Message
                 frmerror.ShowDialog()
             End Try
             Try
                 Directory.Delete(BaseFolder & "" & txtFolderName.Text & "", True)
             Catch ex As Exception
-                frmerror.TxtError.Text = ex.ToString()
+                frmerror.err.Text = ex.ToString()
                 frmerror.ShowDialog()
             End Try
         Catch ex As Exception
-            frmerror.TxtError.Text &= ex.Message
+            frmerror.err.Text &= ex.Message
             frmerror.ShowDialog()
         End Try
     End Sub

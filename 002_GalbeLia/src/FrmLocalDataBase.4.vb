@@ -11,7 +11,7 @@ Partial Public Class FrmLocalDataBase
     ''' Stores the output folder under a key built from the key fields, then reloads the series and
     ''' study data.
     ''' </summary>
-    Private Sub btnUpdatePath_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdatePath_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdatePath.Click
         Dim Value As String
         Dim outputdir As String
         Dim dirPath As String
@@ -46,39 +46,36 @@ Partial Public Class FrmLocalDataBase
             Catch ex As Exception
                 ' Error text is appended rather than replaced, so messages build up in frmerror
                 ' across failures.
-                My.Forms.frmerror.txtError.Text &= ex.Message
-                My.Forms.frmerror.ShowDialog()
+                frmerror.err.Text &= ex.Message
+                frmerror.ShowDialog()
             End Try
 
             UpdateDirectory(dirPath)
             Me.Refresh()
-            SeriesTableAdapter.Fill(DsDicom.Series)
-            StudyTableAdapter.Fill(DsDicom.Study)
+            SeriesTableAdapter.Fill(DataBaseDataSet1.Series)
+            StudyTableAdapter.Fill(DataBaseDataSet1.Study)
 
         Catch ex As Exception
-            My.Forms.frmerror.txtError.Text &= ex.Message
-            My.Forms.frmerror.ShowDialog()
+            frmerror.err.Text &= ex.Message
+            frmerror.ShowDialog()
 
         End Try
 
     End Sub
 
-    Private Sub btnShowPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    Private Sub btnShowPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowPanel.Click
         pnlSettings.Show()
 
     End Sub
 
 
-    Private Sub btnHidePanel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    Private Sub btnHidePanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHidePanel.Click
         pnlSettings.Hide()
 
     End Sub
 
-    Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
-        DsDicom.Clear()
+    Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDelete.ItemClick
+        DataBaseDataSet1.Clear()
 
     End Sub
 
@@ -89,8 +86,7 @@ Partial Public Class FrmLocalDataBase
 
     End Sub
 
-    Private Sub btnOpenFile_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+    Private Sub btnOpenFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnScan.Click
         AxezDICOMX1.DCMfilename = txtPath.Text
 
     End Sub
@@ -126,18 +122,16 @@ Partial Public Class FrmLocalDataBase
 
     End Sub
 
-    Private Sub bbiRefresh_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub bbiRefresh_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnRefresh.ItemClick
         Me.Refresh()
 
-        SeriesTableAdapter.Fill(DsDicom.Series)
+        SeriesTableAdapter.Fill(DataBaseDataSet1.Series)
 
-        StudyTableAdapter.Fill(DsDicom.Study)
+        StudyTableAdapter.Fill(DataBaseDataSet1.Study)
 
     End Sub
 
-    Private Sub bbiSelectFolder_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub bbiSelectFolder_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnImportFolder.ItemClick
         ' Clearing the path first means a cancelled dialog leaves it empty, so an earlier choice
         ' does not open the folder again.
         FolderBrowserDialog1.SelectedPath = ""
@@ -154,14 +148,12 @@ Partial Public Class FrmLocalDataBase
 
     End Sub
 
-    Private Sub bbiSaveCD_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub bbiSaveCD_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnSave1.ItemClick
         SaveCDdatatoDB(CDPath)
 
     End Sub
 
-    Private Sub bbiNetworkBrowser_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub bbiNetworkBrowser_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnDownload.ItemClick
         My.Forms.FrmNetworkBrowser.ShowDialog()
 
     End Sub
@@ -173,7 +165,7 @@ Partial Public Class FrmLocalDataBase
     End Sub
 
 
-    Private Sub bbiSendToNetworkBrowser_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiSendToNetworkBrowser_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnEmail.ItemClick
         Dim Folder As String
 
         Try
@@ -194,14 +186,14 @@ Partial Public Class FrmLocalDataBase
             My.Forms.FrmNetworkBrowser.lstFiles.Items.AddRange(Directory.GetFiles(Folder & "", "", SearchOption.AllDirectories))
 
         Catch ex As Exception
-            My.Forms.frmerror.txtError.Text &= ex.Message
-            My.Forms.frmerror.ShowDialog()
+            frmerror.err.Text &= ex.Message
+            frmerror.ShowDialog()
         End Try
 
     End Sub
 
 
-    Private Sub bbiExport_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiExport_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnExport3.ItemClick
         Dim sfd As SaveFileDialog
 
         ' With no path set, the info dialog is shown and nothing is exported.
@@ -214,29 +206,28 @@ Partial Public Class FrmLocalDataBase
                     ' it.
                     File.Copy(txtPath.Text, sfd.FileName)
 
-                    My.Forms.DInfo.lblInfo.Text = ""
+                    DInfo.infotext.Text = ""
 
-                    My.Forms.DInfo.ShowDialog()
+                    DInfo.ShowDialog()
 
                 Catch ex As Exception
-                    My.Forms.frmerror.txtError.Text &= ex.Message
-                    My.Forms.frmerror.ShowDialog()
+                    frmerror.err.Text &= ex.Message
+                    frmerror.ShowDialog()
 
                 End Try
 
             End If
 
         Else
-            My.Forms.DInfo.lblInfo.Text = ""
+            DInfo.infotext.Text = ""
 
-            My.Forms.DInfo.ShowDialog()
+            DInfo.ShowDialog()
 
         End If
 
     End Sub
 
-    Private Sub bbiCopyFiles_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub bbiCopyFiles_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnExport1.ItemClick
         Dim Value As String
         Dim FBD As FolderBrowserDialog
         Dim FileName As String
@@ -261,8 +252,7 @@ Partial Public Class FrmLocalDataBase
 
 
 
-    Private Sub bbiSaveCDData_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-
+    Private Sub bbiSaveCDData_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnSave2.ItemClick
         SaveCDdatatoDB(CDPath)
 
     End Sub

@@ -12,23 +12,23 @@ Imports System.Data.SqlClient
 Partial Class FrmLocalDataBase
     Inherits System.Windows.Forms.Form
 
-    Private Sub dicomviewer(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub dicomviewer(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnOpen.ItemClick
         Dim dicomSender As frmDicom
         ' With no file path, only the notice is shown and no viewer is created.
-        If txtFilePath.Text = "" Then
-            DInfo.lblInfo.Text = StringResources.GetString(49052)
+        If txtPath.Text = "" Then
+            DInfo.infotext.Text = StringResources.GetString(49052)
             DInfo.Show()
         Else
             dicomSender = New frmDicom
-            dicomSender.AxezDICOMX1.DCMfilename = txtFilePath.Text
-            dicomSender.AxezDICOMX1.DCMbestFitZoom = True
+            dicomSender.axDicomViewer.DCMfilename = txtPath.Text
+            dicomSender.axDicomViewer.DCMbestFitZoom = True
             ' This reads the control's zoom after the file and best-fit are set, so the zoom box
             ' shows the percentage in effect at that point.
-            dicomSender.BarEditZoom.EditValue = dicomSender.AxezDICOMX1.DCMzoomPct
-            dicomSender.AxezDICOMX1.DCMcolorScheme = DicomDefaults.ColorScheme
-            dicomSender.AxezDICOMX1.DCMbestFitZoom = True
+            dicomSender.barzoom.EditValue = dicomSender.axDicomViewer.DCMzoomPct
+            dicomSender.axDicomViewer.DCMcolorScheme = DicomDefaults.ColorScheme
+            dicomSender.axDicomViewer.DCMbestFitZoom = True
             Dim copyHeader As Boolean = True
-            copyHeader = dicomSender.AxezDICOMX1.DCMcopyHeader2Clipboard
+            copyHeader = dicomSender.axDicomViewer.DCMcopyHeader2Clipboard
             ' CBool treats a stored scheme of zero as off, so the index is only replaced for a
             ' non-zero setting. This runs after the viewer's colour scheme was assigned above.
             If CBool(My.Settings.ColorScheme) Then
@@ -38,18 +38,18 @@ Partial Class FrmLocalDataBase
         End If
     End Sub
 
-    Private Sub PatientInfo(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub PatientInfo(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnInfo1.ItemClick
         frmPatientInfo.ShowDialog()
     End Sub
 
-    Private Sub changetemplates(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub changetemplates(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnTemplate.ItemClick
         ' The path is set before Show, so the upload window opens with the current file. Unlike
         ' the viewer, an empty path is passed on as it is.
-        frmupload.txtFileName.Text = txtFilePath.Text
+        frmupload.txtFileName.Text = txtPath.Text
         frmupload.Show()
     End Sub
 
-    Private Sub PatientInfo2(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub PatientInfo2(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnInfo2.ItemClick
         frmIncominginfo.ShowDialog()
     End Sub
 
@@ -82,16 +82,16 @@ Partial Class FrmLocalDataBase
 
         Catch oExp As Exception
             ' The error text is appended, so earlier errors stay visible in the same window.
-            frmerror.TextBox1.Text &= oExp.ToString()
+            frmerror.err.Text &= oExp.ToString()
             frmerror.Show()
         End Try
     End Sub
 
-    Sub updatecheckmaindb(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Sub updatecheckmaindb(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnUpdate.ItemClick
         Try
             frmupdateaddress.Show()
         Catch oExp As Exception
-            frmerror.TextBox1.Text &= oExp.ToString()
+            frmerror.err.Text &= oExp.ToString()
             frmerror.Show()
         End Try
     End Sub
@@ -107,7 +107,7 @@ Partial Class FrmLocalDataBase
         frmDicomSettings.Show()
     End Sub
 
-    Private Sub LoadUpLogs(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub LoadUpLogs(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnError.ItemClick
         Try
             Process.Start(My.Application.Info.DirectoryPath & StringResources.GetString(49100))
 
@@ -126,7 +126,7 @@ Partial Class FrmLocalDataBase
         Process.Start(StringResources.GetString(49262))
     End Sub
 
-    Private Sub uploadstudy(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub uploadstudy(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnUpload.ItemClick
         frmUploadStudy.Show()
     End Sub
 
@@ -138,45 +138,45 @@ Partial Class FrmLocalDataBase
 
     End Sub
 
-    Private Sub dicomcopy(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dicomcopy(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         Dim dicomSender As frmDicom
         Dim folder As String
-        If txtFilePath.Text = "" Then
-            DInfo.lblInfo.Text = StringResources.GetString(49434)
+        If txtPath.Text = "" Then
+            DInfo.infotext.Text = StringResources.GetString(49434)
             DInfo.Show()
         Else
             dicomSender = New frmDicom
-            dicomSender.AxezDICOMX1.DCMfilename = txtFilePath.Text
-            dicomSender.AxezDICOMX1.DCMbestFitZoom = True
-            dicomSender.BarEditZoom.EditValue = dicomSender.AxezDICOMX1.DCMzoomPct
-            dicomSender.AxezDICOMX1.DCMcolorScheme = DicomDefaults.ColorScheme
-            dicomSender.AxezDICOMX1.DCMbestFitZoom = True
+            dicomSender.axDicomViewer.DCMfilename = txtPath.Text
+            dicomSender.axDicomViewer.DCMbestFitZoom = True
+            dicomSender.barzoom.EditValue = dicomSender.axDicomViewer.DCMzoomPct
+            dicomSender.axDicomViewer.DCMcolorScheme = DicomDefaults.ColorScheme
+            dicomSender.axDicomViewer.DCMbestFitZoom = True
             Dim copyHeader As Boolean = True
-            copyHeader = dicomSender.AxezDICOMX1.DCMcopyHeader2Clipboard
+            copyHeader = dicomSender.axDicomViewer.DCMcopyHeader2Clipboard
             If CBool(My.Settings.ColorScheme) Then
                 DicomDefaults.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
             End If
 
             Try
-                Dim fileName As String = txtFilePath.Text
+                Dim fileName As String = txtPath.Text
                 ' The search for the study's images starts from the folder that holds the selected
                 ' file.
                 folder = Path.GetDirectoryName(fileName)
-                dicomSender.ListBoxFiles.Items.Clear()
+                dicomSender.Filelist.Items.Clear()
                 ' Each search appends to the list, so files appear in the order of these six
                 ' calls, not sorted across folders. If one folder does not exist, GetFiles throws,
                 ' the later calls are skipped, and the dialog still opens with the files found so
                 ' far.
-                dicomSender.ListBoxFiles.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49482), StringResources.GetString(49488), SearchOption.AllDirectories))
-                dicomSender.ListBoxFiles.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49502), StringResources.GetString(49508), SearchOption.AllDirectories))
-                dicomSender.ListBoxFiles.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49522), StringResources.GetString(49528), SearchOption.AllDirectories))
-                dicomSender.ListBoxFiles.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49542), StringResources.GetString(49548), SearchOption.AllDirectories))
-                dicomSender.ListBoxFiles.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49562), StringResources.GetString(49568), SearchOption.AllDirectories))
-                dicomSender.ListBoxFiles.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49582), StringResources.GetString(49588), SearchOption.AllDirectories))
+                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49482), StringResources.GetString(49488), SearchOption.AllDirectories))
+                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49502), StringResources.GetString(49508), SearchOption.AllDirectories))
+                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49522), StringResources.GetString(49528), SearchOption.AllDirectories))
+                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49542), StringResources.GetString(49548), SearchOption.AllDirectories))
+                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49562), StringResources.GetString(49568), SearchOption.AllDirectories))
+                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49582), StringResources.GetString(49588), SearchOption.AllDirectories))
                 ' The maximum equals the file count, so 40 files give a maximum of 40. It is set
                 ' only when all six searches succeed; otherwise the scroll bar keeps its designer
                 ' value.
-                dicomSender.ScrollBarImages.Maximum = dicomSender.ListBoxFiles.Items.Count
+                dicomSender.navslice.Maximum = dicomSender.Filelist.Items.Count
             Catch oExp As Exception
             End Try
 
@@ -196,7 +196,7 @@ Partial Class FrmLocalDataBase
     Private Sub RotateAntiClockwise(ByVal sender As System.Object, ByVal e As System.EventArgs)
         AxezDICOMX1.DCMtool = 5
     End Sub
-    Private Sub RepeatDicomtags(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RepeatDicomtags(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrightnessContrast.Click
         AxezDICOMX1.DCMtool = 3
     End Sub
 

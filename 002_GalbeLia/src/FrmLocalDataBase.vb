@@ -28,7 +28,7 @@ Partial Public Class FrmLocalDataBase
         Me.BtnBrightnessContrast = New System.Windows.Forms.Button()
         Me.BtnViewer = New System.Windows.Forms.Button()
         Me.AxezDICOMX1 = New AxezDICOMax.AxezDICOMX()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.txtDatabaseName = New System.Windows.Forms.TextBox()
         Me.BindingSource1 = New System.Windows.Forms.BindingSource(Me.components)
         Me.DataBaseDataSet1 = New DataBaseDataSet()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
@@ -56,17 +56,17 @@ Partial Public Class FrmLocalDataBase
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.TextBox6 = New System.Windows.Forms.TextBox()
-        Me.TextBox7 = New System.Windows.Forms.TextBox()
-        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.txtPath = New System.Windows.Forms.TextBox()
+        Me.lstFiles = New System.Windows.Forms.ListBox()
         Me.BindingSource3 = New System.Windows.Forms.BindingSource(Me.components)
         Me.BindingSource4 = New System.Windows.Forms.BindingSource(Me.components)
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.DefaultLookAndFeel1 = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
-        Me.StudyTableAdapter1 = New GalbeLia.DataBaseDataSetTableAdapters.StudyTableAdapter()
-        Me.TableAdapterManager1 = New GalbeLia.DataBaseDataSetTableAdapters.TableAdapterManager()
-        Me.SeriesTableAdapter1 = New GalbeLia.DataBaseDataSetTableAdapters.SeriesTableAdapter()
-        Me.DCMFileTableAdapter1 = New GalbeLia.DataBaseDataSetTableAdapters.DCMFileTableAdapter()
+        Me.StudyTableAdapter = New GalbeLia.DataBaseDataSetTableAdapters.StudyTableAdapter()
+        Me.TableAdapterManager = New GalbeLia.DataBaseDataSetTableAdapters.TableAdapterManager()
+        Me.SeriesTableAdapter = New GalbeLia.DataBaseDataSetTableAdapters.SeriesTableAdapter()
+        Me.DCMFileTableAdapter = New GalbeLia.DataBaseDataSetTableAdapters.DCMFileTableAdapter()
         Me.RibbonControl1 = New DevExpress.XtraBars.Ribbon.RibbonControl()
         Me.BtnRefresh = New DevExpress.XtraBars.BarButtonItem()
         Me.BtnImportFile = New DevExpress.XtraBars.BarButtonItem()
@@ -125,6 +125,16 @@ Partial Public Class FrmLocalDataBase
         Me.DataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn13 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.pnlSettings = New System.Windows.Forms.Panel()
+        Me.txtKeyName = New System.Windows.Forms.TextBox()
+        Me.txtKeyValue = New System.Windows.Forms.TextBox()
+        Me.txtOutputDir = New System.Windows.Forms.TextBox()
+        Me.txtFolderName = New System.Windows.Forms.TextBox()
+        Me.txtDataFolder = New System.Windows.Forms.TextBox()
+        Me.btnUpdatePath = New System.Windows.Forms.Button()
+        Me.btnHidePanel = New System.Windows.Forms.Button()
+        Me.btnShowPanel = New System.Windows.Forms.Button()
         Label1 = New System.Windows.Forms.Label()
         Me.PanelMain.SuspendLayout()
         Me.PanelTools.SuspendLayout()
@@ -158,13 +168,13 @@ Partial Public Class FrmLocalDataBase
         Me.PanelMain.Controls.Add(Me.PanelTools)
         Me.PanelMain.Controls.Add(Me.AxezDICOMX1)
         Me.PanelMain.Controls.Add(Label1)
-        Me.PanelMain.Controls.Add(Me.TextBox1)
+        Me.PanelMain.Controls.Add(Me.txtDatabaseName)
         Me.PanelMain.Controls.Add(Me.DataGridView2)
         Me.PanelMain.Controls.Add(Me.TextBox2)
         Me.PanelMain.Controls.Add(Me.DataGridView1)
         Me.PanelMain.Controls.Add(Me.PanelTop)
-        Me.PanelMain.Controls.Add(Me.TextBox7)
-        Me.PanelMain.Controls.Add(Me.ListBox1)
+        Me.PanelMain.Controls.Add(Me.txtPath)
+        Me.PanelMain.Controls.Add(Me.lstFiles)
         Me.PanelMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelMain.Location = New System.Drawing.Point(0, 146)
         Me.PanelMain.Name = "PanelMain"
@@ -179,6 +189,7 @@ Partial Public Class FrmLocalDataBase
         Me.PanelTools.Controls.Add(Me.BtnContrast)
         Me.PanelTools.Controls.Add(Me.BtnBrightnessContrast)
         Me.PanelTools.Controls.Add(Me.BtnViewer)
+        Me.PanelTools.Controls.Add(Me.btnShowPanel)
         Me.PanelTools.Dock = System.Windows.Forms.DockStyle.Right
         Me.PanelTools.Location = New System.Drawing.Point(1293, 207)
         Me.PanelTools.Name = "PanelTools"
@@ -244,13 +255,13 @@ Partial Public Class FrmLocalDataBase
         Me.AxezDICOMX1.Size = New System.Drawing.Size(659, 310)
         Me.AxezDICOMX1.TabIndex = 5
         '
-        'TextBox1
+        'txtDatabaseName
         '
-        Me.TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource1, "", True))
-        Me.TextBox1.Location = New System.Drawing.Point(1075, 285)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(100, 20)
-        Me.TextBox1.TabIndex = 9
+        Me.txtDatabaseName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource1, "", True))
+        Me.txtDatabaseName.Location = New System.Drawing.Point(1075, 285)
+        Me.txtDatabaseName.Name = "txtDatabaseName"
+        Me.txtDatabaseName.Size = New System.Drawing.Size(100, 20)
+        Me.txtDatabaseName.TabIndex = 9
         '
         'BindingSource1
         '
@@ -464,22 +475,21 @@ Partial Public Class FrmLocalDataBase
         Me.TextBox6.Size = New System.Drawing.Size(76, 20)
         Me.TextBox6.TabIndex = 3
         '
-        'TextBox7
+        'txtPath
         '
-        Me.TextBox7.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource2, "", True))
-        Me.TextBox7.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.TextBox7.Location = New System.Drawing.Point(0, 517)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(1362, 20)
-        Me.TextBox7.TabIndex = 8
+        Me.txtPath.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.txtPath.Location = New System.Drawing.Point(0, 517)
+        Me.txtPath.Name = "txtPath"
+        Me.txtPath.Size = New System.Drawing.Size(1362, 20)
+        Me.txtPath.TabIndex = 8
         '
-        'ListBox1
+        'lstFiles
         '
-        Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.Location = New System.Drawing.Point(557, 469)
-        Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(120, 95)
-        Me.ListBox1.TabIndex = 10
+        Me.lstFiles.FormattingEnabled = True
+        Me.lstFiles.Location = New System.Drawing.Point(557, 469)
+        Me.lstFiles.Name = "lstFiles"
+        Me.lstFiles.Size = New System.Drawing.Size(120, 95)
+        Me.lstFiles.TabIndex = 10
         '
         'BindingSource3
         '
@@ -499,27 +509,27 @@ Partial Public Class FrmLocalDataBase
         '
         Me.DefaultLookAndFeel1.LookAndFeel.SkinName = ""
         '
-        'StudyTableAdapter1
+        'StudyTableAdapter
         '
-        Me.StudyTableAdapter1.ClearBeforeFill = True
+        Me.StudyTableAdapter.ClearBeforeFill = True
         '
-        'TableAdapterManager1
+        'TableAdapterManager
         '
-        Me.TableAdapterManager1.BackupDataSetBeforeUpdate = False
-        Me.TableAdapterManager1.DCMFileTableAdapter = Nothing
-        Me.TableAdapterManager1.FileTableAdapter = Nothing
-        Me.TableAdapterManager1.SeriesDesTableAdapter = Nothing
-        Me.TableAdapterManager1.SeriesTableAdapter = Me.SeriesTableAdapter1
-        Me.TableAdapterManager1.StudyTableAdapter = Me.StudyTableAdapter1
-        Me.TableAdapterManager1.UpdateOrder = GalbeLia.DataBaseDataSetTableAdapters.TableAdapterManager.UpdateOrderOption.InsertUpdateDelete
+        Me.TableAdapterManager.BackupDataSetBeforeUpdate = False
+        Me.TableAdapterManager.DCMFileTableAdapter = Nothing
+        Me.TableAdapterManager.FileTableAdapter = Nothing
+        Me.TableAdapterManager.SeriesDesTableAdapter = Nothing
+        Me.TableAdapterManager.SeriesTableAdapter = Me.SeriesTableAdapter
+        Me.TableAdapterManager.StudyTableAdapter = Me.StudyTableAdapter
+        Me.TableAdapterManager.UpdateOrder = GalbeLia.DataBaseDataSetTableAdapters.TableAdapterManager.UpdateOrderOption.InsertUpdateDelete
         '
-        'SeriesTableAdapter1
+        'SeriesTableAdapter
         '
-        Me.SeriesTableAdapter1.ClearBeforeFill = True
+        Me.SeriesTableAdapter.ClearBeforeFill = True
         '
-        'DCMFileTableAdapter1
+        'DCMFileTableAdapter
         '
-        Me.DCMFileTableAdapter1.ClearBeforeFill = True
+        Me.DCMFileTableAdapter.ClearBeforeFill = True
         '
         'RibbonControl1
         '
@@ -949,6 +959,47 @@ Partial Public Class FrmLocalDataBase
         Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
+        'btnShowPanel
+        '
+        Me.btnShowPanel.Dock = System.Windows.Forms.DockStyle.Top
+        Me.btnShowPanel.Name = "btnShowPanel"
+        Me.btnShowPanel.Size = New System.Drawing.Size(69, 30)
+        Me.btnShowPanel.Image = My.Resources.Resources.Settings_icon1
+        '
+        'pnlSettings
+        '
+        Me.pnlSettings.Controls.Add(Me.txtKeyName)
+        Me.pnlSettings.Controls.Add(Me.txtKeyValue)
+        Me.pnlSettings.Controls.Add(Me.txtOutputDir)
+        Me.pnlSettings.Controls.Add(Me.txtFolderName)
+        Me.pnlSettings.Controls.Add(Me.txtDataFolder)
+        Me.pnlSettings.Controls.Add(Me.btnUpdatePath)
+        Me.pnlSettings.Controls.Add(Me.btnHidePanel)
+        Me.pnlSettings.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.pnlSettings.Name = "pnlSettings"
+        Me.pnlSettings.Size = New System.Drawing.Size(1362, 30)
+        Me.pnlSettings.Visible = False
+        Me.txtKeyName.Location = New System.Drawing.Point(3, 5)
+        Me.txtKeyName.Name = "txtKeyName"
+        Me.txtKeyValue.Location = New System.Drawing.Point(109, 5)
+        Me.txtKeyValue.Name = "txtKeyValue"
+        Me.txtOutputDir.Location = New System.Drawing.Point(215, 5)
+        Me.txtOutputDir.Name = "txtOutputDir"
+        Me.txtOutputDir.Size = New System.Drawing.Size(400, 20)
+        Me.txtFolderName.Location = New System.Drawing.Point(621, 5)
+        Me.txtFolderName.Name = "txtFolderName"
+        Me.txtDataFolder.Location = New System.Drawing.Point(819, 5)
+        Me.txtDataFolder.Name = "txtDataFolder"
+        Me.txtDataFolder.Size = New System.Drawing.Size(400, 20)
+        Me.btnUpdatePath.Image = My.Resources.Resources.save
+        Me.btnUpdatePath.Location = New System.Drawing.Point(727, 3)
+        Me.btnUpdatePath.Name = "btnUpdatePath"
+        Me.btnUpdatePath.Size = New System.Drawing.Size(40, 24)
+        Me.btnHidePanel.Image = My.Resources.Resources.deleteSe
+        Me.btnHidePanel.Location = New System.Drawing.Point(773, 3)
+        Me.btnHidePanel.Name = "btnHidePanel"
+        Me.btnHidePanel.Size = New System.Drawing.Size(40, 24)
+        '
         'FrmLocalDataBase
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -957,6 +1008,7 @@ Partial Public Class FrmLocalDataBase
         Me.ClientSize = New System.Drawing.Size(1362, 683)
         Me.Controls.Add(Me.PanelMain)
         Me.Controls.Add(Me.RibbonControl1)
+        Me.Controls.Add(Me.pnlSettings)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MinimumSize = New System.Drawing.Size(842, 595)
         Me.Name = "FrmLocalDataBase"
