@@ -6,9 +6,9 @@ Partial Public Class Wizard
 
     Private _storageFolder As String
     Private _pendingQuery As String
-    Private _sqlConnection As SqlConnection
+    Private _sqlConnection As New SqlConnection
 
-    Private Sub OnWizardLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnWizardLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _pendingQuery = "Data Source=.\SQLEXPRESS;Initial Catalog=PACS;Integrated Security=True"
         _storageFolder = "C:\PACS\Storage"
         _sqlConnection.ConnectionString = _pendingQuery
@@ -41,12 +41,12 @@ Partial Public Class Wizard
         Label36.Text = ConfigurationStore.LicenseStrings.ProductTitle
     End Sub
 
-    Private Sub BrowseFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BrowseFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
         FolderDialog.ShowDialog()
         txtincoming.Text = FolderDialog.SelectedPath
     End Sub
 
-    Private Sub UpdateLicenseStatus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateLicenseStatus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtlic.TextChanged
         ' Exact, case-sensitive match; anything else shows the second icon and leaves the licence
         ' unconfirmed.
         If txtlic.Text = ConfigurationStore.LicenseStrings.ExpectedLicenseKey Then
@@ -58,11 +58,11 @@ Partial Public Class Wizard
         End If
     End Sub
 
-    Private Sub OpenWebsiteClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenWebsiteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LinkLabel1.LinkClicked
         Process.Start(My.Application.Info.DirectoryPath & "")
     End Sub
 
-    Private Sub ModeRadioChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ModeRadioChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         ' Exactly one of the two option groups is enabled at any time.
         If RadioButton3.Checked = True Then
             GroupBox12.Enabled = True

@@ -6,7 +6,7 @@ Partial Public Class Wizard
     ''' Next-button handler that advances the wizard one step, or fills the summary page when
     ''' already at step 10.
     ''' </summary>
-    Private Sub ApplyConfiguration(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyConfiguration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, SimpleButton2.Click
         ' Step 10 is the summary page, so it copies the entered values into the labels instead of
         ' advancing.
         If _currentStep = 10 Then
@@ -32,7 +32,7 @@ Partial Public Class Wizard
         End If
 
         If _currentStep = 10 Then
-            Button1.Text = ""
+            Button1.Text = "Finish"
         Else
             Button1.Text = ""
         End If
