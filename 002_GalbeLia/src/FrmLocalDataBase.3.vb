@@ -56,7 +56,7 @@ Partial Public Class FrmLocalDataBase
 #End Region
 
 #Region "Rename"
-    Private Sub BtnPCNRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExport2.ItemClick
+    Private Sub BtnPCNRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave2.ItemClick
         If txtPath.Text <> "" Then
             Dim ff As New SaveFileDialog
             If ff.ShowDialog = DialogResult.OK Then

@@ -193,7 +193,7 @@ Partial Public Class FrmLocalDataBase
     End Sub
 
 
-    Private Sub bbiExport_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnExport3.ItemClick
+    Private Sub bbiExport_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnExport1.ItemClick
         Dim sfd As SaveFileDialog
 
         ' With no path set, the info dialog is shown and nothing is exported.
@@ -227,7 +227,7 @@ Partial Public Class FrmLocalDataBase
 
     End Sub
 
-    Private Sub bbiCopyFiles_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnExport1.ItemClick
+    Private Sub bbiCopyFiles_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnExport2.ItemClick
         Dim Value As String
         Dim FBD As FolderBrowserDialog
         Dim FileName As String
@@ -252,7 +252,7 @@ Partial Public Class FrmLocalDataBase
 
 
 
-    Private Sub bbiSaveCDData_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnSave2.ItemClick
+    Private Sub bbiSaveCDData_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         SaveCDdatatoDB(CDPath)
 
     End Sub

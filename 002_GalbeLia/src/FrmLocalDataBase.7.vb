@@ -32,7 +32,6 @@ Partial Public Class FrmLocalDataBase
         End If
         DataBaseDataSet1.DCMFile.AddDCMFileRow(series, ImportFileName)
         series.Image_Number = CStr(series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Length)
-        BindingSource1.ResetBindings(False)
     End Sub
 
     Private Sub OpenDirectory()
@@ -54,7 +53,7 @@ Partial Public Class FrmLocalDataBase
 
     Private Sub Get_ImportedFiles(ByVal userid As Integer)
         BindingSource1.DataSource = DataBaseDataSet1.Study
-        BindingSource2.DataMember = DataBaseDataSet1.Study.ChildRelations(0).RelationName
+        BindingSource2.DataSource = DataBaseDataSet1.Series
         DataGridView1.DataSource = Nothing
         DataGridView1.DataSource = BindingSource1
         DataGridView2.DataSource = Nothing
