@@ -56,13 +56,14 @@ Public Class Database002Tests
     <Fact>
     Public Sub OutputFolderUpdateStoresTheValueUnderItsKey()
         Run("insert into OutputDir (KeyName, Value) values (@p0, @p1)", "OutDir", "/old")
-        SqlText = "Update OutputDir set Value = @Value where KeyName = @KeyName"
-        SqlCmd.CommandText = SqlText
-        SqlCmd.Connection = SqlConn
-        SqlCmd.Parameters.Clear()
-        SqlCmd.Parameters.AddWithValue("@Value", "/new")
-        SqlCmd.Parameters.AddWithValue("@KeyName", "Out" & "" & "Dir")
-        Assert.Equal(1, SqlCmd.ExecuteNonQuery())
-        Assert.Equal("/new", Run("select Value from OutputDir where KeyName = @p0", "OutDir"))
+        Using form As New FrmLocalDataBase()
+            form.txtKeyName.Text = "Out"
+            form.txtKeyValue.Text = "Dir"
+            form.txtOutputDir.Text = "/new"
+            form.txtPath.Text = "/data/s1"
+            form.GetType().GetMethod("btnUpdatePath_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+            Assert.Equal("/new", Run("select Value from OutputDir where KeyName = @p0", "OutDir"))
+            Assert.Equal("/data/s1", form.txtDataFolder.Text)
+        End Using
     End Sub
 End Class

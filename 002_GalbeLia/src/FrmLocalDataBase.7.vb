@@ -64,10 +64,6 @@ Partial Public Class FrmLocalDataBase
         Dim view = TryCast(BindingSource2.Current, DataRowView)
         Dim series = If(view Is Nothing, Nothing, TryCast(view.Row, DataBaseDataSet.SeriesRow))
         If series Is Nothing Then Return
-        lstFiles.Items.Clear()
-        For Each dcmFile As DataBaseDataSet.DCMFileRow In series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0))
-            lstFiles.Items.Add(dcmFile.FPath)
-        Next
         txtPath.Text = series.DCMFile
         txtDataFolder.Text = series.SeriesStorage
     End Sub
