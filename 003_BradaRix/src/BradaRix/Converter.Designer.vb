@@ -78,6 +78,8 @@ Partial Class Converter
         Me.erp = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.DefaultLookAndFeel1 = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
+        Me.openFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.folderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.Panel1.SuspendLayout()
         CType(Me.DalmerixDicomConversion, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel2.SuspendLayout()
@@ -184,7 +186,7 @@ Partial Class Converter
         Me.ComboBox2.Margin = New System.Windows.Forms.Padding(4)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ComboBox2.Properties.Items.AddRange(New Object() {"Best Fit", "Full Size", "Half The Size", "Double The Size"})
+        Me.ComboBox2.Properties.Items.AddRange(New Object() {"Red Overlay", "LightBlue Overlay", "Green Overlay", "Purple Overlay"})
         Me.ComboBox2.Size = New System.Drawing.Size(201, 22)
         Me.ComboBox2.TabIndex = 46
         '
@@ -194,7 +196,7 @@ Partial Class Converter
         Me.ComboBox3.Margin = New System.Windows.Forms.Padding(4)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ComboBox3.Properties.Items.AddRange(New Object() {"Normal", "BoneView", "Gradient", "Hot", "InvertXRay"})
+        Me.ComboBox3.Properties.Items.AddRange(New Object() {"Normal", "BoneView", "Gradient", "HotMetal", "InvertXRay"})
         Me.ComboBox3.Size = New System.Drawing.Size(135, 22)
         Me.ComboBox3.TabIndex = 36
         '
@@ -506,7 +508,7 @@ Partial Class Converter
         Me.ComboBox1.Margin = New System.Windows.Forms.Padding(4)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ComboBox1.Properties.Items.AddRange(New Object() {"", "", "", "", "", "", "", "", ""})
+        Me.ComboBox1.Properties.Items.AddRange(New Object() {"Pdf", "Ps", "Eps", "Bmp", "Emf", "Png", "Tif", "Wmf", "Exif"})
         Me.ComboBox1.Size = New System.Drawing.Size(204, 22)
         Me.ComboBox1.TabIndex = 35
         '

@@ -10,11 +10,6 @@ Namespace BradaRix
 ''' </summary>
 Public Class Converter
     Dim oldValue As Integer
-    ''' <summary>
-    ''' Copied from TextBox2 once, at load. Choosing a folder later with SimpleButton3 changes
-    ''' TextBox2 only. The numbered exports still build their paths from this value.
-    ''' </summary>
-    Dim saveFolder As String
     Private openFileDialog1 As OpenFileDialog
     Private folderBrowserDialog1 As FolderBrowserDialog
     Public path As String
@@ -27,7 +22,6 @@ Public Class Converter
 
     Private Sub Converter_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label5.Text = ""
-        saveFolder = TextBox2.Text
         oldValue = DalmerixDicomConversion.DCMimageSlices
         DalmerixDicomConversion.DCMtoolbar = False
         DalmerixDicomConversion.DCMtool = 4
@@ -440,28 +434,28 @@ Public Class Converter
                                     While (True)
                                         Try
                                             ' Written as a numbered bmp, then converted by
-                                            ' ConvertBMP. With saveFolder C:\out\ and cl 3,
+                                            ' ConvertBMP. With TextBox2 C:\out\ and cl 3,
                                             ' C:\out\3.bmp becomes C:\out\3.Emf.
-                                            DalmerixDicomConversion.DCMsaveToFile = saveFolder + CStr(cl) + ".bmp"
+                                            DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".bmp"
                                             Exit While
                                         Catch ex As Exception
                                             cl += 1
                                         End Try
                                     End While
-                                    If ConvertBMP(saveFolder + CStr(cl) + ".bmp", Imaging.ImageFormat.Emf) Then
+                                    If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Emf) Then
                                         ' Retries without delay until File.Delete no longer
                                         ' throws. It runs only when ConvertBMP returned True, so
                                         ' the source is deleted only after its copy was written.
                                         While (True)
                                             Try
 
-                                                File.Delete(saveFolder + CStr(cl) + ".bmp")
+                                                File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                 Exit While
                                             Catch ex As Exception
                                             End Try
                                         End While
                                     End If
-                                    If File.Exists(saveFolder + CStr(cl) + ".emf") Then
+                                    If File.Exists(TextBox2.Text + CStr(cl) + ".emf") Then
                                         Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                     End If
                                 Catch ex As Exception
@@ -483,23 +477,23 @@ Public Class Converter
 
                                         While (True)
                                             Try
-                                                DalmerixDicomConversion.DCMsaveToFile = saveFolder + CStr(cl) + ".emf"
+                                                DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".emf"
                                                 Exit While
                                             Catch ex As Exception
                                                 cl += 1
                                             End Try
                                         End While
-                                        If ConvertBMP(saveFolder + CStr(cl) + ".gif", Imaging.ImageFormat.Gif) Then
+                                        If ConvertBMP(TextBox2.Text + CStr(cl) + ".gif", Imaging.ImageFormat.Gif) Then
                                             While (True)
                                                 Try
 
-                                                    File.Delete(saveFolder + CStr(cl) + ".gif")
+                                                    File.Delete(TextBox2.Text + CStr(cl) + ".gif")
                                                     Exit While
                                                 Catch ex As Exception
                                                 End Try
                                             End While
                                         End If
-                                        If File.Exists(saveFolder + CStr(cl) + ".gif") Then
+                                        If File.Exists(TextBox2.Text + CStr(cl) + ".gif") Then
                                             Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                         End If
                                     Catch ex As Exception
@@ -515,23 +509,23 @@ Public Class Converter
                                         Try
                                             While (True)
                                                 Try
-                                                    DalmerixDicomConversion.DCMsaveToFile = saveFolder + CStr(cl) + ".png"
+                                                    DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".png"
                                                     Exit While
                                                 Catch ex As Exception
                                                     cl += 1
                                                 End Try
                                             End While
-                                            If ConvertBMP(saveFolder + CStr(cl) + ".bmp", Imaging.ImageFormat.Png) Then
+                                            If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Png) Then
                                                 While (True)
                                                     Try
 
-                                                        File.Delete(saveFolder + CStr(cl) + ".bmp")
+                                                        File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                         Exit While
                                                     Catch ex As Exception
                                                     End Try
                                                 End While
                                             End If
-                                            If File.Exists(saveFolder + CStr(cl) + ".png") Then
+                                            If File.Exists(TextBox2.Text + CStr(cl) + ".png") Then
                                                 Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                             End If
                                         Catch ex As Exception
@@ -550,23 +544,23 @@ Public Class Converter
                                             Try
                                                 While (True)
                                                     Try
-                                                        DalmerixDicomConversion.DCMsaveToFile = saveFolder + CStr(cl) + ".tiff"
+                                                        DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".tiff"
                                                         Exit While
                                                     Catch ex As Exception
                                                         cl += 1
                                                     End Try
                                                 End While
-                                                If ConvertBMP(saveFolder + CStr(cl) + ".bmp", Imaging.ImageFormat.Tiff) Then
+                                                If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Tiff) Then
                                                     While (True)
                                                         Try
 
-                                                            File.Delete(saveFolder + CStr(cl) + ".bmp")
+                                                            File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                             Exit While
                                                         Catch ex As Exception
                                                         End Try
                                                     End While
                                                 End If
-                                                If File.Exists(saveFolder + CStr(cl) + ".tiff") Then
+                                                If File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then
                                                     Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                                 End If
                                             Catch ex As Exception
@@ -585,24 +579,24 @@ Public Class Converter
                                                 Try
                                                     While (True)
                                                         Try
-                                                            DalmerixDicomConversion.DCMsaveToFile = saveFolder + CStr(cl) + ".wmf"
+                                                            DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".wmf"
                                                             Exit While
                                                         Catch ex As Exception
                                                             cl += 1
                                                         End Try
                                                     End While
-                                                    If ConvertBMP(saveFolder + CStr(cl) + ".bmp", Imaging.ImageFormat.Wmf) Then
+                                                    If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Wmf) Then
                                                         While (True)
                                                             Try
 
-                                                                File.Delete(saveFolder + CStr(cl) + ".bmp")
+                                                                File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                                 Exit While
                                                             Catch ex As Exception
 
                                                             End Try
                                                         End While
                                                     End If
-                                                    If File.Exists(saveFolder + CStr(cl) + ".tiff") Then
+                                                    If File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then
                                                         Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                                     End If
                                                 Catch ex As Exception
@@ -621,24 +615,24 @@ Public Class Converter
                                                     Try
                                                         While (True)
                                                             Try
-                                                                DalmerixDicomConversion.DCMsaveToFile = saveFolder + CStr(cl) + ".exif"
+                                                                DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".exif"
                                                                 Exit While
                                                             Catch ex As Exception
                                                                 cl += 1
                                                             End Try
                                                         End While
-                                                        If ConvertBMP(saveFolder + CStr(cl) + ".bmp", Imaging.ImageFormat.Exif) Then
+                                                        If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Exif) Then
                                                             While (True)
                                                                 Try
 
-                                                                    File.Delete(saveFolder + CStr(cl) + ".bmp")
+                                                                    File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                                     Exit While
                                                                 Catch ex As Exception
 
                                                                 End Try
                                                             End While
                                                         End If
-                                                        If File.Exists(saveFolder + CStr(cl) + ".exif") Then
+                                                        If File.Exists(TextBox2.Text + CStr(cl) + ".exif") Then
                                                             Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
                                                         End If
                                                     Catch ex As Exception

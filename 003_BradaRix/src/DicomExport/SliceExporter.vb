@@ -17,10 +17,10 @@ Friend Module SliceExporter
     Dim fileCount As Int32 = 0
     Dim iFileCount As Int32 = 0
     ''' <summary>
-    ''' The base name is also read only once, so later edits to the FileName box do not reach later
+    ''' The base name is also read only once, so later edits to the folder box do not reach later
     ''' exports.
     ''' </summary>
-    Dim sSaveFileName As String = My.Forms.Converter.TextBox1.Text
+    Dim sSaveFileName As String = My.Forms.Converter.TextBox2.Text
     Dim FName As String = My.Application.Info.DirectoryPath + "\"
     Dim sFilePath As String
 
