@@ -147,9 +147,9 @@ Public Class Converter
     Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
         folderBrowserDialog1.ShowDialog()
         ' The dialog result is not checked. After Cancel, TextBox2 still receives SelectedPath
-        ' plus a backslash, e.g. "\" when nothing was ever chosen, which is not empty for the
+        ' plus the separator, e.g. "\" when nothing was ever chosen, which is not empty for the
         ' checks in Timer1_Tick and SimpleButton4_Click.
-        TextBox2.Text = folderBrowserDialog1.SelectedPath & "\"
+        TextBox2.Text = folderBrowserDialog1.SelectedPath & IO.Path.DirectorySeparatorChar
 
     End Sub
     ''' <summary>

@@ -1,5 +1,6 @@
 Option Explicit On
 Option Strict On
+Option Compare Text
 Imports System.IO
 Imports System.Drawing.Imaging
 Namespace DicomExport
@@ -279,9 +280,7 @@ fourttry3:
                     Try
 third4:                 Try
 
-                            ' The save uses ".PNG" and the steps below use ".png". Windows treats
-                            ' both as the same file name.
-                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "PNG" : GoTo fourth4
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "png" : GoTo fourth4
 
                         Catch e1 As Exception
 

@@ -6,7 +6,7 @@ Module ImageExporter
             Dim myBitmap As New Bitmap(img)
             Dim MySaveFileName As String
             MySaveFileName = IO.Path.GetDirectoryName(img)
-            MySaveFileName = MySaveFileName & "\" & IO.Path.GetFileNameWithoutExtension(img)
+            MySaveFileName = MySaveFileName & IO.Path.DirectorySeparatorChar & IO.Path.GetFileNameWithoutExtension(img)
             ' The extension is the format name, so photo.jpg saved as Png becomes photo.Png beside
             ' it.
             MySaveFileName = MySaveFileName & "." & imgFormat.ToString
