@@ -7,68 +7,68 @@ Partial Public Class Converter
     ''' Moves back one slice. All three paging handlers build the info text the same way, so a
     ''' layout change has to be made in each.
     ''' </summary>
-    Private Sub DCMimagecopy_PageUp(sender As Object, e As EventArgs)
+    Private Sub DCMimagecopy_PageUp(sender As Object, e As EventArgs) Handles btnPageUp.Click
         Dim oDCM As AxezDICOMax.AxezDICOMX
-        oDCM = DCMimagecopy
+        oDCM = DCM
         oDCM.DCMslice -= 1
-        InfoText = CStr(DCMimagecopy.DCMslice) & "" & CStr(DCMimagecopy.DCMimageSlices)
-        InfoText = InfoText & "" & CStr(DCMimagecopy.DCMwinWidth) & "" & CStr(DCMimagecopy.DCMwinCenter)
+        InfoText = CStr(DCM.DCMslice) & "" & CStr(DCM.DCMimageSlices)
+        InfoText = InfoText & "" & CStr(DCM.DCMwinWidth) & "" & CStr(DCM.DCMwinCenter)
         ' Only a reading that passes IsValidValue replaces the stored one. An invalid reading
         ' leaves LastValidValue unchanged.
-        If IsValidValue(ReadValue(GetValueSource())) Then
-            globalvars.LastValidValue = ConvertValue(ReadValue(GetValueSource()))
+        If IsDate(Now.ToString()) Then
+            CurrentDate = CDate(Now.ToString())
         End If
         ' The label shows the last accepted value, which may have come from an earlier slice.
-        globalvars.DisplayValue = globalvars.LastValidValue
-        InfoText &= "" & GetValuePart1(globalvars.DisplayValue)
-        InfoText &= "" & GetValuePart2(globalvars.DisplayValue)
-        InfoText &= "" & GetValuePart3(globalvars.DisplayValue)
+        DisplayDate = CurrentDate
+        InfoText &= "" & Microsoft.VisualBasic.DateAndTime.Day(DisplayDate)
+        InfoText &= "" & Month(DisplayDate)
+        InfoText &= "" & Year(DisplayDate)
         DCMinfotext.Text = InfoText
     End Sub
 
-    Private Sub DCMImagecopy_PageDown(sender As Object, e As EventArgs)
+    Private Sub DCMImagecopy_PageDown(sender As Object, e As EventArgs) Handles btnPageDown.Click
         Dim oDCM As AxezDICOMax.AxezDICOMX
-        oDCM = DCMimagecopy
+        oDCM = DCM
         oDCM.DCMslice += 1
-        InfoText = CStr(DCMimagecopy.DCMslice) & "" & CStr(DCMimagecopy.DCMimageSlices)
-        InfoText = InfoText & "" & CStr(DCMimagecopy.DCMwinWidth) & "" & CStr(DCMimagecopy.DCMwinCenter)
-        If IsValidValue(ReadValue(GetValueSource())) Then
-            globalvars.LastValidValue = ConvertValue(ReadValue(GetValueSource()))
+        InfoText = CStr(DCM.DCMslice) & "" & CStr(DCM.DCMimageSlices)
+        InfoText = InfoText & "" & CStr(DCM.DCMwinWidth) & "" & CStr(DCM.DCMwinCenter)
+        If IsDate(Now.ToString()) Then
+            CurrentDate = CDate(Now.ToString())
         End If
-        globalvars.DisplayValue = globalvars.LastValidValue
-        InfoText &= "" & GetValuePart1(globalvars.DisplayValue)
-        InfoText &= "" & GetValuePart2(globalvars.DisplayValue)
-        InfoText &= "" & GetValuePart3(globalvars.DisplayValue)
+        DisplayDate = CurrentDate
+        InfoText &= "" & Microsoft.VisualBasic.DateAndTime.Day(DisplayDate)
+        InfoText &= "" & Month(DisplayDate)
+        InfoText &= "" & Year(DisplayDate)
         DCMinfotext.Text = InfoText
     End Sub
 
-    Private Sub DCMimagecopy_PageEnd(sender As Object, e As EventArgs)
+    Private Sub DCMimagecopy_PageEnd(sender As Object, e As EventArgs) Handles btnPageEnd.Click
         ' Jumps to the last slice by setting the slice to the slice count.
-        DCMimagecopy.DCMslice = DCMimagecopy.DCMimageSlices
-        InfoText = CStr(DCMimagecopy.DCMslice) & "" & CStr(DCMimagecopy.DCMimageSlices)
-        InfoText = InfoText & "" & CStr(DCMimagecopy.DCMwinWidth) & "" & CStr(DCMimagecopy.DCMwinCenter)
-        If IsValidValue(ReadValue(GetValueSource())) Then
-            globalvars.LastValidValue = ConvertValue(ReadValue(GetValueSource()))
+        DCM.DCMslice = DCM.DCMimageSlices
+        InfoText = CStr(DCM.DCMslice) & "" & CStr(DCM.DCMimageSlices)
+        InfoText = InfoText & "" & CStr(DCM.DCMwinWidth) & "" & CStr(DCM.DCMwinCenter)
+        If IsDate(Now.ToString()) Then
+            CurrentDate = CDate(Now.ToString())
         End If
-        globalvars.DisplayValue = globalvars.LastValidValue
-        InfoText &= "" & GetValuePart1(globalvars.DisplayValue)
-        InfoText &= "" & GetValuePart2(globalvars.DisplayValue)
-        InfoText &= "" & GetValuePart3(globalvars.DisplayValue)
+        DisplayDate = CurrentDate
+        InfoText &= "" & Microsoft.VisualBasic.DateAndTime.Day(DisplayDate)
+        InfoText &= "" & Month(DisplayDate)
+        InfoText &= "" & Year(DisplayDate)
         DCMinfotext.Text = InfoText
     End Sub
 
-    Private Sub ZoomTrackBar_Scroll(sender As Object, e As EventArgs)
-        DCMimagecopy.DCMzoomPct = ZoomTrackBar.Value
+    Private Sub ZoomTrackBar_Scroll(sender As Object, e As EventArgs) Handles ZoomTrackBar.Scroll
+        DCM.DCMzoomPct = ZoomTrackBar.Value
         ' Picking a percentage by hand ends best-fit mode. The autofit menu item turns it back
         ' on.
-        DCMimagecopy.DCMbestFitZoom = False
+        DCM.DCMbestFitZoom = False
     End Sub
 
-    Private Sub AutofitZoomToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AutofitZoomToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AutofitZoomToolStripMenuItem.Click
         ' Best fit is switched on before the percentage is read, so the slider takes the zoom
         ' the fit produced.
-        DCMimagecopy.DCMbestFitZoom = True
-        ZoomTrackBar.Value = DCMimagecopy.DCMzoomPct
+        DCM.DCMbestFitZoom = True
+        ZoomTrackBar.Value = DCM.DCMzoomPct
     End Sub
 
 End Class

@@ -10,17 +10,17 @@ Partial Public Class Converter
     ''' exports it through a temporary numbered BMP to the chosen picture format. Each export
     ''' advances the file number and the slice.
     ''' </summary>
-    Private Sub btnSnapshot_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSnapshot_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSnapshot.Click
 
         ' Each missing input appends to strError. Nothing is saved unless all three checks add
         ' nothing.
-        If txtSource.Text = "" Then
+        If txtSourceFile.Text = "" Then
             strError = strError & ""
         End If
-        If txtTarget.Text = "" Then
+        If txtOutputName.Text = "" Then
             strError = strError & ""
         End If
-        If cboFormat.Text = "" Then
+        If ComboBox1.Text = "" Then
             strError = strError & ""
         End If
         ' This delete runs before the validation result is checked, so it happens even when the
@@ -32,7 +32,7 @@ Partial Public Class Converter
         ' strError is cleared after the dialog so the next click re-checks from empty rather than
         ' carrying old entries.
         If strError <> "" Then
-            frmerror.Tbmain.Text = strMessage
+            frmerror.err.Text = strMessage
             frmerror.ShowDialog()
             strError = ""
             Exit Sub
@@ -46,19 +46,19 @@ Partial Public Class Converter
 
         ' These branches set the save path and show DInfo modally, leaving counter and DCMslice
         ' unchanged.
-        If cboFormat.Text = "" Then
-            GetCodec.DCMsaveToFile = txtSavePath.Text
-            DInfo.txtInfo.Text = ""
+        If ComboBox1.Text = "" Then
+            DCM.DCMsaveToFile = txtSavePath.Text
+            DInfo.infotext.Text = ""
             DInfo.ShowDialog()
-        ElseIf cboFormat.Text = "" Then
-            GetCodec.DCMsaveToFile = txtSavePath.Text
-            DInfo.txtInfo.Text = ""
+        ElseIf ComboBox1.Text = "" Then
+            DCM.DCMsaveToFile = txtSavePath.Text
+            DInfo.infotext.Text = ""
             DInfo.ShowDialog()
-        ElseIf cboFormat.Text = "" Then
-            GetCodec.DCMsaveToFile = txtSavePath.Text
-            DInfo.txtInfo.Text = ""
+        ElseIf ComboBox1.Text = "" Then
+            DCM.DCMsaveToFile = txtSavePath.Text
+            DInfo.infotext.Text = ""
             DInfo.ShowDialog()
-        ElseIf cboFormat.Text = "" Then
+        ElseIf ComboBox1.Text = "" Then
             Try
                 ' If assigning a numbered name throws, counter advances and the next name is
                 ' tried. For example, with SavePicture "scan" and counter 3, a failure on
@@ -66,7 +66,7 @@ Partial Public Class Converter
                 ' succeeds.
                 Do
                     Try
-                        GetCodec.DCMsaveToFile = SavePicture & counter & ".BMP"
+                        DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
                         counter = counter + 1
@@ -88,25 +88,25 @@ Partial Public Class Converter
                 ' A BMP still present here was not cleaned up after conversion, and its number is
                 ' appended to the main window caption.
                 If System.IO.File.Exists(SavePicture & counter & ".BMP") Then
-                    frmMain.Text = frmMain.Text & "" & counter
+                    Me.Text = Me.Text & "" & counter
                 End If
             Catch ex As Exception
                 ' Any failure outside the retry loops is appended to the error box and shown, and
                 ' then the main form is closed.
-                Dim box1 As TextBox = frmerror.Tbmain
+                Dim box1 As TextBox = frmerror.err
                 box1.Text = box1.Text & ex.Message
                 frmerror.ShowDialog()
-                frmMain.Close()
+                Me.Close()
             End Try
             ' This runs after both success and failure, so the next click uses a fresh number and
             ' the next slice.
             counter = counter + 1
-            GetCodec.DCMslice += 1
-        ElseIf cboFormat.Text = "" Then
+            DCM.DCMslice += 1
+        ElseIf ComboBox1.Text = "" Then
             Try
                 Do
                     Try
-                        GetCodec.DCMsaveToFile = SavePicture & counter & ".BMP"
+                        DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
                         counter = counter + 1
@@ -124,21 +124,21 @@ Partial Public Class Converter
                     Loop
                 End If
                 If System.IO.File.Exists(SavePicture & counter & ".BMP") Then
-                    frmMain.Text = frmMain.Text & "" & counter
+                    Me.Text = Me.Text & "" & counter
                 End If
             Catch ex As Exception
-                Dim box1 As TextBox = frmerror.Tbmain
+                Dim box1 As TextBox = frmerror.err
                 box1.Text = box1.Text & ex.Message
                 frmerror.ShowDialog()
-                frmMain.Close()
+                Me.Close()
             End Try
             counter = counter + 1
-            GetCodec.DCMslice += 1
-        ElseIf cboFormat.Text = "" Then
+            DCM.DCMslice += 1
+        ElseIf ComboBox1.Text = "" Then
             Try
                 Do
                     Try
-                        GetCodec.DCMsaveToFile = SavePicture & counter & ".BMP"
+                        DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
                         counter = counter + 1
@@ -156,21 +156,21 @@ Partial Public Class Converter
                     Loop
                 End If
                 If System.IO.File.Exists(SavePicture & counter & ".BMP") Then
-                    frmMain.Text = frmMain.Text & "" & counter
+                    Me.Text = Me.Text & "" & counter
                 End If
             Catch ex As Exception
-                Dim box1 As TextBox = frmerror.Tbmain
+                Dim box1 As TextBox = frmerror.err
                 box1.Text = box1.Text & ex.Message
                 frmerror.ShowDialog()
-                frmMain.Close()
+                Me.Close()
             End Try
             counter = counter + 1
-            GetCodec.DCMslice += 1
-        ElseIf cboFormat.Text = "" Then
+            DCM.DCMslice += 1
+        ElseIf ComboBox1.Text = "" Then
             Try
                 Do
                     Try
-                        GetCodec.DCMsaveToFile = SavePicture & counter & ".BMP"
+                        DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
                         counter = counter + 1
@@ -188,21 +188,21 @@ Partial Public Class Converter
                     Loop
                 End If
                 If System.IO.File.Exists(SavePicture & counter & ".BMP") Then
-                    frmMain.Text = frmMain.Text & "" & counter
+                    Me.Text = Me.Text & "" & counter
                 End If
             Catch ex As Exception
-                Dim box1 As TextBox = frmerror.Tbmain
+                Dim box1 As TextBox = frmerror.err
                 box1.Text = box1.Text & ex.Message
                 frmerror.ShowDialog()
-                frmMain.Close()
+                Me.Close()
             End Try
             counter = counter + 1
-            GetCodec.DCMslice += 1
-        ElseIf cboFormat.Text = "" Then
+            DCM.DCMslice += 1
+        ElseIf ComboBox1.Text = "" Then
             Try
                 Do
                     Try
-                        GetCodec.DCMsaveToFile = SavePicture & counter & ".BMP"
+                        DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
                         counter = counter + 1
@@ -220,21 +220,21 @@ Partial Public Class Converter
                     Loop
                 End If
                 If System.IO.File.Exists(SavePicture & counter & ".BMP") Then
-                    frmMain.Text = frmMain.Text & "" & counter
+                    Me.Text = Me.Text & "" & counter
                 End If
             Catch ex As Exception
-                Dim box1 As TextBox = frmerror.Tbmain
+                Dim box1 As TextBox = frmerror.err
                 box1.Text = box1.Text & ex.Message
                 frmerror.ShowDialog()
-                frmMain.Close()
+                Me.Close()
             End Try
             counter = counter + 1
-            GetCodec.DCMslice += 1
-        ElseIf cboFormat.Text = "" Then
+            DCM.DCMslice += 1
+        ElseIf ComboBox1.Text = "" Then
             Try
                 Do
                     Try
-                        GetCodec.DCMsaveToFile = SavePicture & counter & ".BMP"
+                        DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
                         counter = counter + 1
@@ -252,16 +252,16 @@ Partial Public Class Converter
                     Loop
                 End If
                 If System.IO.File.Exists(SavePicture & counter & ".BMP") Then
-                    frmMain.Text = frmMain.Text & "" & counter
+                    Me.Text = Me.Text & "" & counter
                 End If
             Catch ex As Exception
-                Dim box1 As TextBox = frmerror.Tbmain
+                Dim box1 As TextBox = frmerror.err
                 box1.Text = box1.Text & ex.Message
                 frmerror.ShowDialog()
-                frmMain.Close()
+                Me.Close()
             End Try
             counter = counter + 1
-            GetCodec.DCMslice += 1
+            DCM.DCMslice += 1
         End If
     End Sub
 End Class

@@ -7,7 +7,7 @@ Partial Public Class Converter
     ''' <summary>
     ''' The convert-all button is enabled exactly when the convert-all option is checked.
     ''' </summary>
-    Private Sub btnBMPBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBMPBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBMPBrowse.Click
         Try
             If Not chkConvertBMPAll.Checked Then
                 btnConvertBMPAll.Enabled = False

@@ -21,32 +21,32 @@ Partial Public Class Converter
     ''' <summary>
     ''' DCMtool is set to 4 just before the tool checks, so on load only the tool-4 branch runs.
     ''' </summary>
-    Private Sub Converter_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Converter_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         lblResult.Text = ""
         strImagePath = txtOutputName.Text
-        intSliceNum = current_dcm.DCMimageSlices
-        current_dcm.DCMtoolbar = False
-        current_dcm.DCMtool = 4
-        current_dcm.DCMbestFitZoom = True
+        intSliceNum = DCM.DCMimageSlices
+        DCM.DCMtoolbar = False
+        DCM.DCMtool = 4
+        DCM.DCMbestFitZoom = True
 
-        If current_dcm.DCMtool = 4 Then
+        If DCM.DCMtool = 4 Then
             ComboBox3.Text = ""
         End If
 
-        If current_dcm.DCMtool = 3 Then
+        If DCM.DCMtool = 3 Then
             ComboBox3.Text = ""
         End If
 
-        If current_dcm.DCMtool = 1 Then
+        If DCM.DCMtool = 1 Then
             ComboBox3.Text = ""
         End If
 
-        If current_dcm.DCMtool = 2 Then
+        If DCM.DCMtool = 2 Then
             ComboBox3.Text = ""
         End If
 
-        If current_dcm.DCMtool = 5 Then
+        If DCM.DCMtool = 5 Then
             ComboBox3.Text = ""
         End If
 
@@ -54,12 +54,12 @@ Partial Public Class Converter
             ' Label16 joins slice, slice count, window width, window centre, day, month and year
             ' with no separator. With whole numbers, slice 3 of 10, width 400 and centre 40 give
             ' "31040040" before the date digits.
-            strHU_WL = CType(current_dcm.DCMslice, String) + "" + CType(current_dcm.DCMimageSlices, String)
+            strHU_WL = CType(DCM.DCMslice, String) + "" + CType(DCM.DCMimageSlices, String)
 
-            strHU_WL = strHU_WL + "" + CType(current_dcm.DCMwinWidth, String) + "" + CType(current_dcm.DCMwinCenter, String)
+            strHU_WL = strHU_WL + "" + CType(DCM.DCMwinWidth, String) + "" + CType(DCM.DCMwinCenter, String)
 
             Dim blnHeader As Boolean = True
-            blnHeader = current_dcm.DCMcopyHeader2Clipboard
+            blnHeader = DCM.DCMcopyHeader2Clipboard
 
             ' Now is turned into text and parsed back with CDate, so it passes through the current
             ' culture's date format. CurrentDate is left as it was if IsDate rejects the text.
@@ -69,7 +69,7 @@ Partial Public Class Converter
 
             DisplayDate = CurrentDate
 
-            strHU_WL = strHU_WL & ("" & Day(DisplayDate))
+            strHU_WL = strHU_WL & ("" & Microsoft.VisualBasic.DateAndTime.Day(DisplayDate))
             strHU_WL = strHU_WL & ("" & Month(DisplayDate))
             strHU_WL = strHU_WL & ("" & Year(DisplayDate))
 
@@ -85,7 +85,7 @@ Partial Public Class Converter
     ''' <summary>
     ''' Each field gets its own SetError call, so one field's marker never changes another's.
     ''' </summary>
-    Private Sub CheckInputs(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckInputs(ByVal sender As Object, ByVal e As EventArgs) Handles txtSourceFile.TextChanged, txtOutputName.TextChanged, ComboBox1.TextChanged
 
         If txtSourceFile.Text = "" Then
             ErrorProvider1.SetError(txtSourceFile, "")
@@ -106,7 +106,7 @@ Partial Public Class Converter
         End If
 
         Try
-            current_dcm.DCMoverlayOn = False
+            DCM.DCMoverlayOn = False
             lblResult.Text = txtOutputName.Text + "" + ComboBox1.Text
         Catch ex As Exception
 
@@ -114,7 +114,7 @@ Partial Public Class Converter
 
         ' The all-slices option is enabled only for multi-slice images. A slice count of 0 or 1
         ' disables it.
-        If current_dcm.DCMimageSlices > 1 Then
+        If DCM.DCMimageSlices > 1 Then
             chkAllSlices.Enabled = True
         Else
             chkAllSlices.Enabled = False
@@ -123,23 +123,23 @@ Partial Public Class Converter
     End Sub
 
 
-    Private Sub BrowseImage(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BrowseImage(ByVal sender As Object, ByVal e As EventArgs) Handles btnBrowseImage.Click
 
         Try
             ' Cancelling the dialog leaves the source box, the file and Label16 unchanged.
             If OFD.ShowDialog() = DialogResult.OK Then
 
                 txtSourceFile.Text = OFD.FileName
-                current_dcm.DCMfilename = OFD.FileName
+                DCM.DCMfilename = OFD.FileName
                 ' The zoom is read after the new file name is assigned.
-                zoomName.EditValue = current_dcm.DCMzoomPct
+                ZoomTrackBar.Value = DCM.DCMzoomPct
 
-                strHU_WL = CType(current_dcm.DCMslice, String) + "" + CType(current_dcm.DCMimageSlices, String)
+                strHU_WL = CType(DCM.DCMslice, String) + "" + CType(DCM.DCMimageSlices, String)
 
-                strHU_WL = strHU_WL + "" + CType(current_dcm.DCMwinWidth, String) + "" + CType(current_dcm.DCMwinCenter, String)
+                strHU_WL = strHU_WL + "" + CType(DCM.DCMwinWidth, String) + "" + CType(DCM.DCMwinCenter, String)
 
                 Dim blnHeader As Boolean = True
-                blnHeader = current_dcm.DCMcopyHeader2Clipboard
+                blnHeader = DCM.DCMcopyHeader2Clipboard
 
                 If IsDate(Now.ToString()) Then
                     CurrentDate = CDate(Now.ToString())
@@ -147,7 +147,7 @@ Partial Public Class Converter
 
                 DisplayDate = CurrentDate
 
-                strHU_WL = strHU_WL & ("" & Day(DisplayDate))
+                strHU_WL = strHU_WL & ("" & Microsoft.VisualBasic.DateAndTime.Day(DisplayDate))
                 strHU_WL = strHU_WL & ("" & Month(DisplayDate))
                 strHU_WL = strHU_WL & ("" & Year(DisplayDate))
 

@@ -6,7 +6,7 @@ Public Class Pgrconvert1
 
     Private Sub Pgrconvert1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Refresh()
-        Converter.DicomViewer.DCMslice = 0
+        My.Forms.Converter.DCM.DCMslice = 0
         ' "1" matches the bar's Minimum of 1 set in the designer.
         pgb.Text = CStr(1)
     End Sub

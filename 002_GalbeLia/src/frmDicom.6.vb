@@ -25,28 +25,28 @@ Partial Public Class frmDicom
         ' Any exception here is dropped by the empty Catch, and every step after the one that
         ' failed is skipped, so the converter can open with only some settings copied.
         Try
-            Converter.FileNameTextBox.Text = AxezDICOM1.DCMfilename
+            Converter.txtSourceFile.Text = AxezDICOM1.DCMfilename
 
-            Converter.ezConverter1.DCMslice = AxezDICOM1.DCMslice
+            Converter.DCM.DCMslice = AxezDICOM1.DCMslice
 
-            Converter.ezConverter1.DCMfilename = AxezDICOM1.DCMfilename
+            Converter.DCM.DCMfilename = AxezDICOM1.DCMfilename
 
-            Converter.ezConverter1.DCMcolorScheme = AxezDICOM1.DCMcolorScheme
+            Converter.DCM.DCMcolorScheme = AxezDICOM1.DCMcolorScheme
 
-            Converter.ezConverter1.DCMzoomPct = AxezDICOM1.DCMzoomPct
+            Converter.DCM.DCMzoomPct = AxezDICOM1.DCMzoomPct
             Converter.ZoomTrackBar.Value = AxezDICOM1.DCMzoomPct
 
-            Converter.ezConverter1.DCMtool = AxezDICOM1.DCMtool
+            Converter.DCM.DCMtool = AxezDICOM1.DCMtool
 
             Converter.Show()
 
             ' These copies run only after Show returned, so the mosaic rows and columns reach the
             ' converter only if all the earlier steps succeeded.
-            Converter.RowsLabel.Text = CStr(AxezDICOM1.DCMmosaicRows)
-            Converter.ColsLabel.Text = CStr(AxezDICOM1.DCMmosaicCols)
+            Converter.MosaicRowsText.Text = CStr(AxezDICOM1.DCMmosaicRows)
+            Converter.MosaicColsText.Text = CStr(AxezDICOM1.DCMmosaicCols)
 
-            Converter.ezConverter1.DCMmosaicCols = AxezDICOM1.DCMmosaicCols
-            Converter.ezConverter1.DCMmosaicRows = AxezDICOM1.DCMmosaicRows
+            Converter.DCM.DCMmosaicCols = AxezDICOM1.DCMmosaicCols
+            Converter.DCM.DCMmosaicRows = AxezDICOM1.DCMmosaicRows
 
         Catch ex As Exception
 
@@ -119,26 +119,26 @@ Partial Public Class frmDicom
 
     Private Sub CreateDicomPlayToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Try
-            Converter.FileNameTextBox.Text = AxezDICOM1.DCMfilename
+            Converter.txtSourceFile.Text = AxezDICOM1.DCMfilename
 
-            Converter.ezConverter1.DCMslice = AxezDICOM1.DCMslice
+            Converter.DCM.DCMslice = AxezDICOM1.DCMslice
 
-            Converter.ezConverter1.DCMfilename = AxezDICOM1.DCMfilename
+            Converter.DCM.DCMfilename = AxezDICOM1.DCMfilename
 
-            Converter.ezConverter1.DCMcolorScheme = AxezDICOM1.DCMcolorScheme
+            Converter.DCM.DCMcolorScheme = AxezDICOM1.DCMcolorScheme
 
-            Converter.ezConverter1.DCMzoomPct = AxezDICOM1.DCMzoomPct
+            Converter.DCM.DCMzoomPct = AxezDICOM1.DCMzoomPct
             Converter.ZoomTrackBar.Value = AxezDICOM1.DCMzoomPct
 
-            Converter.ezConverter1.DCMtool = AxezDICOM1.DCMtool
+            Converter.DCM.DCMtool = AxezDICOM1.DCMtool
 
             Converter.Show()
 
-            Converter.RowsLabel.Text = CStr(AxezDICOM1.DCMmosaicRows)
-            Converter.ColsLabel.Text = CStr(AxezDICOM1.DCMmosaicCols)
+            Converter.MosaicRowsText.Text = CStr(AxezDICOM1.DCMmosaicRows)
+            Converter.MosaicColsText.Text = CStr(AxezDICOM1.DCMmosaicCols)
 
-            Converter.ezConverter1.DCMmosaicCols = AxezDICOM1.DCMmosaicCols
-            Converter.ezConverter1.DCMmosaicRows = AxezDICOM1.DCMmosaicRows
+            Converter.DCM.DCMmosaicCols = AxezDICOM1.DCMmosaicCols
+            Converter.DCM.DCMmosaicRows = AxezDICOM1.DCMmosaicRows
 
         Catch ex As Exception
 
