@@ -11,152 +11,152 @@ Partial Public Class frmDicom
     ''' Shows the image at CurrentImageIndex and fills the patient and study fields from that
     ''' image's header.
     ''' </summary>
-    Private Sub RefreshHeaderInfo(sender As System.Object, e As System.EventArgs)
+    Private Sub RefreshHeaderInfo(sender As System.Object, e As System.EventArgs) Handles Filelist.SelectedIndexChanged
         Try
             ' The file name is set first, so the zoom and colour settings below apply to the image
             ' at CurrentImageIndex.
-            AxeZDICOM1().DCMfilename = ImageIndx(CurrentImageIndex).ToString
-            AxeZDICOM1().DCMbestFitZoom = True
+            axDicomViewer.DCMfilename = ImageIndx(CurrentImageIndex).ToString
+            axDicomViewer.DCMbestFitZoom = True
             ' The zoom editor shows the percentage the control reports once best fit is on.
-            beiZoom.EditValue = AxeZDICOM1().DCMzoomPct
-            AxeZDICOM1().DCMcolorScheme = modGlobals.ColorScheme
+            barzoom.EditValue = axDicomViewer.DCMzoomPct
+            axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
 
             Dim copied As Boolean = True
-            copied = AxeZDICOM1().DCMcopyHeader2Clipboard
+            copied = axDicomViewer.DCMcopyHeader2Clipboard
             ' The clipboard text is copied only when the clipboard holds text. Otherwise
             ' ClipboardText keeps its earlier value, so the fields below are filled from the last
             ' header that was read.
             If My.Computer.Clipboard.ContainsText() Then
-                modGlobals.ClipboardText = My.Computer.Clipboard.GetText()
+                AppGlobals.State.ClipboardText = My.Computer.Clipboard.GetText()
             End If
-            modGlobals.HeaderText = modGlobals.ClipboardText
+            AppGlobals.State.HeaderText = AppGlobals.State.ClipboardText
 
             ' Every field is blanked before any parsing starts. If a getter throws, the catch
             ' below ends the method, and the remaining fields stay empty instead of showing the
             ' previous image's values.
-            txtPatientID.Text = ""
-            txtSex.Text = ""
-            txtBirthDate.Text = ""
-            txtAge.Text = ""
-            txtStudyDate.Text = ""
-            txtModality.Text = ""
-            txtBodyPart.Text = ""
-            txtInstitution.Text = ""
-            txtPhysician.Text = ""
-            txtStudyDescription.Text = ""
-            txtSeries.Text = ""
-            txtAccession.Text = ""
-            txtImageSize.Text = ""
-            txtPatientName.Text = ""
+            lblptID.Text = ""
+            lblPtdbPsex.Text = ""
+            lblDetail1.Text = ""
+            lblDetail2.Text = ""
+            lblstddate.Text = ""
+            lblDetail3.Text = ""
+            lblBoodyPart.Text = ""
+            lblintitute.Text = ""
+            lblphysision.Text = ""
+            lblstdes.Text = ""
+            lblsries.Text = ""
+            lblDetail4.Text = ""
+            lblDetail5.Text = ""
+            lblptname.Text = ""
 
             ' Each getter gets the same HeaderText snapshot, so all fields come from one clipboard
             ' read.
-            txtPatientName.Text = GetPatientName(modGlobals.HeaderText)
-            If txtPatientName.Text = "" Then
-                txtPatientName.Text = ""
-            ElseIf txtPatientName.Text = "" Then
-                txtPatientName.Text = ""
+            lblptname.Text = SegmentParsing.SegmentExtractor.ExtractSecondSegment(AppGlobals.State.HeaderText)
+            If lblptname.Text = "" Then
+                lblptname.Text = ""
+            ElseIf lblptname.Text = "" Then
+                lblptname.Text = ""
             End If
 
-            txtPatientID.Text = GetPatientID(modGlobals.HeaderText)
-            If txtPatientID.Text = "" Then
-                txtPatientID.Text = ""
-            ElseIf txtPatientID.Text = "" Then
-                txtPatientID.Text = ""
+            lblptID.Text = SegmentParsing.SegmentExtractor.ExtractReplacedSegment(AppGlobals.State.HeaderText)
+            If lblptID.Text = "" Then
+                lblptID.Text = ""
+            ElseIf lblptID.Text = "" Then
+                lblptID.Text = ""
             End If
 
-            txtSex.Text = GetSex(modGlobals.HeaderText)
-            If txtSex.Text = "" Then
-                txtSex.Text = ""
-            ElseIf txtSex.Text = "" Then
-                txtSex.Text = ""
+            lblPtdbPsex.Text = SegmentParsing.SegmentExtractor.ExtractFourthSegment(AppGlobals.State.HeaderText)
+            If lblPtdbPsex.Text = "" Then
+                lblPtdbPsex.Text = ""
+            ElseIf lblPtdbPsex.Text = "" Then
+                lblPtdbPsex.Text = ""
             End If
 
-            txtBirthDate.Text = GetBirthDate(modGlobals.HeaderText)
-            If txtBirthDate.Text = "" Then
-                txtBirthDate.Text = ""
-            ElseIf txtBirthDate.Text = "" Then
-                txtBirthDate.Text = ""
+            lblDetail1.Text = SegmentParsing.SegmentExtractor.ExtractAlternateDoubleSegment(AppGlobals.State.HeaderText)
+            If lblDetail1.Text = "" Then
+                lblDetail1.Text = ""
+            ElseIf lblDetail1.Text = "" Then
+                lblDetail1.Text = ""
             End If
 
-            txtAge.Text = GetAge(modGlobals.HeaderText)
-            If txtAge.Text = "" Then
-                txtAge.Text = ""
-            ElseIf txtAge.Text = "" Then
-                txtAge.Text = ""
+            lblDetail2.Text = SegmentParsing.SegmentExtractor.ExtractSeventhSegment(AppGlobals.State.HeaderText)
+            If lblDetail2.Text = "" Then
+                lblDetail2.Text = ""
+            ElseIf lblDetail2.Text = "" Then
+                lblDetail2.Text = ""
             End If
 
-            txtStudyDate.Text = "" & GetStudyDate(modGlobals.HeaderText).ToString()
-            If txtStudyDate.Text = "" Then
-                txtStudyDate.Text = ""
-            ElseIf txtStudyDate.Text = "" Then
-                txtStudyDate.Text = ""
+            lblstddate.Text = "" & SegmentParsing.SegmentExtractor.ExtractSeventeenthSegment(AppGlobals.State.HeaderText).ToString()
+            If lblstddate.Text = "" Then
+                lblstddate.Text = ""
+            ElseIf lblstddate.Text = "" Then
+                lblstddate.Text = ""
             End If
 
-            txtModality.Text = ""
-            If txtModality.Text = "" Then
-                txtModality.Text = ""
-            ElseIf txtModality.Text = "" Then
-                txtModality.Text = ""
+            lblDetail3.Text = ""
+            If lblDetail3.Text = "" Then
+                lblDetail3.Text = ""
+            ElseIf lblDetail3.Text = "" Then
+                lblDetail3.Text = ""
             End If
 
-            txtModality.Text = GetModality(modGlobals.HeaderText)
-            If txtModality.Text = "" Then
-                txtModality.Text = ""
-            ElseIf txtModality.Text = "" Then
-                txtModality.Text = ""
+            lblDetail3.Text = SegmentParsing.SegmentExtractor.ExtractSixthSegment(AppGlobals.State.HeaderText)
+            If lblDetail3.Text = "" Then
+                lblDetail3.Text = ""
+            ElseIf lblDetail3.Text = "" Then
+                lblDetail3.Text = ""
             End If
 
             ' In Visual Basic, & treats Nothing as an empty string, so the text box gets "" when
             ' the getter returns Nothing.
-            txtBodyPart.Text = "" & GetBodyPart(modGlobals.HeaderText)
-            If txtBodyPart.Text = "" Then
-                txtBodyPart.Text = ""
-            ElseIf txtBodyPart.Text = "" Then
-                txtBodyPart.Text = ""
+            lblBoodyPart.Text = "" & SegmentParsing.SegmentExtractor.ExtractFourteenthSegment(AppGlobals.State.HeaderText)
+            If lblBoodyPart.Text = "" Then
+                lblBoodyPart.Text = ""
+            ElseIf lblBoodyPart.Text = "" Then
+                lblBoodyPart.Text = ""
             End If
 
-            txtInstitution.Text = "" & GetInstitution(modGlobals.HeaderText)
-            If txtInstitution.Text = "" Then
-                txtInstitution.Text = ""
-            ElseIf txtInstitution.Text = "" Then
-                txtInstitution.Text = ""
+            lblintitute.Text = "" & SegmentParsing.SegmentExtractor.ExtractNinthSegment(AppGlobals.State.HeaderText)
+            If lblintitute.Text = "" Then
+                lblintitute.Text = ""
+            ElseIf lblintitute.Text = "" Then
+                lblintitute.Text = ""
             End If
 
-            txtPhysician.Text = "" & GetPhysician(modGlobals.HeaderText)
-            If txtPhysician.Text = "" Then
-                txtPhysician.Text = ""
-            ElseIf txtPhysician.Text = "" Then
-                txtPhysician.Text = ""
+            lblphysision.Text = "" & SegmentParsing.SegmentExtractor.ExtractTenthSegment(AppGlobals.State.HeaderText)
+            If lblphysision.Text = "" Then
+                lblphysision.Text = ""
+            ElseIf lblphysision.Text = "" Then
+                lblphysision.Text = ""
             End If
 
-            txtStudyDescription.Text = GetStudyDescription(modGlobals.HeaderText)
-            If txtStudyDescription.Text = "" Then
-                txtStudyDescription.Text = ""
-            ElseIf txtStudyDescription.Text = "" Then
-                txtStudyDescription.Text = ""
+            lblstdes.Text = SegmentParsing.SegmentExtractor.ExtractFifteenthSegment(AppGlobals.State.HeaderText)
+            If lblstdes.Text = "" Then
+                lblstdes.Text = ""
+            ElseIf lblstdes.Text = "" Then
+                lblstdes.Text = ""
             End If
 
-            txtSeries.Text = "" & GetSeriesDescription(modGlobals.HeaderText)
-            If txtSeries.Text = "" Then
-                txtSeries.Text = ""
-            ElseIf txtSeries.Text = "" Then
-                txtSeries.Text = ""
+            lblsries.Text = "" & SegmentParsing.SegmentExtractor.ExtractUnsignedSegment(AppGlobals.State.HeaderText)
+            If lblsries.Text = "" Then
+                lblsries.Text = ""
+            ElseIf lblsries.Text = "" Then
+                lblsries.Text = ""
             End If
 
-            txtAccession.Text = GetAccessionNumber(modGlobals.HeaderText)
-            If txtAccession.Text = "" Then
-                txtAccession.Text = ""
-            ElseIf txtAccession.Text = "" Then
-                txtAccession.Text = ""
+            lblDetail4.Text = SegmentParsing.SegmentExtractor.ExtractSixteenthSegment(AppGlobals.State.HeaderText)
+            If lblDetail4.Text = "" Then
+                lblDetail4.Text = ""
+            ElseIf lblDetail4.Text = "" Then
+                lblDetail4.Text = ""
             End If
 
-            txtImageSize.Text = "" & GetImageSize(modGlobals.HeaderText)
-            If txtImageSize.Text = "" Then
-                txtImageSize.Text = ""
+            lblDetail5.Text = "" & SegmentParsing.SegmentExtractor.ExtractTwentiethSegment(AppGlobals.State.HeaderText)
+            If lblDetail5.Text = "" Then
+                lblDetail5.Text = ""
                 Return
-            ElseIf txtImageSize.Text = "" Then
-                txtImageSize.Text = ""
+            ElseIf lblDetail5.Text = "" Then
+                lblDetail5.Text = ""
             End If
         Catch ex As System.Exception
         End Try

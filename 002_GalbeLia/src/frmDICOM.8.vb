@@ -12,170 +12,170 @@ Imports GalbeLia.SecureDeleteExtensions
 Partial Public Class frmDicom
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub bbiProperties_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiProperties_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem28.ItemClick
         'Display the DICOM tags for this group
         Try
             Me.uctViewer1.mnuProperties.Show()
         Catch ex As Exception
             ' The error text is appended to txtError, so it builds up across repeated failures
             ' until cleared.
-            Dim ofrm As frmerror = Me.uctViewer1.ParentForm
-            ofrm.txtError.Text &= ex.ToString()
-            Me.uctViewer1.ParentForm.Show()
+            Dim ofrm As BradaRix.frmerror = frmerror
+            ofrm.err.Text &= ex.ToString()
+            frmerror.Show()
         End Try
     End Sub
 
-    Private Sub bbiColor_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiColor_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem43.ItemClick
         'Used to change the screenshot color setting
         'can be Grayscale, Autoselect or Color
-        DicomSettings.DCMoverlayColor = 1
+        axDicomViewer.DCMoverlayColor = 1
         ' The same value is copied into AppState so that both settings stay in step.
-        DicomSettings.DCMcolorScheme = -1
-        AppState.Current.ColorScheme = DicomSettings.DCMcolorScheme
+        axDicomViewer.DCMcolorScheme = -1
+        AppGlobals.State.ColorScheme = axDicomViewer.DCMcolorScheme
     End Sub
 
-    Private Sub bbiWebBrowser_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiWebBrowser_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem55.ItemClick
         Shell(StringTable.Instance.GetText(94418), AppWinStyle.MinimizedFocus)
 
     End Sub
 
-    Private Sub bbiNotes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiNotes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem38.ItemClick
         Me.uctViewer1.mnuNotes.Show()
     End Sub
 
-    Private Sub bbiLocalDataBase_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiLocalDataBase_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem54.ItemClick
         Me.uctViewer1.LocalDataBaseForm.ShowDialog()
         ' This returns focus to this form after the modal dialog closes.
         Me.Activate()
     End Sub
 
-    Private Sub bbiFullAnnotation_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Show_Overlay_Scale(AppState.Current.OverlayScale)
+    Private Sub bbiFullAnnotation_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem44.ItemClick
+        Show_Overlay_Scale(AppGlobals.State.OverlayScale)
     End Sub
 
-    Private Sub bbiFindTemplate_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiFindTemplate_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem39.ItemClick
         Me.uctViewer1.mnuFindTemplate.Show()
     End Sub
 
-    Private Sub bbiSnapShot_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiSnapShot_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem7.ItemClick
         ' The save target is set before the dialog opens, so the value is already in place while
         ' the dialog is shown.
-        DicomSettings.DCMsaveToFile = StringTable.Instance.GetText(94454)
+        axDicomViewer.DCMsaveToFile = StringTable.Instance.GetText(94454)
         Me.uctViewer1.ScreenSnapShotForm.ShowDialog()
     End Sub
 
-    Private Sub tmrShowWaitForm_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrShowWaitForm_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrShowWaitForm.Tick
         Me.Refresh()
-        Me.wctlMontage.ScrollMontage()
-        Me.ImageRenderer.UpdateAll(Me.pnlMontage)
+        Me.axDicomViewer.ScrollMontage()
+        Me.axDicomViewer.UpdateAll(Me.pnlViewer)
     End Sub
 
-    Private Sub tmrFillDicomGrid_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tmrFillDicomGrid_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrFillDicomGrid.Tick
 
         If Not StringTable.Instance.GetFlag(492) Then Exit Sub
 
         ' Any failure stops the updates part way, leaving the earlier labels new and the later
         ' ones stale.
         Try
-            Me.lblPatientName.Text = AppState.Current.CurrentImage.PatientName
-            Me.lblPatientID.Text = AppState.Current.CurrentImage.PatientID
-            Me.lblBirthDate.Text = AppState.Current.CurrentImage.BirthDate
-            Me.lblSex.Text = AppState.Current.CurrentImage.Sex
-            Me.lblDateOfCapture.Text = StringTable.Instance.GetText(94492) & AppState.Current.CurrentImage.DateOfCapture
-            Me.lblAccession.Text = StringTable.Instance.GetText(94508)
-            Me.lblAccession.Text = AppState.Current.CurrentImage.AccessionNumber
-            Me.lblCassette.Text = StringTable.Instance.GetText(94520) & AppState.Current.CurrentImage.Cassette
-            Me.lblStudyDescription.Text = StringTable.Instance.GetText(94534) & AppState.Current.CurrentImage.StudyDescription
-            Me.lblLocation.Text = StringTable.Instance.GetText(94548) & AppState.Current.CurrentImage.LocationIdentifier
-            Me.lblBodyPart.Text = AppState.Current.CurrentImage.BodyPart
-            Me.lblModality.Text = StringTable.Instance.GetText(94574) & AppState.Current.CurrentImage.Modality
-            Me.lblInstitution.Text = AppState.Current.CurrentImage.InstitutionName
-            Me.lblImageSize.Text = StringTable.Instance.GetText(94606) & AppState.Current.CurrentImage.ImageSize
-            Me.lblZoom.Text = StringTable.Instance.GetText(94632) & DicomSettings.DCMzoomPct
-            Me.lblWindowLevel.Text = StringTable.Instance.GetText(94658) & DicomSettings.DCMwinWidth & _
-                StringTable.Instance.GetText(94666) & DicomSettings.DCMwinCenter
+            Me.lblptname.Text = AppGlobals.State.CurrentImage.PatientName
+            Me.lblptID.Text = AppGlobals.State.CurrentImage.PatientID
+            Me.lblDetail1.Text = AppGlobals.State.CurrentImage.BirthDate
+            Me.lblPtdbPsex.Text = AppGlobals.State.CurrentImage.Sex
+            Me.lblstddate.Text = StringTable.Instance.GetText(94492) & AppGlobals.State.CurrentImage.DateOfCapture
+            Me.lblDetail4.Text = StringTable.Instance.GetText(94508)
+            Me.lblDetail4.Text = AppGlobals.State.CurrentImage.AccessionNumber
+            Me.lblDetail6.Text = StringTable.Instance.GetText(94520) & AppGlobals.State.CurrentImage.Cassette
+            Me.lblstdes.Text = StringTable.Instance.GetText(94534) & AppGlobals.State.CurrentImage.StudyDescription
+            Me.lbllocation.Text = StringTable.Instance.GetText(94548) & AppGlobals.State.CurrentImage.LocationIdentifier
+            Me.lblBoodyPart.Text = AppGlobals.State.CurrentImage.BodyPart
+            Me.lblDetail3.Text = StringTable.Instance.GetText(94574) & AppGlobals.State.CurrentImage.Modality
+            Me.lblintitute.Text = AppGlobals.State.CurrentImage.InstitutionName
+            Me.lblDetail5.Text = StringTable.Instance.GetText(94606) & AppGlobals.State.CurrentImage.ImageSize
+            Me.lblzoompact.Text = StringTable.Instance.GetText(94632) & axDicomViewer.DCMzoomPct
+            Me.lblWC.Text = StringTable.Instance.GetText(94658) & axDicomViewer.DCMwinWidth & _
+                StringTable.Instance.GetText(94666) & axDicomViewer.DCMwinCenter
 
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub tmrSaveImageParams_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrSaveImageParams_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrSaveImageParams.Tick
         Dim zoomPct As Integer
         Dim tool As Integer
         Try
             ' Color scheme, tool and zoom are read before the selection changes and written back
             ' after it. Whatever the selection change does to these settings is therefore undone
             ' on every tick.
-            Dim colorScheme As Integer = DicomSettings.DCMcolorScheme
-            tool = DicomSettings.DCMtool
-            zoomPct = DicomSettings.DCMzoomPct
+            Dim colorScheme As Integer = axDicomViewer.DCMcolorScheme
+            tool = axDicomViewer.DCMtool
+            zoomPct = axDicomViewer.DCMzoomPct
 
             ' The Maximum of trkImages holds the file count set by tmrRefreshImages, so Maximum -
             ' 1 selects the last file. With an empty list this is -1, and any exception it raises
             ' is swallowed here.
-            Me.ctlImageList.SelectedIndex = Me.trkImages.Maximum - 1
+            Me.Filelist.SelectedIndex = Me.scrollImage.Maximum - 1
 
-            DicomSettings.DCMcolorScheme = colorScheme
-            DicomSettings.DCMtool = tool
-            DicomSettings.DCMzoomPct = zoomPct
+            axDicomViewer.DCMcolorScheme = colorScheme
+            axDicomViewer.DCMtool = tool
+            axDicomViewer.DCMzoomPct = zoomPct
 
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub tmrDisplay_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrDisplay_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         ' This timer and tmrRefreshImages exit when their flag is set, while tmrFillDicomGrid runs
         ' only when its flag is set.
         If StringTable.Instance.GetFlag(496) Then Exit Sub
         'displays individual information on the top left corner of the current window
         Try
             'populate the register with the current filename
-            DicomSettings.DCMfilename = Me.ctlImageList.CurrentFile
+            axDicomViewer.DCMfilename = Me.Filelist.Text
 
             ' If the current path does not exist, LoadedImage keeps the previously read image, and
             ' CurrentImage is set to that older value.
-            If File.Exists(Me.DicomViewer.CurrentPath) Then
-                AppState.Current.LoadedImage = ReadImageInfo(Me.DicomViewer.CurrentPath)
+            If File.Exists(Me.axDicomViewer.DCMfilename) Then
+                AppGlobals.State.LoadedImage = ReadImageInfo(Me.axDicomViewer.DCMfilename)
             End If
-            AppState.Current.CurrentImage = AppState.Current.LoadedImage
+            AppGlobals.State.CurrentImage = AppGlobals.State.LoadedImage
             'change tool to best fit zoom
-            DicomSettings.DCMbestFitZoom = True
-            Me.bbiZoom.EditValue = DicomSettings.DCMzoomPct
+            axDicomViewer.DCMbestFitZoom = True
+            Me.barzoom.EditValue = axDicomViewer.DCMzoomPct
 
-            Me.lblInfo.Text = StringTable.Instance.GetText(94680) & Me.ctlImageList.FileList.Count & _
+            Me.lblInfo1.Text = StringTable.Instance.GetText(94680) & Me.Filelist.Items.Count & _
                     StringTable.Instance.GetText(94732) & StringTable.Instance.GetText(94740) & StringTable.Instance.GetText(94770) & _
-                    Me.trkImages.Maximum & StringTable.Instance.GetText(94778) & StringTable.Instance.GetText(94786) & _
-                    AppState.Current.CurrentImage.Summary
+                    Me.scrollImage.Maximum & StringTable.Instance.GetText(94778) & StringTable.Instance.GetText(94786) & _
+                    AppGlobals.State.CurrentImage.Summary
 
         Catch ex As Exception
-            Dim ofrm As frmerror = Me.uctViewer1.ParentForm
-            ofrm.txtError.Text &= ex.ToString()
-            Me.uctViewer1.ParentForm.Show()
+            Dim ofrm As BradaRix.frmerror = frmerror
+            ofrm.err.Text &= ex.ToString()
+            frmerror.Show()
         End Try
     End Sub
 
-    Private Sub bbiZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiZoom_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barzoom.ItemClick
         Try
-            If DicomSettings.DCMbestFitZoom Then
+            If axDicomViewer.DCMbestFitZoom Then
                 ' Best fit is cleared first so that the typed zoom percentage is the one applied.
-                DicomSettings.DCMbestFitZoom = False
+                axDicomViewer.DCMbestFitZoom = False
             End If
             ' CInt throws on an empty or non-numeric value. The empty Catch then leaves the zoom
             ' unchanged.
-            DicomSettings.DCMzoomPct = CInt(Me.bbiZoom.EditValue)
+            axDicomViewer.DCMzoomPct = CInt(Me.barzoom.EditValue)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub bbiOpenFolder_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiOpenFolder_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem57.ItemClick
         Try
-            Process.Start(Path.GetDirectoryName(Me.DicomFile.FileName) & StringTable.Instance.GetText(94820))
+            Process.Start(Path.GetDirectoryName(Me.op1.FileName) & StringTable.Instance.GetText(94820))
         Catch ex As Exception
-            MsgBox(StringTable.Instance.GetText(94846) & Path.GetDirectoryName(Me.DicomFile.FileName) & StringTable.Instance.GetText(94880), MsgBoxStyle.OkOnly)
+            MsgBox(StringTable.Instance.GetText(94846) & Path.GetDirectoryName(Me.op1.FileName) & StringTable.Instance.GetText(94880), MsgBoxStyle.OkOnly)
         End Try
     End Sub
 
-    Private Sub tmrRefreshImages_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrRefreshImages_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrRefresh.Tick
         Dim sTmp As String
         If StringTable.Instance.GetFlag(500) Then Exit Sub
         'adds files found on subsequent import commands
@@ -187,56 +187,56 @@ Partial Public Class frmDicom
             ' The list is rebuilt from scratch on every tick. If any GetFiles call throws, for
             ' example because a folder is missing, the list keeps only the entries added so far
             ' and trkImages.Maximum keeps its old value.
-            Me.ctlImageList.FileList.Clear()
+            Me.Filelist.Items.Clear()
 
             ' AllDirectories makes each search include every subfolder under the data folder.
-            Me.ctlImageList.FileList.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94906), _
+            Me.Filelist.Items.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94906), _
                 StringTable.Instance.GetText(94912), IO.SearchOption.AllDirectories))
 
-            Me.ctlImageList.FileList.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94926), _
+            Me.Filelist.Items.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94926), _
                 StringTable.Instance.GetText(94932), IO.SearchOption.AllDirectories))
 
-            Me.ctlImageList.FileList.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94946), _
+            Me.Filelist.Items.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94946), _
                 StringTable.Instance.GetText(94952), IO.SearchOption.AllDirectories))
 
-            Me.ctlImageList.FileList.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94966), _
+            Me.Filelist.Items.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94966), _
                 StringTable.Instance.GetText(94972), IO.SearchOption.AllDirectories))
 
-            Me.ctlImageList.FileList.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94986), _
+            Me.Filelist.Items.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(94986), _
                 StringTable.Instance.GetText(94992), IO.SearchOption.AllDirectories))
 
-            Me.ctlImageList.FileList.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(95006), _
+            Me.Filelist.Items.AddRange(Directory.GetFiles(sTmp & StringTable.Instance.GetText(95006), _
                 StringTable.Instance.GetText(95012), IO.SearchOption.AllDirectories))
 
             ' This keeps the track bar range equal to the file count, which the saving timer
             ' relies on to find the last image.
-            Me.trkImages.Maximum = Me.ctlImageList.FileList.Count
+            Me.scrollImage.Maximum = Me.Filelist.Items.Count
 
         Catch ex As Exception
         End Try
 
     End Sub
 
-    Private Sub tmrIdle_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrIdle_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrIdle.Tick
     End Sub
 
-    Private Sub bbiFlip_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiFlip_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem36.ItemClick
 
         Me.uctViewer1.mnuFlip.Show()
 
     End Sub
 
-    Private Sub bbiMirror_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiMirror_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem37.ItemClick
 
         Me.uctViewer1.mnuMirror.Show()
 
     End Sub
 
-    Private Sub bbiReserved_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiReserved_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem58.ItemClick
 
     End Sub
 
-    Private Sub bbiHelp_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub bbiHelp_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem56.ItemClick
 
         Process.Start(StringTable.Instance.GetText(95020))
 

@@ -4,49 +4,49 @@ Partial Public Class frmDicom
 
     Private IsListening As Boolean
 
-    Private Sub SavePicToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        SaveFileDialog1.Title = ""
-        SaveFileDialog1.ShowDialog()
+    Private Sub SavePicToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem6.ItemClick
+        sv.Title = ""
+        sv.ShowDialog()
 
-        If SaveFileDialog1.FileName <> "" Then
-            AxezDICOM1.DCMsaveToFile = SaveFileDialog1.FileName
+        If sv.FileName <> "" Then
+            axDicomViewer.DCMsaveToFile = sv.FileName
             ' Clearing the name makes the check above fail on the next save if that dialog is
             ' cancelled.
-            SaveFileDialog1.FileName = ""
+            sv.FileName = ""
 
-            DInfo.InfoTextBox.Text = ""
+            DInfo.infotext.Text = ""
             DInfo.Show()
         End If
 
     End Sub
 
 
-    Private Sub DicomPlayToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub DicomPlayToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
         ' Any exception here is dropped by the empty Catch, and every step after the one that
         ' failed is skipped, so the converter can open with only some settings copied.
         Try
-            Converter.FileNameTextBox.Text = AxezDICOM1.DCMfilename
+            Converter.FileNameTextBox.Text = axDicomViewer.DCMfilename
 
-            Converter.ezConverter1.DCMslice = AxezDICOM1.DCMslice
+            Converter.ezConverter1.DCMslice = axDicomViewer.DCMslice
 
-            Converter.ezConverter1.DCMfilename = AxezDICOM1.DCMfilename
+            Converter.ezConverter1.DCMfilename = axDicomViewer.DCMfilename
 
-            Converter.ezConverter1.DCMcolorScheme = AxezDICOM1.DCMcolorScheme
+            Converter.ezConverter1.DCMcolorScheme = axDicomViewer.DCMcolorScheme
 
-            Converter.ezConverter1.DCMzoomPct = AxezDICOM1.DCMzoomPct
-            Converter.ZoomTrackBar.Value = AxezDICOM1.DCMzoomPct
+            Converter.ezConverter1.DCMzoomPct = axDicomViewer.DCMzoomPct
+            Converter.ZoomTrackBar.Value = axDicomViewer.DCMzoomPct
 
-            Converter.ezConverter1.DCMtool = AxezDICOM1.DCMtool
+            Converter.ezConverter1.DCMtool = axDicomViewer.DCMtool
 
             Converter.Show()
 
             ' These copies run only after Show returned, so the mosaic rows and columns reach the
             ' converter only if all the earlier steps succeeded.
-            Converter.RowsLabel.Text = CStr(AxezDICOM1.DCMmosaicRows)
-            Converter.ColsLabel.Text = CStr(AxezDICOM1.DCMmosaicCols)
+            Converter.RowsLabel.Text = CStr(axDicomViewer.DCMmosaicRows)
+            Converter.ColsLabel.Text = CStr(axDicomViewer.DCMmosaicCols)
 
-            Converter.ezConverter1.DCMmosaicCols = AxezDICOM1.DCMmosaicCols
-            Converter.ezConverter1.DCMmosaicRows = AxezDICOM1.DCMmosaicRows
+            Converter.ezConverter1.DCMmosaicCols = axDicomViewer.DCMmosaicCols
+            Converter.ezConverter1.DCMmosaicRows = axDicomViewer.DCMmosaicRows
 
         Catch ex As Exception
 
@@ -55,90 +55,90 @@ Partial Public Class frmDicom
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''
 
-    Private Sub ErrorLogFileToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ErrorLogFileToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem48.ItemClick
         Try
             frmLogViewer.Show()
         Catch ex As Exception
             frmerror.Show()
-            frmerror.TextBox2.Text &= ex.ToString
+            frmerror.err.Text &= ex.ToString
         End Try
     End Sub
 
 
-    Private Sub ResampleImageToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ResampleImageToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem50.ItemClick
         frmResample.Show()
 
     End Sub
 
     ''''''''''''''''''''''''''''''''''''''''''''''''
 
-    Private Sub AutoArrangeAllWindowsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub AutoArrangeAllWindowsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         Try
-            If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            If op1.ShowDialog() = DialogResult.OK Then
 
-                AxezDICOM1.DCMfilename = OpenFileDialog1.FileName
+                axDicomViewer.DCMfilename = op1.FileName
 
                 If PrefsAvailable(My.Settings.PrefsFile) Then
-                    gDatabase.LoadedPrefs = LoadPrefs(My.Settings.PrefsFile)
+                    AppGlobals.State.LoadedPrefs = LoadPrefs(My.Settings.PrefsFile)
                 End If
                 ' This runs whether or not the prefs file was read, so without the file
                 ' CurrentPrefs keeps whatever LoadedPrefs already held.
-                gDatabase.CurrentPrefs = gDatabase.LoadedPrefs
+                AppGlobals.State.CurrentPrefs = AppGlobals.State.LoadedPrefs
 
-                PRSmartPrintToolStripMenuItem2.EditValue = gDatabase.CurrentPrefs.copyHeaders2Clipboard
-                VwTagsTableBar3.EditValue = gDatabase.CurrentPrefs.ShowHeaderTags
-                CopyTagsBar1.EditValue = gDatabase.CurrentPrefs.SaveHeaders2Tags
-                DicomSendImageToolStripMenuItem1.EditValue = gDatabase.CurrentPrefs.SavePaintImages
+                BarEditItem30.EditValue = AppGlobals.State.CurrentPrefs.copyHeaders2Clipboard
+                BarEditItem31.EditValue = AppGlobals.State.CurrentPrefs.ShowHeaderTags
+                CopyTagsBar1.EditValue = AppGlobals.State.CurrentPrefs.SaveHeaders2Tags
+                DicomSendImageToolStripMenuItem1.EditValue = AppGlobals.State.CurrentPrefs.SavePaintImages
             End If
 
             ' This runs whether or not the dialog returned OK, and an empty file name skips the
             ' refit.
-            If OpenFileDialog1.FileName <> "" Then
-                AxezDICOM1.DCMbestFitZoom = True
+            If op1.FileName <> "" Then
+                axDicomViewer.DCMbestFitZoom = True
                 ' The zoom is read after best fit so the box shows the percentage the fit chose.
-                Zoom_Percent.EditValue = AxezDICOM1.DCMzoomPct
+                barzoom.EditValue = axDicomViewer.DCMzoomPct
             End If
 
         Catch ex As Exception
             frmerror.Show()
-            frmerror.TextBox2.Text &= ex.ToString
+            frmerror.err.Text &= ex.ToString
         End Try
 
     End Sub
 
 
-    Private Sub DicomSendImageToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub DicomSendImageToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem49.ItemClick
         Try
             frmLogViewer.Show()
         Catch ex As Exception
             frmerror.Show()
-            frmerror.TextBox2.Text &= ex.ToString
+            frmerror.err.Text &= ex.ToString
         End Try
     End Sub
 
 
-    Private Sub CreateDicomPlayToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub CreateDicomPlayToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem9.ItemClick
         Try
-            Converter.FileNameTextBox.Text = AxezDICOM1.DCMfilename
+            Converter.FileNameTextBox.Text = axDicomViewer.DCMfilename
 
-            Converter.ezConverter1.DCMslice = AxezDICOM1.DCMslice
+            Converter.ezConverter1.DCMslice = axDicomViewer.DCMslice
 
-            Converter.ezConverter1.DCMfilename = AxezDICOM1.DCMfilename
+            Converter.ezConverter1.DCMfilename = axDicomViewer.DCMfilename
 
-            Converter.ezConverter1.DCMcolorScheme = AxezDICOM1.DCMcolorScheme
+            Converter.ezConverter1.DCMcolorScheme = axDicomViewer.DCMcolorScheme
 
-            Converter.ezConverter1.DCMzoomPct = AxezDICOM1.DCMzoomPct
-            Converter.ZoomTrackBar.Value = AxezDICOM1.DCMzoomPct
+            Converter.ezConverter1.DCMzoomPct = axDicomViewer.DCMzoomPct
+            Converter.ZoomTrackBar.Value = axDicomViewer.DCMzoomPct
 
-            Converter.ezConverter1.DCMtool = AxezDICOM1.DCMtool
+            Converter.ezConverter1.DCMtool = axDicomViewer.DCMtool
 
             Converter.Show()
 
-            Converter.RowsLabel.Text = CStr(AxezDICOM1.DCMmosaicRows)
-            Converter.ColsLabel.Text = CStr(AxezDICOM1.DCMmosaicCols)
+            Converter.RowsLabel.Text = CStr(axDicomViewer.DCMmosaicRows)
+            Converter.ColsLabel.Text = CStr(axDicomViewer.DCMmosaicCols)
 
-            Converter.ezConverter1.DCMmosaicCols = AxezDICOM1.DCMmosaicCols
-            Converter.ezConverter1.DCMmosaicRows = AxezDICOM1.DCMmosaicRows
+            Converter.ezConverter1.DCMmosaicCols = axDicomViewer.DCMmosaicCols
+            Converter.ezConverter1.DCMmosaicRows = axDicomViewer.DCMmosaicRows
 
         Catch ex As Exception
 
@@ -147,7 +147,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub ListenBar7_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ListenBar7_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem53.ItemClick
 
         If IsListening Then
             ' FrmIncomingSCP.sd takes the value of IsListening before the form is shown.
@@ -164,22 +164,22 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub Size_Box_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AxezDICOM1.DCMslice = Size_Box.Value
+    Private Sub Size_Box_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navslice.ValueChanged
+        axDicomViewer.DCMslice = navslice.Value
     End Sub
 
-    Private Sub FitWindowToExportFileToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub FitWindowToExportFileToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem51.ItemClick
         frmResample.Show()
 
     End Sub
 
 
-    Private Sub ToggleWaveViewRendering_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ToggleWaveViewRendering_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem10.ItemClick
         End
     End Sub
 
 
-    Private Sub VideoFPS_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub VideoFPS_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem52.ItemClick
         Try
             ' A setting that is not a Boolean string makes CBool throw, and the error form then
             ' opens in place of either video window.
@@ -192,25 +192,25 @@ Partial Public Class frmDicom
             End If
 
         Catch ex As Exception
-            frmerror.TextBox2.Text &= ex.ToString
+            frmerror.err.Text &= ex.ToString
             frmerror.Show()
         End Try
 
     End Sub
 
 
-    Private Sub StandardImageList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StandardImageList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Filelist.SelectedIndexChanged
         Try
             ' With no item selected, SelectedItem is Nothing and this throws, so the empty Catch
             ' leaves the current image, zoom and colours unchanged.
-            AxezDICOM1.DCMfilename = StandardImageList.SelectedItem.ToString()
+            axDicomViewer.DCMfilename = Filelist.SelectedItem.ToString()
 
-            AxezDICOM1.DCMbestFitZoom = True
-            Zoom_Percent.EditValue = AxezDICOM1.DCMzoomPct
+            axDicomViewer.DCMbestFitZoom = True
+            barzoom.EditValue = axDicomViewer.DCMzoomPct
 
             ' The colour scheme is set after the file is loaded, so every pick from the list shows
             ' in the default scheme.
-            AxezDICOM1.DCMcolorScheme = gDatabase.DefaultColorScheme
+            axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
         Catch ex As Exception
 
         End Try
@@ -218,8 +218,8 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub HidePanelTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InfoPanel.Visible = False
+    Private Sub HidePanelTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HidePanelTimer.Tick
+        pnlInfo.Visible = False
     End Sub
 
 
