@@ -38,7 +38,7 @@ Public Class FrmNetwork
             Next
         Catch ex As Exception
             ' Any failure ends the whole load, and the nodes added so far stay in the tree.
-            frmerror.txterror.Text = ex.ToString
+            frmerror.err.Text = ex.ToString
             frmerror.ShowDialog()
         Finally
             entry = Nothing
@@ -73,7 +73,7 @@ Public Class FrmNetwork
             IpEntry = Nothing
             Return hostname
         Catch ex As Exception
-            frmerror.txterror.Text = ex.ToString
+            frmerror.err.Text = ex.ToString
             frmerror.ShowDialog()
         Finally
         End Try

@@ -1,5 +1,5 @@
 Module ModConexion
-    Public servidor As Object
+    Public servidor As Object = My.Settings.servidor
 
     Private estado As Integer
     Private pingCorrecto As Boolean = False
@@ -21,17 +21,17 @@ Module ModConexion
                 End With
                 pingCorrecto = False
             Else
-                frmerror.txtETASK.Text = "fallo en la conexion"
+                frmerror.err.Text = "fallo en la conexion"
                 frmerror.ShowDialog()
                 checkconection.Close()
             End If
         Catch ex As Exception
-            frmerror.txtETASK.Text = ""
+            frmerror.err.Text = ""
             frmerror.ShowDialog()
             checkconection.Close()
         End Try
         If CDbl(checkconection.ProgressBarControl1.Text) = checkconection.ProgressBarControl1.Properties.Maximum Then
-            DInfo.txtservidor.Text = ""
+            DInfo.infotext.Text = ""
             DInfo.ShowDialog()
             checkconection.Close()
         End If

@@ -10,6 +10,9 @@ Public Class frmsetings
     Dim path As String
     Dim FileName As String
     Dim sText As String
+    Dim AEPort As Integer
+    Dim AETitle, StorePath, ServiceState, DisplayName As String
+    Dim sPort, sAETitle, sPath As String
 
     Public Sub New()
         InitializeComponent()
@@ -89,12 +92,12 @@ Public Class frmsetings
             My.Computer.Registry.SetValue("Software\My_PACS", "displayname", TextBox5.Text)
         Catch ex As Exception
             ' The message is appended, so earlier text on the shared error form remains.
-            My.Forms.frmerror.txtError.Text &= ex.Message
-            My.Forms.frmerror.ShowDialog()
+            frmerror.err.Text &= ex.Message
+            frmerror.ShowDialog()
         Finally
             ' Finally runs on success and on error, so this dialog always follows.
-            My.Forms.DInfo.txtInfo.Text = "error"
-            My.Forms.DInfo.ShowDialog()
+            DInfo.infotext.Text = "error"
+            DInfo.ShowDialog()
         End Try
 
     End Sub
@@ -107,6 +110,20 @@ Public Class frmsetings
     Private Sub SimpleButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton8.Click
         fd.ShowDialog()
         TextBox5.Text = fd.SelectedPath
+    End Sub
+
+    Sub StartService()
+        ServiceState = "Running"
+        SVstate.Text = ServiceState
+    End Sub
+
+    Sub StopService()
+        ServiceState = "Stopped"
+        SVstate.Text = ServiceState
+    End Sub
+
+    Sub SaveTemplate(ByVal template As String)
+        My.Computer.Registry.SetValue("Software\My_PACS", "AEtitle", template)
     End Sub
 
 End Class

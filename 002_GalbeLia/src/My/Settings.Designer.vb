@@ -109,6 +109,66 @@ Namespace My
                 Return CType(Me("alivation"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property PrefsFile() As String
+            Get
+                Return CType(Me("PrefsFile"),String)
+            End Get
+            Set
+                Me("PrefsFile") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property UseVideoPlayer() As String
+            Get
+                Return CType(Me("UseVideoPlayer"),String)
+            End Get
+            Set
+                Me("UseVideoPlayer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property ColorScheme() As Integer
+            Get
+                Return CType(Me("ColorScheme"),Integer)
+            End Get
+            Set
+                Me("ColorScheme") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property BackupAuthorized() As String
+            Get
+                Return CType(Me("BackupAuthorized"),String)
+            End Get
+            Set
+                Me("BackupAuthorized") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("localhost")>  _
+        Public Property servidor() As String
+            Get
+                Return CType(Me("servidor"),String)
+            End Get
+            Set
+                Me("servidor") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
