@@ -1,0 +1,103 @@
+Imports System.Collections.Generic
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+Imports System.Resources
+Imports Microsoft.Win32
+Imports GalbeLia
+
+' The workstation's settings import/export, SCP settings, network window and server check, through their own handlers.
+Public Class SideWindows002Tests
+    Private ReadOnly seen As New List(Of String)
+    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
+    ' Runs action while a timer answers its modal windows: a file dialog gets path, any other one is closed.
+    Private Sub Answering(path As String, action As Action)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
+                                   seen.Add(f.GetType().Name)
+                                   Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   If name Is Nothing Then
+                                       f.Close()
+                                   Else
+                                       name.Text = path
+                                       CType(f.AcceptButton, IButtonControl).PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Sub Handle(form As Object, handler As String)
+        form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub ImportWritesTheIniToTheRegistryAndExportWritesAFadThatReadsBack()
+        Directory.CreateDirectory(folder)
+        Dim ini = Path.Combine(folder, "pac.ini"), fad = Path.Combine(folder, "settings.fad")
+        Using w As New ResourceWriter(ini)
+            For Each key In {"CLIENT:CONFIG_FILE", "SERVER:IP_ADDR", "SERVER:DB_DIR", "SERVER:DB_IMG_DIR", "SERVER:SYSTEM_TEMP_DIR", "CLIENT:LOGIN_LOGO", "CLIENT:CENTER_NAME"}
+                w.AddResource(key, key.ToLower())
+            Next
+        End Using
+        Answering(ini, Sub() Handle(New frmsettingsimport(), "frmsettingsimport_Load"))
+        Assert.Equal("server:ip_addr", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Server ip address", Nothing))
+        Assert.Equal("client:center_name", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\Global Configurations", "CentreName", Nothing))
+        Assert.Contains("MessageBoxForm", seen)
+
+        Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Selrelio\Settings", "gs_ReportPath", folder)
+        Answering(fad, Sub() Handle(New frmSettingsExport(), "btnExport_Click"))
+        Using r As New ResourceSet(fad)
+            Assert.Equal(folder, r.GetString("gs_ReportPath"))
+        End Using
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsLoadStopsAtTheKeyWithoutAHiveAndSaveReportsIt()
+        Dim f As New frmsetings()
+        Assert.IsType(Of ArgumentException)(Assert.Throws(Of TargetInvocationException)(Sub() Handle(f, "frmsetings_Load")).InnerException)
+        Assert.Equal("0", f.TextBox2.Text)
+        frmerror.err.Text = ""
+        f.TextBox2.Text = "104"
+        Answering(Nothing, Sub() Handle(f, "SimpleButton6_Click"))
+        Assert.Equal("104", f.TextBox2.Text)
+        Assert.NotEqual("", frmerror.err.Text)
+        Assert.Equal("error", DInfo.infotext.Text)
+        Assert.Equal({"frmerror", "DInfo"}, seen.Distinct())
+    End Sub
+
+    <Fact>
+    Public Sub NetworkWindowResolvesLocalhostAndShowsTheFailedDomainListing()
+        Dim f As New FrmNetwork()
+        Assert.Equal("127.0.0.1", f.GetIPAddress("localhost"))
+        frmerror.err.Text = ""
+        Answering(Nothing, Sub() Handle(f, "loadallcomputer"))
+        Assert.Contains("frmerror", seen)
+        Assert.Empty(f.TreeView1.Nodes)
+        Assert.NotEqual("", frmerror.err.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ConnectionCheckCountsTwoPingsThenReportsAnUnknownServer()
+        ModConexion.servidor = "127.0.0.1"
+        ModConexion.ComprobarConexion()
+        Dim window = GalbeLia.My.MyProject.Forms.checkconection
+        Assert.Equal("1", window.ProgressBarControl1.Text)
+        Answering(Nothing, Sub() ModConexion.ComprobarConexion())
+        Assert.True(window.IsDisposed)
+        Assert.Equal({"DInfo"}, seen.Distinct())
+
+        ModConexion.servidor = "nohost.invalid"
+        Answering(Nothing, Sub() ModConexion.ComprobarConexion())
+        Assert.Contains("frmerror", seen)
+        Assert.Equal("", frmerror.err.Text)
+    End Sub
+End Class
