@@ -1,12 +1,4 @@
 ' The side windows that the handlers open and that no file held: plain forms with only the members their callers use.
-Public Class FrmNetworkBrowser : Inherits Form
-    Friend LstFiles As New ListBox With {.Dock = DockStyle.Fill}
-
-    Public Sub New()
-        Controls.Add(LstFiles)
-    End Sub
-End Class
-
 Public Class FrmIncomingSCP : Inherits Form
     Friend sd As Boolean
 End Class
