@@ -31,6 +31,20 @@ Namespace My.Resources
             End Set
         End Property
         
+        Friend ReadOnly Property Selection() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Selection", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Template() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Template", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
         Friend ReadOnly Property gearheart() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("gearheart", resourceCulture)
