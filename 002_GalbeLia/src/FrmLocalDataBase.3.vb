@@ -14,18 +14,18 @@ Partial Public Class FrmLocalDataBase
                 frmDicom.axDicomViewer.DCMbestFitZoom = True
             Catch ex As Exception
             End Try
-            frmDicom.axDicomViewer.DCMcolorScheme = ColorScheme
+            frmDicom.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
             frmDicom.axDicomViewer.DCMfilename = txtPath.Text
             If My.Computer.Clipboard.ContainsImage() Then
                 ClipboardImage = My.Computer.Clipboard.GetImage()
             End If
             Try
                 CurrentImage = ClipboardImage
-                frmDicom.BarResolutionX.Caption = ""
-                frmDicom.BarResolutionX.Caption = CStr(CurrentImage.HorizontalResolution)
-                frmDicom.BarResolutionY.Caption = CStr(CurrentImage.VerticalResolution)
-                frmDicom.BarImageWidth.Caption = CStr(CurrentImage.Width)
-                frmDicom.BarImageHeight.Caption = CStr(CurrentImage.Height)
+                frmDicom.BarStaticItem4.Caption = ""
+                frmDicom.BarStaticItem4.Caption = CStr(CurrentImage.HorizontalResolution)
+                frmDicom.BarStaticItem5.Caption = CStr(CurrentImage.VerticalResolution)
+                frmDicom.BarStaticItem6.Caption = CStr(CurrentImage.Width)
+                frmDicom.BarStaticItem30.Caption = CStr(CurrentImage.Height)
             Catch ex As Exception
             End Try
         Else

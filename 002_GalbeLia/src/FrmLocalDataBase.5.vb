@@ -25,14 +25,14 @@ Partial Class FrmLocalDataBase
             ' This reads the control's zoom after the file and best-fit are set, so the zoom box
             ' shows the percentage in effect at that point.
             dicomSender.barzoom.EditValue = dicomSender.axDicomViewer.DCMzoomPct
-            dicomSender.axDicomViewer.DCMcolorScheme = DicomDefaults.ColorScheme
+            dicomSender.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
             dicomSender.axDicomViewer.DCMbestFitZoom = True
             Dim copyHeader As Boolean = True
             copyHeader = dicomSender.axDicomViewer.DCMcopyHeader2Clipboard
             ' CBool treats a stored scheme of zero as off, so the index is only replaced for a
             ' non-zero setting. This runs after the viewer's colour scheme was assigned above.
             If CBool(My.Settings.ColorScheme) Then
-                DicomDefaults.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
+                AppGlobals.State.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
             End If
             dicomSender.ShowDialog()
         End If
@@ -104,7 +104,7 @@ Partial Class FrmLocalDataBase
     End Sub
 
     Private Sub defaultdicomsettings(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        frmDicomSettings.Show()
+        frmsetings.Show()
     End Sub
 
     Private Sub LoadUpLogs(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnError.ItemClick
@@ -149,12 +149,12 @@ Partial Class FrmLocalDataBase
             dicomSender.axDicomViewer.DCMfilename = txtPath.Text
             dicomSender.axDicomViewer.DCMbestFitZoom = True
             dicomSender.barzoom.EditValue = dicomSender.axDicomViewer.DCMzoomPct
-            dicomSender.axDicomViewer.DCMcolorScheme = DicomDefaults.ColorScheme
+            dicomSender.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
             dicomSender.axDicomViewer.DCMbestFitZoom = True
             Dim copyHeader As Boolean = True
             copyHeader = dicomSender.axDicomViewer.DCMcopyHeader2Clipboard
             If CBool(My.Settings.ColorScheme) Then
-                DicomDefaults.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
+                AppGlobals.State.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
             End If
 
             Try

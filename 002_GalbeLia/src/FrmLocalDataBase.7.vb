@@ -100,4 +100,8 @@ Partial Public Class FrmLocalDataBase
     Private Sub centerMe(ByVal form As Form)
         form.Location = New Point((Screen.PrimaryScreen.WorkingArea.Width - form.Width) \ 2, (Screen.PrimaryScreen.WorkingArea.Height - form.Height) \ 2)
     End Sub
+
+    Private Sub OpenIncomingSCP()
+        FrmIncomingSCP.Show()
+    End Sub
 End Class
