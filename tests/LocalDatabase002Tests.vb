@@ -181,6 +181,7 @@ Public Class LocalDatabase002Tests
     Public Sub ClosingSavesTheImportedStudies()
         Click("btnBrowse_Click", Function(d) Cancel(Sub() form.OpenFileDialog1.FileName = Header("a.dcm", "DOE^JANE", "ACC2", "2.1")))
         form.Close()
+        Assert.True(form.IsDisposed)
         Assert.Equal("DOE^JANE", Run("select Patient_Name from Study where Accession_No = 'ACC2'"))
         Assert.Equal(images, Run("select SeriesStorage from Series where StudyKey = 'ACC2'"))
         Assert.Equal(3L, Run("select count(*) from DCMFile"))

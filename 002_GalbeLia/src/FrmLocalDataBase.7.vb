@@ -30,7 +30,9 @@ Partial Public Class FrmLocalDataBase
         If series Is Nothing Then
             series = DataBaseDataSet1.Series.AddSeriesRow(study(DataBaseDataSet1.Study.Patient_IDColumn).ToString(), study(DataBaseDataSet1.Study.ModalityColumn).ToString(), seriesId, "" & SegmentExtractor.ExtractUnsignedSegment(header), "" & SegmentExtractor.ExtractFourteenthSegment(header), "0", CStr(AxezDICOMX1.DCMimageSlices), ImportFileName, study, Path.GetDirectoryName(ImportFileName))
         End If
-        DataBaseDataSet1.DCMFile.AddDCMFileRow(series, ImportFileName)
+        If Not series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Any(Function(f) f(DataBaseDataSet1.DCMFile.FPathColumn).Equals(ImportFileName)) Then
+            DataBaseDataSet1.DCMFile.AddDCMFileRow(series, ImportFileName)
+        End If
         series.Image_Number = CStr(series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Length)
     End Sub
 

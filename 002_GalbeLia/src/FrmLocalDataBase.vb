@@ -257,7 +257,6 @@ Partial Public Class FrmLocalDataBase
         '
         'txtDatabaseName
         '
-        Me.txtDatabaseName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource1, "", True))
         Me.txtDatabaseName.Location = New System.Drawing.Point(1075, 285)
         Me.txtDatabaseName.Name = "txtDatabaseName"
         Me.txtDatabaseName.Size = New System.Drawing.Size(100, 20)
@@ -308,7 +307,6 @@ Partial Public Class FrmLocalDataBase
         '
         'TextBox2
         '
-        Me.TextBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource1, "", True))
         Me.TextBox2.Location = New System.Drawing.Point(3, 294)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(591, 20)
@@ -411,7 +409,6 @@ Partial Public Class FrmLocalDataBase
         '
         'TextBox3
         '
-        Me.TextBox3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource2, "", True))
         Me.TextBox3.Location = New System.Drawing.Point(105, 46)
         Me.TextBox3.Margin = New System.Windows.Forms.Padding(2)
         Me.TextBox3.Name = "TextBox3"
@@ -420,7 +417,6 @@ Partial Public Class FrmLocalDataBase
         '
         'TextBox4
         '
-        Me.TextBox4.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource2, "", True))
         Me.TextBox4.Location = New System.Drawing.Point(260, 46)
         Me.TextBox4.Margin = New System.Windows.Forms.Padding(2)
         Me.TextBox4.Name = "TextBox4"
@@ -429,7 +425,6 @@ Partial Public Class FrmLocalDataBase
         '
         'TextBox5
         '
-        Me.TextBox5.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource1, "", True))
         Me.TextBox5.Location = New System.Drawing.Point(343, 48)
         Me.TextBox5.Margin = New System.Windows.Forms.Padding(2)
         Me.TextBox5.Name = "TextBox5"
@@ -468,7 +463,6 @@ Partial Public Class FrmLocalDataBase
         '
         'TextBox6
         '
-        Me.TextBox6.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.BindingSource2, "", True))
         Me.TextBox6.Location = New System.Drawing.Point(181, 46)
         Me.TextBox6.Margin = New System.Windows.Forms.Padding(2)
         Me.TextBox6.Name = "TextBox6"
