@@ -9,13 +9,13 @@ Partial Public Class frmDicom
     ''' The Else branch turns the overlay off whenever the check item reads unchecked, so the
     ''' control follows the check state.
     ''' </summary>
-    Private Sub ToggleOverlay(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ToggleOverlay(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles OverlayCheck.ItemClick
         Try
-            If GetGridCheck.Checked Then
-                Me.AxezDICOMX1.DCMoverlayOn = True
+            If OverlayCheck.Checked Then
+                Me.DicomViewerControl.DCMoverlayOn = True
             Else
-                GetGridCheck.Checked = False
-                Me.AxezDICOMX1.DCMoverlayOn = False
+                OverlayCheck.Checked = False
+                Me.DicomViewerControl.DCMoverlayOn = False
             End If
         Catch ex As Exception
         End Try
@@ -25,16 +25,16 @@ Partial Public Class frmDicom
     ''' Loads a file picked in the dialog, fits it to the view and fills the four header fields from
     ''' the header text.
     ''' </summary>
-    Private Sub OpenImage(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub OpenImage(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Try
-            If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-                AxezDICOMX1.DCMfilename = OpenFileDialog1.FileName
-                Me.AxezDICOMX1.DCMbestFitZoom = True
+            If OpenDialog.ShowDialog() = DialogResult.OK Then
+                DicomViewerControl.DCMfilename = OpenDialog.FileName
+                Me.DicomViewerControl.DCMbestFitZoom = True
                 ' Best fit works out its own percentage, so it is read back here to keep the zoom
                 ' editor showing what is on screen.
-                ZoomValue.EditValue = Me.AxezDICOMX1.DCMzoomPct
+                ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                 Dim hdr As Boolean = True
-                hdr = AxezDICOMX1.DCMcopyHeader2Clipboard
+                hdr = DicomViewerControl.DCMcopyHeader2Clipboard
                 ' The header reaches this form only through the clipboard. If the clipboard holds
                 ' no text, copftest keeps its earlier value, so the fields can show the header of
                 ' the previous file.
@@ -55,20 +55,20 @@ Partial Public Class frmDicom
         End Try
     End Sub
 
-    Private Sub ToggleBestFitZoom(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        If Not Me.AxezDICOMX1.DCMbestFitZoom Then
-            Me.AxezDICOMX1.DCMbestFitZoom = True
-            ZoomValue.EditValue = Me.AxezDICOMX1.DCMzoomPct
+    Private Sub ToggleBestFitZoom(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem11.ItemClick
+        If Not Me.DicomViewerControl.DCMbestFitZoom Then
+            Me.DicomViewerControl.DCMbestFitZoom = True
+            ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
         Else
-            Me.AxezDICOMX1.DCMbestFitZoom = False
+            Me.DicomViewerControl.DCMbestFitZoom = False
         End If
     End Sub
 
-    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         End
     End Sub
 
-    Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         End
         If System.Windows.Forms.Application.OpenForms.Count() = 1 Then
             System.Windows.Forms.Application.Exit()
@@ -80,7 +80,7 @@ Partial Public Class frmDicom
     ''' Startup needs a command-line argument shaped as "path^token". Without one, or with a token
     ''' other than p_Blackbox_Code, the process ends before the form shows.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim b As Bitmap = My.Resources.gearheart
             Me.Icon = Icon.FromHandle(b.GetHicon())
@@ -97,12 +97,12 @@ Partial Public Class frmDicom
                     End If
                     ViewerState.uricommandline = words(0)
                     CachedTextFour = ViewerState.uricommandline
-                    AxezDICOMX1.DCMfilename = words(0)
-                    AxezDICOMX1.DCMfilename = CachedTextFour
-                    Me.AxezDICOMX1.DCMbestFitZoom = True
-                    ZoomValue.EditValue = Me.AxezDICOMX1.DCMzoomPct
+                    DicomViewerControl.DCMfilename = words(0)
+                    DicomViewerControl.DCMfilename = CachedTextFour
+                    Me.DicomViewerControl.DCMbestFitZoom = True
+                    ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                     Dim hdr As Boolean = True
-                    hdr = AxezDICOMX1.DCMcopyHeader2Clipboard
+                    hdr = DicomViewerControl.DCMcopyHeader2Clipboard
                     If My.Computer.Clipboard.ContainsText = True Then
                         ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                     End If
@@ -117,14 +117,14 @@ Partial Public Class frmDicom
                     MsgBox(p_Launch_Error)
                     End
                 End If
-                Me.AxezDICOMX1.DCMbestFitZoom = True
-                ZoomValue.EditValue = Me.AxezDICOMX1.DCMzoomPct
+                Me.DicomViewerControl.DCMbestFitZoom = True
+                ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                 ' The stored scheme is applied before it is read back into loadme further down, so
                 ' a scheme chosen earlier survives the reload.
-                Me.AxezDICOMX1.DCMcolorScheme = ViewerState.loadme
-                AxezDICOMX1.DCMbestFitZoom = True
+                Me.DicomViewerControl.DCMcolorScheme = ViewerState.loadme
+                DicomViewerControl.DCMbestFitZoom = True
                 Dim hdr2 As Boolean = True
-                hdr2 = AxezDICOMX1.DCMcopyHeader2Clipboard
+                hdr2 = DicomViewerControl.DCMcopyHeader2Clipboard
                 If My.Computer.Clipboard.ContainsText = True Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
@@ -134,14 +134,14 @@ Partial Public Class frmDicom
 
             BarStaticItem40.Caption = ViewerState.MyDocumentFolder
             BarStaticItem52.Caption = CStr(ViewerState.APPTITLE_XRAY)
-            AxezDICOMX1.DCMbestFitZoom = True
-            AxezDICOMX1.DCMtoolbar = False
-            ZoomValue.EditValue = Me.AxezDICOMX1.DCMzoomPct
+            DicomViewerControl.DCMbestFitZoom = True
+            DicomViewerControl.DCMtoolbar = False
+            ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
             ' This is the same value SetToolPan sets, so pan is the starting tool.
-            AxezDICOMX1.DCMtool = 4
-            AxezDICOMX1.DCMoverlayOn = False
-            ViewerState.loadme = AxezDICOMX1.DCMcolorScheme
-            OpenFileDialog1.FileName = ""
+            DicomViewerControl.DCMtool = 4
+            DicomViewerControl.DCMoverlayOn = False
+            ViewerState.loadme = DicomViewerControl.DCMcolorScheme
+            OpenDialog.FileName = ""
             ' My.Application.Info.DirectoryPath has no trailing separator, so p_Help_File has to
             ' begin with one.
             HelpProvider1.HelpNamespace =
@@ -159,71 +159,71 @@ Partial Public Class frmDicom
     ''' Each scheme handler stores the scheme in ViewerState.loadme so that OnFormLoad can apply it
     ''' again.
     ''' </summary>
-    Private Sub SetGrayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMcolorScheme = 1
-        Me.AxezDICOMX1.DCMoverlayColor = 0
+    Private Sub SetGrayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem30.ItemClick
+        Me.DicomViewerControl.DCMcolorScheme = 1
+        Me.DicomViewerControl.DCMoverlayColor = 0
         ' CachedTextOne is set only here, so the info dialog shows it empty until the gray scheme
         ' has been chosen.
         CachedTextOne = sender.ToString
-        ViewerState.loadme = AxezDICOMX1.DCMcolorScheme
+        ViewerState.loadme = DicomViewerControl.DCMcolorScheme
     End Sub
 
-    Private Sub SetDefaultScheme(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMcolorScheme = 2
-        Me.AxezDICOMX1.DCMoverlayColor = 0
-        ViewerState.loadme = AxezDICOMX1.DCMcolorScheme
+    Private Sub SetDefaultScheme(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem31.ItemClick
+        Me.DicomViewerControl.DCMcolorScheme = 2
+        Me.DicomViewerControl.DCMoverlayColor = 0
+        ViewerState.loadme = DicomViewerControl.DCMcolorScheme
     End Sub
 
-    Private Sub SetOverlayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMcolorScheme = -2
-        Me.AxezDICOMX1.DCMoverlayColor = 1
-        ViewerState.loadme = AxezDICOMX1.DCMcolorScheme
+    Private Sub SetOverlayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem32.ItemClick
+        Me.DicomViewerControl.DCMcolorScheme = -2
+        Me.DicomViewerControl.DCMoverlayColor = 1
+        ViewerState.loadme = DicomViewerControl.DCMcolorScheme
     End Sub
 
-    Private Sub SetToolPan(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        AxezDICOMX1.DCMtool = 4
+    Private Sub SetToolPan(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem25.ItemClick
+        DicomViewerControl.DCMtool = 4
     End Sub
 
-    Private Sub SetToolZoom(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        AxezDICOMX1.DCMtool = 3
+    Private Sub SetToolZoom(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem26.ItemClick
+        DicomViewerControl.DCMtool = 3
 
     End Sub
 
-    Private Sub SetToolWindow(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        AxezDICOMX1.DCMtool = 1
+    Private Sub SetToolWindow(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem27.ItemClick
+        DicomViewerControl.DCMtool = 1
     End Sub
 
-    Private Sub SetToolMeasure(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        AxezDICOMX1.DCMtool = 2
+    Private Sub SetToolMeasure(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem28.ItemClick
+        DicomViewerControl.DCMtool = 2
     End Sub
 
-    Private Sub SetToolRoi(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        AxezDICOMX1.DCMtool = 5
+    Private Sub SetToolRoi(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem29.ItemClick
+        DicomViewerControl.DCMtool = 5
     End Sub
 
-    Private Sub ShowImageInfo(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        info.tbfilename.Text = Me.AxezDICOMX1.DCMfilename
+    Private Sub ShowImageInfo(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem39.ItemClick
+        ConfigForm.Imagepath.Text = Me.DicomViewerControl.DCMfilename
         ' More than two slices shows the mosaic-slices label; two or fewer shows "Entire
         ' Collection".
-        If Me.AxezDICOMX1.DCMimageSlices > 2 Then
-            info.tbcom3.Text = p_AxezDICOMX1_DCMmosaicSlices
+        If Me.DicomViewerControl.DCMimageSlices > 2 Then
+            ConfigForm.CineMode.Text = p_AxezDICOMX1_DCMmosaicSlices
         Else
-            info.tbcom3.Text = "Entire Collection"
+            ConfigForm.CineMode.Text = "Entire Collection"
         End If
-        If Me.AxezDICOMX1.DCMbestFitZoom Then
-            info.tbbestfit.Text = p_frmDicom_Image_Loaded
+        If Me.DicomViewerControl.DCMbestFitZoom Then
+            ConfigForm.Bestfit.Text = p_frmDicom_Image_Loaded
         Else
-            info.tbbestfit.Text = p_frmDicom_Image_Not_Loaded
+            ConfigForm.Bestfit.Text = p_frmDicom_Image_Not_Loaded
         End If
-        info.tbtotalimages.Text = Me.AxezDICOMX1.DCMimageSlices
-        info.tbdisplayes.Text = Me.AxezDICOMX1.DCMslice
-        info.tbcols.Text = CachedTextOne
-        info.tbrows.Text = Me.AxezDICOMX1.DCMmosaicRows
-        info.TextBox4.Text = Me.AxezDICOMX1.DCMmosaicCols
-        info.ShowDialog()
+        ConfigForm.TotalFrames.Text = Me.DicomViewerControl.DCMimageSlices
+        ConfigForm.currentFrame.Text = Me.DicomViewerControl.DCMslice
+        ConfigForm.colorscheme.Text = CachedTextOne
+        ConfigForm.rows.Text = Me.DicomViewerControl.DCMmosaicRows
+        ConfigForm.cols.Text = Me.DicomViewerControl.DCMmosaicCols
+        ConfigForm.ShowDialog()
     End Sub
 
-    Private Sub OpenHelpFolder(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub OpenHelpFolder(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles Btnhelp.ItemClick
         Try
             Process.Start(My.Application.Info.DirectoryPath & p_Help_File)
         Catch ex As Exception
@@ -237,12 +237,12 @@ Partial Public Class frmDicom
     ''' <summary>
     ''' Copies the header when the header is shown, and the image otherwise.
     ''' </summary>
-    Private Sub CopyOnShowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub CopyOnShowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem23.ItemClick
         Dim test2 As Boolean
-        If Me.AxezDICOMX1.DCMshowHeader = True Then
-            test2 = AxezDICOMX1.DCMcopyHeader2Clipboard
+        If Me.DicomViewerControl.DCMshowHeader = True Then
+            test2 = DicomViewerControl.DCMcopyHeader2Clipboard
         Else
-            test2 = AxezDICOMX1.DCMcopyImage2Clipboard
+            test2 = DicomViewerControl.DCMcopyImage2Clipboard
         End If
     End Sub
 
@@ -250,102 +250,102 @@ Partial Public Class frmDicom
     ''' Every layout resets the slice range to 1 through 9999, so an earlier custom range never
     ''' carries over.
     ''' </summary>
-    Private Sub SetMosaic1x1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 1
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 1
+    Private Sub SetMosaic1x1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem13.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 1
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 1
     End Sub
 
-    Private Sub SetMosaic1x2(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 1
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 2
+    Private Sub SetMosaic1x2(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem14.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 1
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 2
     End Sub
 
-    Private Sub SetMosaic2x2(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 2
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 2
+    Private Sub SetMosaic2x2(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem15.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 2
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 2
     End Sub
 
-    Private Sub SetMosaic3x3(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 3
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 3
+    Private Sub SetMosaic3x3(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem16.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 3
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 3
     End Sub
 
-    Private Sub SetMosaic4x4(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 4
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 4
+    Private Sub SetMosaic4x4(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem17.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 4
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 4
     End Sub
 
-    Private Sub SetMosaic5x5(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub SetMosaic5x5(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem18.ItemClick
 
-        Me.AxezDICOMX1.DCMmosaicRows = 5
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 5
+        Me.DicomViewerControl.DCMmosaicRows = 5
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 5
     End Sub
 
-    Private Sub SetMosaic6x6(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 6
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 6
+    Private Sub SetMosaic6x6(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem19.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 6
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 6
     End Sub
 
-    Private Sub SetMosaic7x7(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 7
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 7
+    Private Sub SetMosaic7x7(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem20.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 7
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 7
     End Sub
 
-    Private Sub SetMosaic8x8(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        Me.AxezDICOMX1.DCMmosaicRows = 8
-        Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-        Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-        Me.AxezDICOMX1.DCMmosaicCols = 8
+    Private Sub SetMosaic8x8(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem21.ItemClick
+        Me.DicomViewerControl.DCMmosaicRows = 8
+        Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+        Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+        Me.DicomViewerControl.DCMmosaicCols = 8
     End Sub
 
-    Private Sub ApplyCustomMosaic(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ApplyCustomMosaic(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem22.ItemClick
         ' An empty row or column box shows the user-error dialog and leaves the layout as it was.
         ' Any other text is converted implicitly when it is assigned below.
-        If ((TEXTBOXR.EditValue = "") Or (TEXTBOXC.EditValue = "")) Then
+        If ((RowsEdit.EditValue = "") Or (ColsEdit.EditValue = "")) Then
             DInfo.infotext.Text = p_User_Error
             DInfo.ShowDialog()
         Else
-            Me.AxezDICOMX1.DCMmosaicRows = TEXTBOXR.EditValue
-            Me.AxezDICOMX1.DCMmosaicFirstSlice = 1
-            Me.AxezDICOMX1.DCMmosaicLastSlice = 9999
-            Me.AxezDICOMX1.DCMmosaicCols = TEXTBOXC.EditValue
+            Me.DicomViewerControl.DCMmosaicRows = RowsEdit.EditValue
+            Me.DicomViewerControl.DCMmosaicFirstSlice = 1
+            Me.DicomViewerControl.DCMmosaicLastSlice = 9999
+            Me.DicomViewerControl.DCMmosaicCols = ColsEdit.EditValue
         End If
         Return
     End Sub
 
-    Private Sub OnZoomEditorChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnZoomEditorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomBarEdit.EditValueChanged
         Try
             ' Best fit is cleared first so the manual percentage set next is the one that applies.
-            If Me.AxezDICOMX1.DCMbestFitZoom Then
-                Me.AxezDICOMX1.DCMbestFitZoom = False
+            If Me.DicomViewerControl.DCMbestFitZoom Then
+                Me.DicomViewerControl.DCMbestFitZoom = False
             End If
-            Me.AxezDICOMX1.DCMzoomPct = ZoomValue.EditValue
+            Me.DicomViewerControl.DCMzoomPct = ZoomBarEdit.EditValue
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub OnZoomItemClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub OnZoomItemClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ZoomBarEdit.ItemClick
         Try
-            If Me.AxezDICOMX1.DCMbestFitZoom Then
-                Me.AxezDICOMX1.DCMbestFitZoom = False
+            If Me.DicomViewerControl.DCMbestFitZoom Then
+                Me.DicomViewerControl.DCMbestFitZoom = False
             End If
-            Me.AxezDICOMX1.DCMzoomPct = ZoomValue.EditValue
+            Me.DicomViewerControl.DCMzoomPct = ZoomBarEdit.EditValue
         Catch ex As Exception
         End Try
     End Sub
@@ -353,35 +353,35 @@ Partial Public Class frmDicom
     ''' <summary>
     ''' The control goes back to slice 1, while the track bar is moved to 0 only when it is above 1.
     ''' </summary>
-    Private Sub ResetSliceIndex(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ResetSliceIndex(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem34.ItemClick
         Try
-            Me.AxezDICOMX1.DCMslice = 1
-            If TrackBar1.Value > 1 Then
-                TrackBar1.Value = 0
+            Me.DicomViewerControl.DCMslice = 1
+            If NavigationSlice.Value > 1 Then
+                NavigationSlice.Value = 0
             End If
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub PreviousSlice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub PreviousSlice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem35.ItemClick
         Try
             ' There is no bound check here. An out-of-range slice or track bar value throws into
             ' the empty Catch.
-            Me.AxezDICOMX1.DCMslice = Me.AxezDICOMX1.DCMslice - 1
+            Me.DicomViewerControl.DCMslice = Me.DicomViewerControl.DCMslice - 1
             ' The track bar moves only when its value is above 1, so at 0 or 1 it stays put while
             ' the slice still changes.
-            If TrackBar1.Value > 1 Then
-                TrackBar1.Value = TrackBar1.Value - 1
+            If NavigationSlice.Value > 1 Then
+                NavigationSlice.Value = NavigationSlice.Value - 1
             End If
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub NextSlice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub NextSlice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem36.ItemClick
         Try
-            Me.AxezDICOMX1.DCMslice = Me.AxezDICOMX1.DCMslice + 1
-            If TrackBar1.Value > 1 Then
-                TrackBar1.Value = TrackBar1.Value + 1
+            Me.DicomViewerControl.DCMslice = Me.DicomViewerControl.DCMslice + 1
+            If NavigationSlice.Value > 1 Then
+                NavigationSlice.Value = NavigationSlice.Value + 1
             End If
         Catch ex As Exception
         End Try

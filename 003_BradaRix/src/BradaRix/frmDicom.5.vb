@@ -7,25 +7,25 @@ Partial Public Class frmDicom
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
     ''' <summary>
-    ''' Loads the file picked in cmbDicom and fills the header boxes from it. Any exception is
+    ''' Loads the file picked in Filelist and fills the header boxes from it. Any exception is
     ''' swallowed, so a failure leaves the boxes as far as they got.
     ''' </summary>
-    Private Sub PopulateHeaderFields(sender As Object, e As EventArgs)
+    Private Sub PopulateHeaderFields(sender As Object, e As EventArgs) Handles Filelist.SelectedIndexChanged
         Try
-            dcm.DCMfilename = cmbDicom.SelectedItem.ToString()
+            DicomViewerControl.DCMfilename = Filelist.SelectedItem.ToString()
 
-            ' Best fit is switched on before the zoom is read, so tbZoomPct shows the fitted
+            ' Best fit is switched on before the zoom is read, so ZoomBarEdit shows the fitted
             ' percentage.
-            dcm.DCMbestFitZoom = True
-            tbZoomPct.EditValue = dcm.DCMzoomPct
+            DicomViewerControl.DCMbestFitZoom = True
+            ZoomBarEdit.EditValue = DicomViewerControl.DCMzoomPct
             ' Reapplies the scheme kept in loadme, so a reset or chosen scheme carries
             ' over to each newly loaded file.
-            dcm.DCMcolorScheme = loadme
+            DicomViewerControl.DCMcolorScheme = loadme
 
             Dim retcode As Boolean = True
             ' The header reaches this form only through the clipboard. The return value is not
             ' checked.
-            retcode = dcm.DCMcopyHeader2Clipboard
+            retcode = DicomViewerControl.DCMcopyHeader2Clipboard
 
             ' If the clipboard holds no text, ClipboardText keeps its earlier value, and that earlier
             ' text is what gets parsed.
@@ -197,31 +197,31 @@ Partial Public Class frmDicom
     ''' The reset value is stored in the global as well, so the next file loaded in
     ''' PopulateHeaderFields keeps it.
     ''' </summary>
-    Private Sub ResetColorScheme(sender As Object, e As ItemClickEventArgs)
-        dcm.DCMoverlayColor = 1
-        dcm.DCMcolorScheme = -1
-        loadme = dcm.DCMcolorScheme
+    Private Sub ResetColorScheme(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem33.ItemClick
+        DicomViewerControl.DCMoverlayColor = 1
+        DicomViewerControl.DCMcolorScheme = -1
+        loadme = DicomViewerControl.DCMcolorScheme
     End Sub
 
-    Private Sub LaunchExternalTool(sender As Object, e As ItemClickEventArgs)
+    Private Sub LaunchExternalTool(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem40.ItemClick
         ' Shell returns at once without waiting for the editor to close.
         Shell("notepad C:\MimetixSoftware\Help\Viewer\Dicom_Info_Pane_Help.rtf", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub HandlePlaceholderItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub HandlePlaceholderItemClick(sender As Object, e As ItemClickEventArgs) Handles BarStaticItem40.ItemClick
 
     End Sub
 
-    Private Sub rbdgb_Magnification_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub rbdgb_Magnification_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem12.ItemClick
 
     End Sub
 
     ''' <summary>
-    ''' Validate commits the focused control's value before cmbList1 ends its edit.
+    ''' Validate commits the focused control's value before StudyBindingSource ends its edit.
     ''' </summary>
-    Private Sub CommitPendingEdits(sender As Object, e As EventArgs)
+    Private Sub CommitPendingEdits(sender As Object, e As EventArgs) Handles StudyBindingNavigatorSaveItem.Click
         Me.Validate()
-        cmbList1.EndEdit()
+        StudyBindingSource.EndEdit()
 
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class frmDicom
     ''' Re-parses the stored HeaderText without touching the clipboard. Raw extractor results are
     ''' shown, with no missing-field messages, and txtSeriesInstanceUID is left as it is.
     ''' </summary>
-    Private Sub RefreshHeaderDisplay(sender As Object, e As EventArgs)
+    Private Sub RefreshHeaderDisplay(sender As Object, e As EventArgs) Handles DicomViewerControl.Click
         Try
             txtReferencedImageSequence.Text = SegmentExtractor.ExtractThirdSegment(HeaderText)
 
@@ -259,9 +259,9 @@ Partial Public Class frmDicom
 
             txtPatientOrientation.Text = "" & SegmentExtractor.ExtractNineteenthSegment(HeaderText)
 
-            txtWindowWidth.Text = "Image Presentation Oreintation:" & dcm.DCMzoomPct
+            txtWindowWidth.Text = "Image Presentation Oreintation:" & DicomViewerControl.DCMzoomPct
             ' Shows width then centre; for example, 400 and 40 give "...400:40".
-            txtWindowCenter.Text = "Image Bit Depth and Contrast Information:" & dcm.DCMwinWidth & ":" & dcm.DCMwinCenter
+            txtWindowCenter.Text = "Image Bit Depth and Contrast Information:" & DicomViewerControl.DCMwinWidth & ":" & DicomViewerControl.DCMwinCenter
         Catch ex As Exception
         End Try
     End Sub
@@ -271,18 +271,18 @@ Partial Public Class frmDicom
     ''' it. PopulateHeaderFields, if it handles that change, switches to best-fit zoom and the
     ''' global scheme.
     ''' </summary>
-    Private Sub SyncFrameSelection(sender As Object, e As EventArgs)
+    Private Sub SyncFrameSelection(sender As Object, e As EventArgs) Handles speCurrentDICOM.ValueChanged
         Try
-            Dim Color As Integer = dcm.DCMcolorScheme
+            Dim Color As Integer = DicomViewerControl.DCMcolorScheme
             Dim Zoom As Integer
-            Dim Tool As Integer = dcm.DCMtool
-            Zoom = dcm.DCMzoomPct
+            Dim Tool As Integer = DicomViewerControl.DCMtool
+            Zoom = DicomViewerControl.DCMzoomPct
             ' The spin edit counts from 1 and the combo from 0, so a value of 3 selects index 2.
             ' An out-of-range value throws before anything is restored.
-            cmbDicom.SelectedIndex = CInt(speCurrentDICOM.Value - 1)
-            dcm.DCMcolorScheme = Color
-            dcm.DCMtool = Tool
-            dcm.DCMzoomPct = Zoom
+            Filelist.SelectedIndex = CInt(speCurrentDICOM.Value - 1)
+            DicomViewerControl.DCMcolorScheme = Color
+            DicomViewerControl.DCMtool = Tool
+            DicomViewerControl.DCMzoomPct = Zoom
         Catch ex As Exception
         End Try
     End Sub

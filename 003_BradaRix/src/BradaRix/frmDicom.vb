@@ -343,6 +343,32 @@ Partial Public Class frmDicom
     Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
     Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
 
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReferencedImageSequence As System.Windows.Forms.TextBox
+    Friend WithEvents txtSeriesInstanceUID As System.Windows.Forms.TextBox
+    Friend WithEvents txtSeriesNumber As System.Windows.Forms.TextBox
+    Friend WithEvents txtImageType As System.Windows.Forms.TextBox
+    Friend WithEvents txtXCineRateAve As System.Windows.Forms.TextBox
+    Friend WithEvents txtModality As System.Windows.Forms.TextBox
+    Friend WithEvents txtBodyPartExamined As System.Windows.Forms.TextBox
+    Friend WithEvents txtProtocolName As System.Windows.Forms.TextBox
+    Friend WithEvents txtAccessNumber As System.Windows.Forms.TextBox
+    Friend WithEvents txtSeriesDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtSeriesTime As System.Windows.Forms.TextBox
+    Friend WithEvents txtActualCardiacTriggerTimePriortoRPeak As System.Windows.Forms.TextBox
+    Friend WithEvents txtLongitudinalPosition As System.Windows.Forms.TextBox
+    Friend WithEvents txtPatientOrientation As System.Windows.Forms.TextBox
+    Friend WithEvents txtWindowWidth As System.Windows.Forms.TextBox
+    Friend WithEvents txtWindowCenter As System.Windows.Forms.TextBox
+    Friend WithEvents prg1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents speCurrentDICOM As System.Windows.Forms.NumericUpDown
+    Friend WithEvents bbSlideShowStart As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem40 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem52 As DevExpress.XtraBars.BarStaticItem
+
 #End Region
 
     Private CachedTextTwo As String
@@ -352,5 +378,105 @@ Partial Public Class frmDicom
     ''' Public and writable from outside the form, and Nothing until assigned.
     ''' </summary>
     Public info1 As String
+
+    Friend Function DS() As Boolean
+        Return Licensing.ViewerState.IsDemoVersion
+    End Function
+
+    Friend Function GetPanButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem25
+    End Function
+
+    Friend Function GetZoomButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem26
+    End Function
+
+    Friend Function GetMagnifyButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem12
+    End Function
+
+    Friend Function GetRotateButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem27
+    End Function
+
+    Friend Function GetMeasureButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem28
+    End Function
+
+    Friend Function GetAnnotateButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem29
+    End Function
+
+    Friend Function GetInvertButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem32
+    End Function
+
+    Friend Function GetFlipButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem36
+    End Function
+
+    Friend Function GetResetButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem33
+    End Function
+
+    Friend Function GetCineButton() As DevExpress.XtraBars.BarButtonItem
+        Return CinemodeOnOffButton
+    End Function
+
+    Friend Function GetPrintButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem23
+    End Function
+
+    Friend Function GetExportButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem3
+    End Function
+
+    Friend Function GetHeaderButton() As DevExpress.XtraBars.BarButtonItem
+        Return HeaderOnOffButton
+    End Function
+
+    Friend Function GetFitPageButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem11
+    End Function
+
+    Friend Function GetConnectButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem6
+    End Function
+
+    Friend Function GetSettingsButton() As DevExpress.XtraBars.BarButtonItem
+        Return BarButtonItem39
+    End Function
+
+    Friend Function GetStudyBar() As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+        Return RibbonPageGroup1
+    End Function
+
+    Friend Function GetSeriesBar() As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+        Return RibbonPageGroup11
+    End Function
+
+    Friend Function GetImageBar() As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+        Return RibbonPageGroup5
+    End Function
+
+    Friend Function GetCompareBar() As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+        Return RibbonPageGroup6
+    End Function
+
+    Friend Function GetPlayerBar() As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+        Return RibbonPageGroup12
+    End Function
+
+    Friend Function GetTextBar() As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+        Return RibbonPageGroup7
+    End Function
+
+    Friend Function GetWindowLevelEdit() As DevExpress.XtraBars.BarEditItem
+        Return CinespeedEdit
+    End Function
+
+    Friend Function GetNoImageLabel() As DevExpress.XtraBars.BarStaticItem
+        Return StatusItem
+    End Function
 End Class
 End Namespace
