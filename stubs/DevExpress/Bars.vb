@@ -176,6 +176,7 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
 
         Private _value As Object
+        Private _showing As Boolean
 
         Public Event EditValueChanged As EventHandler
 
@@ -187,14 +188,17 @@ Namespace DevExpress.XtraBars
             End Get
             Set(ByVal value As Object)
                 _value = value
+                ' The text box may report passing texts while it shows the new value.
+                _showing = True
                 ShowAll()
+                _showing = False
                 RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
         Protected Overrides Function CreateEntry() As ToolStripItem
             Dim box As New ToolStripTextBox()
-            AddHandler box.TextChanged, Sub() If box.Text <> EntryText() Then EditValue = box.Text
+            AddHandler box.TextChanged, Sub() If Not _showing AndAlso box.Text <> EntryText() Then EditValue = box.Text
             Return box
         End Function
 
