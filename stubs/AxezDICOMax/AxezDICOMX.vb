@@ -185,6 +185,11 @@ Namespace AxezDICOMax
                     Return
                 End If
                 Dim codec = ImageCodecInfo.GetImageEncoders().FirstOrDefault(Function(c) c.FilenameExtension.Split(";"c).Contains(ext))
+                ' As System.Drawing does on Windows, an image format with no encoder (emf, wmf, exif) is
+                ' written with the PNG encoder.
+                If codec Is Nothing AndAlso GetType(ImageFormat).GetProperty(Path.GetExtension(value).TrimStart("."c), Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static) IsNot Nothing Then
+                    codec = ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = ImageFormat.Png.Guid)
+                End If
                 If codec Is Nothing Then Throw New NotSupportedException("No image encoder writes " & Path.GetExtension(value) & " files")
                 Current().Save(value, codec, Nothing)
             End Set
