@@ -5,6 +5,13 @@ Partial Class FrmLocalDataBase
         InitializeComponent()
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents PanelMain As System.Windows.Forms.Panel
