@@ -15,8 +15,6 @@ Public Class AppGlobals
     Friend CurrentImage As ImageInfo
     Friend LoadedPrefs As New Prefs()
     Friend CurrentPrefs As Prefs
-    Friend LastValidValue As Object
-    Friend DisplayValue As Object
 
     Public Class ImageInfo
         Public PatientName, PatientID, BirthDate, Sex, DateOfCapture, AccessionNumber, Cassette As String
