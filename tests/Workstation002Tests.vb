@@ -116,6 +116,10 @@ Public Class Workstation002Tests
         f.barzoom.EditValue = "x"
         Run("iBestFit_ItemClick")
         Assert.Equal(150, f.axDicomViewer.DCMzoomPct)
+        Run("BtnZoomBestFit_ItemClick")
+        f.barzoom.EditValue = "120"
+        Run("bbiZoom_ItemClick")
+        Assert.Equal({False, True}, {f.axDicomViewer.DCMbestFitZoom, 120 = f.axDicomViewer.DCMzoomPct})
     End Sub
 
     <Fact>
@@ -134,6 +138,61 @@ Public Class Workstation002Tests
         Assert.Equal({2, 0, 2}, {f.axDicomViewer.DCMcolorScheme, f.axDicomViewer.DCMoverlayColor, AppGlobals.State.ColorScheme})
         Run("BtnColorReset_ItemClick", f.BarButtonItem40)
         Assert.Equal({1, 0, 1}, {f.axDicomViewer.DCMcolorScheme, f.axDicomViewer.DCMoverlayColor, AppGlobals.State.ColorScheme})
+        Run("bbiColor_ItemClick")
+        Assert.Equal({-1, 1, -1}, {f.axDicomViewer.DCMcolorScheme, f.axDicomViewer.DCMoverlayColor, AppGlobals.State.ColorScheme})
+    End Sub
+
+    <Fact>
+    Public Sub OverlayFollowsItsCheckAndFullAnnotationShowsIt()
+        f.overlay.Checked = True
+        Run("ButOverlay_ItemClick")
+        Assert.True(f.axDicomViewer.DCMoverlayOn)
+        f.overlay.Checked = False
+        Run("ButOverlay_ItemClick")
+        Assert.False(f.axDicomViewer.DCMoverlayOn)
+        Run("bbiFullAnnotation_ItemClick")
+        Assert.True(f.axDicomViewer.DCMoverlayOn)
+    End Sub
+
+    <Fact>
+    Public Sub CineStepsOneSlicePerTickAndTheRefreshShowsFileAndSlices()
+        Run("iMosSet3x3_ItemClick")
+        Run("LoadTimer_Tick")
+        Assert.Equal({"3", "1", multi}, {f.TF.Caption, f.CF.Caption, f.txtfileN.Caption})
+        Run("GotoSliceTimer_Tick")
+        Assert.Equal({1, 1, 2}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols, f.axDicomViewer.DCMslice})
+        Run("GotoSliceTimer_Tick")
+        Run("GotoSliceTimer_Tick")
+        Assert.Equal(1, f.axDicomViewer.DCMslice)
+    End Sub
+
+    <Fact>
+    Public Sub TimedInfoShowsTheListedImageWhileTheHiddenFlagKeepsTheGridLabels()
+        f.lblptname.Text = "kept"
+        Run("tmrFillDicomGrid_Tick")
+        Assert.Equal("kept", f.lblptname.Text)
+        f.Filelist.Items.Add(header)
+        f.Filelist.SelectedIndex = 0
+        Run("tmrDisplay_Tick")
+        Assert.Equal("header.txt", AppGlobals.State.CurrentImage.Summary)
+        Assert.Equal("110header.txt", f.lblInfo1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ConverterOpensWithTheViewersState()
+        Dim c = GalbeLia.My.MyProject.Forms.Converter
+        f.axDicomViewer.DCMslice = 2
+        f.axDicomViewer.DCMcolorScheme = 2
+        Run("iMosSet3x3_ItemClick")
+        Run("DicomPlayToolStripMenuItem_ItemClick")
+        Try
+            Assert.True(c.Visible)
+            Assert.Equal({multi, multi, "3", "3"}, {c.txtSourceFile.Text, c.DCM.DCMfilename, c.MosaicRowsText.Text, c.MosaicColsText.Text})
+            ' The slice is copied before the file, and loading the file starts again at slice 1.
+            Assert.Equal({1, 2, 3}, {c.DCM.DCMslice, c.DCM.DCMcolorScheme, c.DCM.DCMmosaicRows})
+        Finally
+            c.Close()
+        End Try
     End Sub
 
     <Fact>
@@ -147,6 +206,8 @@ Public Class Workstation002Tests
         Assert.Equal(1, f.axDicomViewer.DCMslice)
         Run("ViewerLast_ItemClick")
         Assert.Equal(3, f.axDicomViewer.DCMslice)
+        f.navslice.Value = 2
+        Assert.Equal(2, f.axDicomViewer.DCMslice)
     End Sub
 
     <Fact>
@@ -172,6 +233,11 @@ Public Class Workstation002Tests
         Assert.True(File.Exists(Path.Combine(folder, "slice.png")))
         Assert.Equal("", f.BarEditItem1.EditValue)
         Assert.Equal("Image Saved", SharedForms.DInfo.infotext.Text)
+        f.sv.FileName = "picture.bmp"
+        answer.Start()
+        Run("SavePicToolStripMenuItem_ItemClick")
+        Assert.True(File.Exists(Path.Combine(folder, "picture.bmp")))
+        Assert.Equal("", f.sv.FileName)
     End Sub
 
     <Fact>

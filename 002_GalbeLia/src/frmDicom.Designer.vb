@@ -61,12 +61,13 @@ Partial Class frmDicom
         Me.BarButtonItem24 = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem25 = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem26 = New DevExpress.XtraBars.BarButtonItem()
-        Me.RibbonPageGroup8 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.RibbonPageGroup9 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
         Me.HeaderONorOff = New DevExpress.XtraBars.BarButtonItem()
         Me.CopyheaderToClipboard = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem27 = New DevExpress.XtraBars.BarButtonItem()
+        Me.RibbonPageGroup8 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
         Me.BarButtonItem28 = New DevExpress.XtraBars.BarButtonItem()
-        Me.RibbonPageGroup9 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.RibbonPageGroup17 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
         Me.BarButtonItem29 = New DevExpress.XtraBars.BarButtonItem()
         Me.RibbonPage5 = New DevExpress.XtraBars.Ribbon.RibbonPage()
         Me.RibbonPageGroup10 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
@@ -133,6 +134,7 @@ Partial Class frmDicom
         Me.Filelist = New System.Windows.Forms.ListBox()
         Me.scrollImage = New System.Windows.Forms.TrackBar()
         Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
+        Me.uctViewer1 = New GalbeLia.uctViewer1()
         Me.lblptname = New System.Windows.Forms.Label()
         Me.lblptID = New System.Windows.Forms.Label()
         Me.lblPtdbPsex = New System.Windows.Forms.Label()
@@ -212,7 +214,7 @@ Partial Class frmDicom
         Me.BarButtonItem10.Caption = "Quit"
         Me.RibbonPageGroup3.ItemLinks.Add(Me.BarButtonItem10)
         Me.RibbonPage3.Text = "View"
-        Me.RibbonPage3.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup5, Me.RibbonPageGroup6, Me.RibbonPageGroup7, Me.RibbonPageGroup8, Me.RibbonPageGroup9})
+        Me.RibbonPage3.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup5, Me.RibbonPageGroup6, Me.RibbonPageGroup7, Me.RibbonPageGroup9, Me.RibbonPageGroup8, Me.RibbonPageGroup17})
         Me.RibbonPageGroup5.Text = "Zoom"
         Me.barzoom.Caption = "Zoom %"
         Me.RibbonPageGroup5.ItemLinks.Add(Me.barzoom)
@@ -254,18 +256,19 @@ Partial Class frmDicom
         Me.RibbonPageGroup7.ItemLinks.Add(Me.BarButtonItem25)
         Me.BarButtonItem26.Caption = "Last"
         Me.RibbonPageGroup7.ItemLinks.Add(Me.BarButtonItem26)
-        Me.RibbonPageGroup8.Text = "Header"
+        Me.RibbonPageGroup9.Text = "Header"
         Me.HeaderONorOff.Caption = "Header"
-        Me.RibbonPageGroup8.ItemLinks.Add(Me.HeaderONorOff)
+        Me.RibbonPageGroup9.ItemLinks.Add(Me.HeaderONorOff)
         Me.CopyheaderToClipboard.Caption = "Copy"
-        Me.RibbonPageGroup8.ItemLinks.Add(Me.CopyheaderToClipboard)
+        Me.RibbonPageGroup9.ItemLinks.Add(Me.CopyheaderToClipboard)
         Me.BarButtonItem27.Caption = "Copy to clipboard"
-        Me.RibbonPageGroup8.ItemLinks.Add(Me.BarButtonItem27)
+        Me.RibbonPageGroup9.ItemLinks.Add(Me.BarButtonItem27)
+        Me.RibbonPageGroup8.Text = "Tags"
         Me.BarButtonItem28.Caption = "Properties"
         Me.RibbonPageGroup8.ItemLinks.Add(Me.BarButtonItem28)
-        Me.RibbonPageGroup9.Text = "Screen"
+        Me.RibbonPageGroup17.Text = "Screen"
         Me.BarButtonItem29.Caption = "Full screen"
-        Me.RibbonPageGroup9.ItemLinks.Add(Me.BarButtonItem29)
+        Me.RibbonPageGroup17.ItemLinks.Add(Me.BarButtonItem29)
         Me.RibbonPage5.Text = "Tools"
         Me.RibbonPage5.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup10, Me.RibbonPageGroup11, Me.RibbonPageGroup12})
         Me.RibbonPageGroup10.Text = "Mouse"
@@ -429,7 +432,7 @@ Partial Class frmDicom
         '
         'frmDicom
         '
-        Me.ClientSize = New System.Drawing.Size(1024, 740)
+        Me.ClientSize = New System.Drawing.Size(1100, 900)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.pnlViewer, Me.navslice, Me.pnlInfo, Me.Panel1, Me.RibbonControl1})
         Me.Name = "frmDicom"
         Me.Text = "frmDicom"
@@ -439,6 +442,7 @@ Partial Class frmDicom
     End Sub
 
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents uctViewer1 As GalbeLia.uctViewer1
     Friend WithEvents HidePanelTimer As System.Windows.Forms.Timer
     Friend WithEvents tmrShowWaitForm As System.Windows.Forms.Timer
     Friend WithEvents tmrFillDicomGrid As System.Windows.Forms.Timer

@@ -62,6 +62,10 @@ Partial Public Class frmDicom
         End Using
     End Function
 
+    Private Sub ShowAdvSlice()
+        frmAdvSlice.Show()
+    End Sub
+
     Private Sub NosHijosMezeno(ByVal child As Form)
         child.Show(Me)
     End Sub
