@@ -19,9 +19,9 @@ Partial Public Class frmDicom
         Catch ex As Exception
             ' The error text is appended to txtError, so it builds up across repeated failures
             ' until cleared.
-            Dim ofrm As BradaRix.frmerror = frmerror
+            Dim ofrm As BradaRix.frmerror = Me.uctViewer1.ParentForm
             ofrm.err.Text &= ex.ToString()
-            frmerror.Show()
+            Me.uctViewer1.ParentForm.Show()
         End Try
     End Sub
 
@@ -148,9 +148,9 @@ Partial Public Class frmDicom
                     AppGlobals.State.CurrentImage.Summary
 
         Catch ex As Exception
-            Dim ofrm As BradaRix.frmerror = frmerror
+            Dim ofrm As BradaRix.frmerror = Me.uctViewer1.ParentForm
             ofrm.err.Text &= ex.ToString()
-            frmerror.Show()
+            Me.uctViewer1.ParentForm.Show()
         End Try
     End Sub
 
