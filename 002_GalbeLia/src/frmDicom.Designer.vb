@@ -388,6 +388,7 @@ Partial Class frmDicom
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel1.Width = 240
         Me.lstStudies.DataSource = Me.StudyBindingSource
+        Me.lstStudies.DisplayMember = Me.DataBaseDataSet.Study.Patient_NameColumn.ColumnName
         Me.lstStudies.Dock = System.Windows.Forms.DockStyle.Top
         Me.Filelist.Dock = System.Windows.Forms.DockStyle.Top
         Me.lblptname.Dock = System.Windows.Forms.DockStyle.Top
