@@ -30,7 +30,9 @@ Partial Public Class FrmLocalDataBase
         If series Is Nothing Then
             series = DataBaseDataSet1.Series.AddSeriesRow(study(DataBaseDataSet1.Study.Patient_IDColumn).ToString(), study(DataBaseDataSet1.Study.ModalityColumn).ToString(), seriesId, "" & SegmentExtractor.ExtractUnsignedSegment(header), "" & SegmentExtractor.ExtractFourteenthSegment(header), "0", CStr(AxezDICOMX1.DCMimageSlices), ImportFileName, study, Path.GetDirectoryName(ImportFileName))
         End If
-        DataBaseDataSet1.DCMFile.AddDCMFileRow(series, ImportFileName)
+        If Not series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Any(Function(f) f(DataBaseDataSet1.DCMFile.FPathColumn).Equals(ImportFileName)) Then
+            DataBaseDataSet1.DCMFile.AddDCMFileRow(series, ImportFileName)
+        End If
         series.Image_Number = CStr(series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Length)
     End Sub
 
@@ -64,10 +66,6 @@ Partial Public Class FrmLocalDataBase
         Dim view = TryCast(BindingSource2.Current, DataRowView)
         Dim series = If(view Is Nothing, Nothing, TryCast(view.Row, DataBaseDataSet.SeriesRow))
         If series Is Nothing Then Return
-        lstFiles.Items.Clear()
-        For Each dcmFile As DataBaseDataSet.DCMFileRow In series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0))
-            lstFiles.Items.Add(dcmFile.FPath)
-        Next
         txtPath.Text = series.DCMFile
         txtDataFolder.Text = series.SeriesStorage
     End Sub
@@ -103,5 +101,9 @@ Partial Public Class FrmLocalDataBase
 
     Private Sub centerMe(ByVal form As Form)
         form.Location = New Point((Screen.PrimaryScreen.WorkingArea.Width - form.Width) \ 2, (Screen.PrimaryScreen.WorkingArea.Height - form.Height) \ 2)
+    End Sub
+
+    Private Sub OpenIncomingSCP()
+        FrmIncomingSCP.Show()
     End Sub
 End Class
