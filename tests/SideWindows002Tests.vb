@@ -11,20 +11,22 @@ Public Class SideWindows002Tests
     Private ReadOnly seen As New List(Of String)
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
 
-    ' Runs action while a timer answers its modal windows: a file dialog gets path, any other one is closed.
+    ' Runs action while a timer answers its newest modal window: a file dialog gets path, any other one is closed.
+    ' Mono's file dialog may start in the Desktop folder, which must exist.
     Private Sub Answering(path As String, action As Action)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
-                                   seen.Add(f.GetType().Name)
-                                   Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                   If name Is Nothing Then
-                                       f.Close()
-                                   Else
-                                       name.Text = path
-                                       CType(f.AcceptButton, IButtonControl).PerformClick()
-                                   End If
-                               Next
+                               Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing Then Return
+                               seen.Add(f.GetType().Name)
+                               Dim name = f.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                               If name Is Nothing Then
+                                   f.Close()
+                               Else
+                                   name.Text = path
+                                   f.BeginInvoke(New Action(AddressOf CType(f.AcceptButton, IButtonControl).PerformClick))
+                               End If
                            End Sub
         t.Start()
         Try
