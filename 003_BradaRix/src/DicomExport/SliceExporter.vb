@@ -1,5 +1,6 @@
 Option Explicit On
 Option Strict On
+Option Compare Text
 Imports System.IO
 Imports System.Drawing.Imaging
 Namespace DicomExport
@@ -17,10 +18,10 @@ Friend Module SliceExporter
     Dim fileCount As Int32 = 0
     Dim iFileCount As Int32 = 0
     ''' <summary>
-    ''' The base name is also read only once, so later edits to the FileName box do not reach later
+    ''' The base name is also read only once, so later edits to the folder box do not reach later
     ''' exports.
     ''' </summary>
-    Dim sSaveFileName As String = My.Forms.Converter.TextBox1.Text
+    Dim sSaveFileName As String = My.Forms.Converter.TextBox2.Text
     Dim FName As String = My.Application.Info.DirectoryPath + "\"
     Dim sFilePath As String
 
@@ -279,9 +280,7 @@ fourttry3:
                     Try
 third4:                 Try
 
-                            ' The save uses ".PNG" and the steps below use ".png". Windows treats
-                            ' both as the same file name.
-                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "PNG" : GoTo fourth4
+                            My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "png" : GoTo fourth4
 
                         Catch e1 As Exception
 
