@@ -63,6 +63,7 @@ Partial Class frmDicom
         Me.BarButtonItem26 = New DevExpress.XtraBars.BarButtonItem()
         Me.RibbonPageGroup9 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
         Me.HeaderONorOff = New DevExpress.XtraBars.BarButtonItem()
+        Me.CinemodeONorOff = New DevExpress.XtraBars.BarButtonItem()
         Me.CopyheaderToClipboard = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem27 = New DevExpress.XtraBars.BarButtonItem()
         Me.RibbonPageGroup8 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
@@ -256,6 +257,8 @@ Partial Class frmDicom
         Me.RibbonPageGroup7.ItemLinks.Add(Me.BarButtonItem25)
         Me.BarButtonItem26.Caption = "Last"
         Me.RibbonPageGroup7.ItemLinks.Add(Me.BarButtonItem26)
+        Me.CinemodeONorOff.Caption = "Cine"
+        Me.RibbonPageGroup7.ItemLinks.Add(Me.CinemodeONorOff)
         Me.RibbonPageGroup9.Text = "Header"
         Me.HeaderONorOff.Caption = "Header"
         Me.RibbonPageGroup9.ItemLinks.Add(Me.HeaderONorOff)
