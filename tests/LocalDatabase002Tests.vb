@@ -152,14 +152,33 @@ Public Class LocalDatabase002Tests
     End Sub
 
     <Fact>
-    Public Sub ExportCopiesTheFileAndReportsAnExistingTarget()
-        Dim target = Path.Combine(folder, "export.dcm")
-        form.txtPath.Text = Header("a.dcm", "DOE^JANE", "ACC2", "2.1")
-        Click("bbiExport_ItemClick", SaveAs(target))
-        Assert.Equal(IO.File.ReadAllText(form.txtPath.Text), IO.File.ReadAllText(target))
+    Public Sub ExportCopiesAndRenameMovesTheFileOrReportsAnExistingTarget()
+        Dim source = Header("a.dcm", "DOE^JANE", "ACC2", "2.1")
+        Dim copy = Path.Combine(folder, "export.dcm")
+        form.txtPath.Text = source
+        Click("bbiExport_ItemClick", SaveAs(copy))
+        Assert.Equal(IO.File.ReadAllText(source), IO.File.ReadAllText(copy))
         frmerror.err.Text = ""
-        Click("bbiExport_ItemClick", SaveAs(target))
+        Click("BtnPCNRename_Click", SaveAs(copy))
         Assert.NotEqual("", frmerror.err.Text)
+        Click("BtnPCNRename_Click", SaveAs(Path.Combine(folder, "renamed.dcm")))
+        Assert.False(IO.File.Exists(source))
+        Assert.True(IO.File.Exists(Path.Combine(folder, "renamed.dcm")))
+    End Sub
+
+    <Fact>
+    Public Sub OpenShowsTheNoticeWithoutAFileAndTheFileInAViewerWindow()
+        Dim shown As String = Nothing
+        form.txtPath.Text = ""
+        Click("dicomviewer")
+        Assert.True(DInfo.Visible)
+        DInfo.Close()
+        form.txtPath.Text = Header("a.dcm", "DOE^JANE", "ACC2", "2.1")
+        Click("dicomviewer", Function(d)
+                                 If TypeOf d Is frmDicom Then shown = CType(d, frmDicom).axDicomViewer.DCMfilename
+                                 Return Nothing
+                             End Function)
+        Assert.Equal(form.txtPath.Text, shown)
     End Sub
 
     <Fact>
