@@ -69,7 +69,7 @@ Partial Class FrmLocalDataBase
         FrmIncomingSCP.Show()
     End Sub
 
-    Private Sub backupDB(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub backupDB(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnBackup.ItemClick
         Try
             ' If the setting cannot be converted, the Catch below handles it like any other
             ' failure and no backup window opens.
@@ -95,15 +95,15 @@ Partial Class FrmLocalDataBase
             frmerror.Show()
         End Try
     End Sub
-    Private Sub cdDVDburn(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub cdDVDburn(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnCDBurn.ItemClick
         frmCDBurn.Show()
     End Sub
 
-    Private Sub downtime(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub downtime(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnDowntime.ItemClick
         frmDowntime.Show()
     End Sub
 
-    Private Sub defaultdicomsettings(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub defaultdicomsettings(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnDicomSettings.ItemClick
         frmsetings.Show()
     End Sub
 

@@ -113,6 +113,10 @@ Partial Class FrmLocalDataBase
     Friend WithEvents BtnSettings1 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BtnSettings2 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BtnTemplate As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnBackup As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnCDBurn As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnDowntime As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnDicomSettings As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BtnInfo1 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BtnInfo2 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BtnUpdate As DevExpress.XtraBars.BarButtonItem

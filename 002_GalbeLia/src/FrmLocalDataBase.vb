@@ -91,6 +91,10 @@ Partial Public Class FrmLocalDataBase
         Me.BtnSettings1 = New DevExpress.XtraBars.BarButtonItem()
         Me.BtnSettings2 = New DevExpress.XtraBars.BarButtonItem()
         Me.BtnTemplate = New DevExpress.XtraBars.BarButtonItem()
+        Me.BtnBackup = New DevExpress.XtraBars.BarButtonItem()
+        Me.BtnCDBurn = New DevExpress.XtraBars.BarButtonItem()
+        Me.BtnDowntime = New DevExpress.XtraBars.BarButtonItem()
+        Me.BtnDicomSettings = New DevExpress.XtraBars.BarButtonItem()
         Me.LblStatus1 = New DevExpress.XtraBars.BarStaticItem()
         Me.LblStatus2 = New DevExpress.XtraBars.BarStaticItem()
         Me.LblStatus3 = New DevExpress.XtraBars.BarStaticItem()
@@ -869,6 +873,14 @@ Partial Public Class FrmLocalDataBase
         Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnSettings1)
         Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnSettings2)
         Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnTemplate)
+        Me.BtnBackup.Caption = "Backup"
+        Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnBackup)
+        Me.BtnCDBurn.Caption = "CD/DVD"
+        Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnCDBurn)
+        Me.BtnDowntime.Caption = "Downtime"
+        Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnDowntime)
+        Me.BtnDicomSettings.Caption = "DICOM settings"
+        Me.RibbonGroupSettings.ItemLinks.Add(Me.BtnDicomSettings)
         Me.RibbonGroupSettings.Name = "RibbonGroupSettings"
         Me.RibbonGroupSettings.Text = ""
         '
