@@ -1,4 +1,4 @@
-' Stand-in for the designer's TableAdapters: they fill and save the tables of DataBaseDataSet on the local SQLite database.
+' The TableAdapters of DataBaseDataSet: they fill and save its tables on the local SQLite database.
 Imports Mono.Data.Sqlite
 
 Namespace DataBaseDataSetTableAdapters
