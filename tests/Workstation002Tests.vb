@@ -157,6 +157,10 @@ Public Class Workstation002Tests
     <Fact>
     Public Sub CineStepsOneSlicePerTickAndTheRefreshShowsFileAndSlices()
         Run("iMosSet3x3_ItemClick")
+        Run("CinemodeONorOff_ItemClick")
+        Assert.True(f.cinemode.Enabled)
+        Run("CinemodeONorOff_ItemClick")
+        Assert.False(f.cinemode.Enabled)
         Run("LoadTimer_Tick")
         Assert.Equal({"3", "1", multi}, {f.TF.Caption, f.CF.Caption, f.txtfileN.Caption})
         Run("GotoSliceTimer_Tick")
