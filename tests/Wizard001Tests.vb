@@ -115,12 +115,15 @@ Public Class Wizard001Tests
         Next
     End Sub
 
-    ' Finish: the settings go to the store, the first registry call (blanked key name) throws into
-    ' the error dialog, the thank-you notice shows; opening the program folder fails on this machine.
+    ' Finish: the settings go to the registry key that a new wizard's Load reads, the first registry call (blanked key
+    ' name) throws into the error dialog, the thank-you notice shows; opening the program folder fails on this machine.
     <Fact>
     Public Sub FinishStoresTheSettingsShowsTheErrorAndTheNotice()
-        w.txtstorage.Text = "/tmp/storage"
-        w.txtincoming.Text = "/tmp/incoming"
+        Dim values = {"1104", "AE_FINISH", "/tmp/storage", "/tmp/incoming"}
+        w.spinedit.Text = values(0)
+        w.AeTextBox.Text = values(1)
+        w.txtstorage.Text = values(2)
+        w.txtincoming.Text = values(3)
         Fld("_currentStep") = 10
         closer.Start()
         Try
@@ -128,9 +131,15 @@ Public Class Wizard001Tests
         Catch ex As ComponentModel.Win32Exception
         End Try
         Assert.Equal("Finish", w.Button1.Text)
-        Assert.Equal({"104", "PACS_SCP", "/tmp/storage", "/tmp/incoming"},
-                     {ConfigurationStore.LicenseStrings.Oky9fooux, ConfigurationStore.LicenseStrings.NCtuSAbkx,
-                      ConfigurationStore.LicenseStrings.aq, ConfigurationStore.LicenseStrings.P6QIIBQ5v})
+        Try
+            Assert.Equal(values, {"ports", "AET", "Server", "location"}.Select(Function(n) CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\DicomPacs\Incoming", n, Nothing))))
+            Using again As New Wizard()
+                again.Show()
+                Assert.Equal(values, {again.spinedit.Text, again.AeTextBox.Text, again.txtstorage.Text, again.txtincoming.Text})
+            End Using
+        Finally
+            Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\DicomPacs\Incoming", False)
+        End Try
         Assert.Contains("ArgumentException", CyleTia.My.MyProject.Forms.frmerror.ErrorTextBox.Text)
         Assert.Equal("Thank you!", SharedForms.DInfo.infotext.Text)
     End Sub
