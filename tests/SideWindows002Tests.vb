@@ -63,17 +63,22 @@ Public Class SideWindows002Tests
     End Sub
 
     <Fact>
-    Public Sub SettingsLoadStopsAtTheKeyWithoutAHiveAndSaveReportsIt()
+    Public Sub SettingsSaveStoresTheScpSettingsThatANewWindowShows()
         Dim f As New frmsetings()
-        Assert.IsType(Of ArgumentException)(Assert.Throws(Of TargetInvocationException)(Sub() Handle(f, "frmsetings_Load")).InnerException)
-        Assert.Equal("0", f.TextBox2.Text)
-        frmerror.err.Text = ""
-        f.TextBox2.Text = "104"
-        Answering(Nothing, Sub() Handle(f, "SimpleButton6_Click"))
-        Assert.Equal("104", f.TextBox2.Text)
-        Assert.NotEqual("", frmerror.err.Text)
-        Assert.Equal("error", DInfo.infotext.Text)
-        Assert.Equal({"frmerror", "DInfo"}, seen.Distinct())
+        Handle(f, "frmsetings_Load")
+        f.TextBox2.Text = "11112"
+        f.TextBox3.Text = "AE_SCP"
+        f.TextBox1.Text = folder
+        f.TextBox5.Text = "Station 1"
+        Try
+            Answering(Nothing, Sub() Handle(f, "SimpleButton6_Click"))
+            Assert.Equal({"DInfo"}, seen.Distinct())
+            Dim again As New frmsetings()
+            Handle(again, "frmsetings_Load")
+            Assert.Equal({"11112", "11112", folder, folder, "Station 1"}, {again.TextBox2.Text, again.lblport.Text, again.TextBox1.Text, again.lblpath.Text, again.TextBox5.Text})
+        Finally
+            Registry.CurrentUser.DeleteSubKeyTree("Software\My_PACS", False)
+        End Try
     End Sub
 
     <Fact>

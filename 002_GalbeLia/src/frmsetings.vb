@@ -13,6 +13,7 @@ Public Class frmsetings
     Dim AEPort As Integer
     Dim AETitle, StorePath, ServiceState, DisplayName As String
     Dim sPort, sAETitle, sPath As String
+    Private Const SettingsKey As String = "HKEY_CURRENT_USER\Software\My_PACS"
 
     Public Sub New()
         InitializeComponent()
@@ -20,6 +21,10 @@ Public Class frmsetings
     '---------------------------------------------------Form Load------------------------------------------------------------------------------------------------------------------------------------
 
     Private Sub frmsetings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        AEPort = CInt(My.Computer.Registry.GetValue(SettingsKey, "AEport", 0))
+        AETitle = CStr(My.Computer.Registry.GetValue(SettingsKey, "AEtitle", ""))
+        StorePath = CStr(My.Computer.Registry.GetValue(SettingsKey, "SVpath", ""))
+        DisplayName = CStr(My.Computer.Registry.GetValue(SettingsKey, "displayname", ""))
         lblport.Text = CStr(AEPort)
         lblpath.Text = StorePath
         lblAE.Text = AETitle
@@ -36,7 +41,7 @@ Public Class frmsetings
             SimpleButton4.Text = "Install && Start"
         End If
         '---------server AE details-----------
-        TextBox4.Text = CStr(My.Computer.Registry.GetValue("Software\My_PACS", "AEtitle", ""))
+        TextBox4.Text = CStr(My.Computer.Registry.GetValue(SettingsKey, "AEtitle", ""))
     End Sub
     '------------------------------------------Dicom Settings-----------------------------------------------
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
@@ -85,11 +90,11 @@ Public Class frmsetings
         sPath = TextBox1.Text
         ' Writes run in order; an exception skips the later ones, and earlier ones stay written.
         Try
-            My.Computer.Registry.SetValue("Software\My_PACS", "AEtitle", sPort)
-            My.Computer.Registry.SetValue("Software\My_PACS", "AEport", sAETitle)
-            My.Computer.Registry.SetValue("Software\My_PACS", "SVpath", sPath)
+            My.Computer.Registry.SetValue(SettingsKey, "AEport", sPort)
+            My.Computer.Registry.SetValue(SettingsKey, "AEtitle", sAETitle)
+            My.Computer.Registry.SetValue(SettingsKey, "SVpath", sPath)
             SaveTemplate(TextBox4.Text)
-            My.Computer.Registry.SetValue("Software\My_PACS", "displayname", TextBox5.Text)
+            My.Computer.Registry.SetValue(SettingsKey, "displayname", TextBox5.Text)
         Catch ex As Exception
             ' The message is appended, so earlier text on the shared error form remains.
             frmerror.err.Text &= ex.Message
@@ -123,7 +128,7 @@ Public Class frmsetings
     End Sub
 
     Sub SaveTemplate(ByVal template As String)
-        My.Computer.Registry.SetValue("Software\My_PACS", "AEtitle", template)
+        My.Computer.Registry.SetValue(SettingsKey, "AEtitle", template)
     End Sub
 
 End Class
