@@ -138,18 +138,18 @@ Public Class Converter002Tests
     End Sub
 
     <Fact>
-    Public Sub ConvertBMPWritesTheFormatNextToTheBitmap()
+    Public Sub ConvertBMPWritesTheFormatInTheBitmapsFolder()
         Dim bmp = Path.Combine(folder, "scan3.BMP")
         Using b As New Bitmap(20, 10)
             b.SetPixel(5, 5, Color.Red)
             b.Save(bmp, ImageFormat.Bmp)
         End Using
         Assert.True(c.ConvertBMP(bmp, ImageFormat.Png))
-        Using img = Image.FromFile(folder & "scan3Png")
+        Using img = Image.FromFile(Path.Combine(folder, "scan3Png"))
             Assert.Equal(ImageFormat.Png.Guid, img.RawFormat.Guid)
             Assert.Equal(Color.Red.ToArgb(), CType(img, Bitmap).GetPixel(5, 5).ToArgb())
         End Using
-        File.Delete(folder & "scan3Png")
+        File.Delete(Path.Combine(folder, "scan3Png"))
         Assert.False(c.ConvertBMP(Path.Combine(folder, "none.BMP"), ImageFormat.Jpeg))
     End Sub
 End Class

@@ -236,6 +236,7 @@ Public Class Workstation002Tests
         Run("bSaveSingleImage_ItemClick")
         Assert.True(File.Exists(Path.Combine(folder, "slice.png")))
         Assert.Equal("", f.BarEditItem1.EditValue)
+        Assert.Equal("", f.sv.FileName)
         Assert.Equal("Image Saved", SharedForms.DInfo.infotext.Text)
         f.sv.FileName = "picture.bmp"
         answer.Start()

@@ -28,7 +28,7 @@ Partial Public Class Converter
             Dim strFileName As String
 
             strFileName = Path.GetDirectoryName(BMPFullPath)
-            strFileName = strFileName & Path.GetFileNameWithoutExtension(BMPFullPath)
+            strFileName = strFileName & Path.DirectorySeparatorChar & Path.GetFileNameWithoutExtension(BMPFullPath)
             strFileName = strFileName & "" & imgFormat.ToString()
             ImgBmp.Save(strFileName, imgFormat)
 

@@ -23,6 +23,7 @@ Partial Public Class frmDicom
 
     Private Sub CreateSaveLocations(ByVal pathItem As DevExpress.XtraBars.BarEditItem)
         If sv.ShowDialog() = DialogResult.OK Then pathItem.EditValue = sv.FileName
+        sv.FileName = ""
     End Sub
 
     Private Function hlpChkTxt(ByVal text As Object, ByVal empty As String, ByVal notify As Boolean) As Integer
