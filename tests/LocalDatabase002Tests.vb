@@ -104,21 +104,35 @@ Public Class LocalDatabase002Tests
     Public Sub ImportingAFolderAddsEveryFileBelowIt()
         Header("a.dcm", "DOE^JANE", "ACC2", "2.1")
         Header(Path.Combine("sub", "b.dcm"), "DOE^JANE", "ACC2", "2.1")
-        Header("c.dcm", "POE^ANN", "ACC3", "3.1")
+        Header("c.dcm", "DOE^JANE", "ACC2", "2.2")
         Click("bbiSelectFolder_ItemClick", Function(d) Cancel(Sub() form.FolderBrowserDialog1.SelectedPath = images))
-        Assert.Equal(3, form.DataBaseDataSet1.Study.Count)
-        Assert.Equal("2", form.DataBaseDataSet1.Series.First(Function(s) s.Series_ID = "2.1").Image_Number)
+        Assert.Equal(2, form.DataBaseDataSet1.Study.Count)
+        ' Each series counts its own files: a, c and sub/b come as series 2.1, 2.2 and 2.1 of one study.
+        Assert.Equal({"2", "1"}, {"2.1", "2.2"}.Select(Function(id) form.DataBaseDataSet1.Series.First(Function(s) s.Series_ID = id).Image_Number))
         Assert.Equal(5, form.DataBaseDataSet1.DCMFile.Count)
     End Sub
 
     <Fact>
-    Public Sub RefreshReloadsTheDatabaseAndClearEmptiesTheLists()
+    Public Sub RefreshReloadsTheDatabaseWithTheImportsAndClearEmptiesTheLists()
         Click("btnBrowse_Click", Function(d) Cancel(Sub() form.OpenFileDialog1.FileName = Header("a.dcm", "DOE^JANE", "ACC2", "2.1")))
+        Assert.Equal("DOE^JANE", Run("select Patient_Name from Study where Accession_No = 'ACC2'"))
         Run("insert into Study (Patient_ID, Accession_No) values ('P9', 'ACC9')")
         Click("bbiRefresh_ItemClick")
-        Assert.Equal({"ACC1", "ACC9"}, form.DataBaseDataSet1.Study.Select(Function(s) s.Accession_No))
+        Assert.Equal({"ACC1", "ACC2", "ACC9"}, form.DataBaseDataSet1.Study.Select(Function(s) s.Accession_No))
+        Assert.Equal(2, form.DataBaseDataSet1.Series.Count)
         Click("btnClear_Click")
         Assert.Equal(0, form.DataGridView1.Rows.Count + form.DataGridView2.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UpdatePathStoresTheOutputFolderThatTheNextWindowShows()
+        Assert.Equal({"OutputDir", "", ""}, {form.txtKeyName.Text, form.txtKeyValue.Text, form.txtOutputDir.Text})
+        form.txtOutputDir.Text = images
+        Click("btnUpdatePath_Click")
+        form.Dispose()
+        form = New FrmLocalDataBase()
+        form.Show()
+        Assert.Equal(images, form.txtOutputDir.Text)
     End Sub
 
     <Fact>

@@ -32,8 +32,11 @@ Partial Public Class FrmLocalDataBase
         End If
         If Not series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Any(Function(f) f(DataBaseDataSet1.DCMFile.FPathColumn).Equals(ImportFileName)) Then
             DataBaseDataSet1.DCMFile.AddDCMFileRow(series, ImportFileName)
+            series.Image_Number = CStr(CInt(series.Image_Number) + 1)
         End If
-        series.Image_Number = CStr(series.GetChildRows(DataBaseDataSet1.Series.ChildRelations(0)).Length)
+        Update_Study_to_Local()
+        UpdateImageData()
+        UpdateImagePaths()
     End Sub
 
     Private Sub OpenDirectory()
