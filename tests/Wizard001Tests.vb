@@ -77,10 +77,14 @@ Public Class Wizard001Tests
     <Fact>
     Public Sub BrowseFillsTheIncomingFolder()
         w.FolderDialog.SelectedPath = IO.Path.GetTempPath()
-        closer.Start()
+        ' Answers the folder dialog with its OK button; a cancelled dialog leaves the folder as it was.
+        Dim ok As New Timer With {.Interval = 300}
+        AddHandler ok.Tick, Sub() Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Modal).AcceptButton.PerformClick()
+        ok.Start()
         Dim browse = GetType(Wizard).GetMethod("BrowseFolderClick", BindingFlags.NonPublic Or BindingFlags.Instance)
         browse.Invoke(w, {w, EventArgs.Empty})
         Assert.Equal(w.FolderDialog.SelectedPath, w.txtincoming.Text)
+        ok.Dispose()
     End Sub
 
     <Fact>

@@ -42,7 +42,7 @@ Partial Public Class Wizard
     End Sub
 
     Private Sub BrowseFolderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
-        FolderDialog.ShowDialog()
+        If FolderDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         txtincoming.Text = FolderDialog.SelectedPath
     End Sub
 
@@ -82,8 +82,12 @@ Partial Public Class Wizard
         ' The extension keeps its dot as the key name and the ProgID is the same text without it,
         ' e.g. "dcm" becomes ".dcm" with ProgID "dcm".
         newextension = extension.Substring(1, extension.Length - 1)
-        My.Computer.Registry.ClassesRoot.CreateSubKey(extension).SetValue("", newextension, RegistryValueKind.String)
+        Using key = My.Computer.Registry.ClassesRoot.CreateSubKey(extension)
+            key.SetValue("", newextension, RegistryValueKind.String)
+        End Using
         ' "%1" is quoted so a file path containing spaces reaches Viewer.exe as one argument.
-        My.Computer.Registry.ClassesRoot.CreateSubKey(newextension & "\shell\open\command").SetValue("", My.Application.Info.DirectoryPath & "\Viewer.exe ""%1""", RegistryValueKind.String)
+        Using key = My.Computer.Registry.ClassesRoot.CreateSubKey(newextension & "\shell\open\command")
+            key.SetValue("", My.Application.Info.DirectoryPath & "\Viewer.exe ""%1""", RegistryValueKind.String)
+        End Using
     End Function
 End Class
