@@ -63,12 +63,13 @@ Partial Public Class Converter
                 ' If assigning a numbered name throws, counter advances and the next name is
                 ' tried. For example, with SavePicture "scan" and counter 3, a failure on
                 ' scan3.BMP moves on to scan4.BMP. The loop exits only after an assignment
-                ' succeeds.
+                ' succeeds; a failure with no file of that name goes to the Catch below.
                 Do
                     Try
                         DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
+                        If Not System.IO.File.Exists(SavePicture & counter & ".BMP") Then Throw
                         counter = counter + 1
                     End Try
                 Loop
@@ -76,12 +77,13 @@ Partial Public Class Converter
                 ' The temporary BMP is removed only when ConvertBMP returns True. Otherwise it
                 ' stays on disk.
                 If ConvertBMP(SavePicture & counter & ".BMP", System.Drawing.Imaging.ImageFormat.Jpeg) = True Then
-                    ' Delete is retried until a call returns without throwing.
+                    ' A failed delete leaves the file, which the check below reports.
                     Do
                         Try
                             System.IO.File.Delete(SavePicture & counter & ".BMP")
                             Exit Do
                         Catch ex As Exception
+                            Exit Do
                         End Try
                     Loop
                 End If
@@ -109,6 +111,7 @@ Partial Public Class Converter
                         DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
+                        If Not System.IO.File.Exists(SavePicture & counter & ".BMP") Then Throw
                         counter = counter + 1
                     End Try
                 Loop
@@ -120,6 +123,7 @@ Partial Public Class Converter
                             System.IO.File.Delete(SavePicture & counter & ".BMP")
                             Exit Do
                         Catch ex As Exception
+                            Exit Do
                         End Try
                     Loop
                 End If
@@ -141,6 +145,7 @@ Partial Public Class Converter
                         DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
+                        If Not System.IO.File.Exists(SavePicture & counter & ".BMP") Then Throw
                         counter = counter + 1
                     End Try
                 Loop
@@ -152,6 +157,7 @@ Partial Public Class Converter
                             System.IO.File.Delete(SavePicture & counter & ".BMP")
                             Exit Do
                         Catch ex As Exception
+                            Exit Do
                         End Try
                     Loop
                 End If
@@ -173,6 +179,7 @@ Partial Public Class Converter
                         DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
+                        If Not System.IO.File.Exists(SavePicture & counter & ".BMP") Then Throw
                         counter = counter + 1
                     End Try
                 Loop
@@ -184,6 +191,7 @@ Partial Public Class Converter
                             System.IO.File.Delete(SavePicture & counter & ".BMP")
                             Exit Do
                         Catch ex As Exception
+                            Exit Do
                         End Try
                     Loop
                 End If
@@ -205,6 +213,7 @@ Partial Public Class Converter
                         DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
+                        If Not System.IO.File.Exists(SavePicture & counter & ".BMP") Then Throw
                         counter = counter + 1
                     End Try
                 Loop
@@ -216,6 +225,7 @@ Partial Public Class Converter
                             System.IO.File.Delete(SavePicture & counter & ".BMP")
                             Exit Do
                         Catch ex As Exception
+                            Exit Do
                         End Try
                     Loop
                 End If
@@ -237,6 +247,7 @@ Partial Public Class Converter
                         DCM.DCMsaveToFile = SavePicture & counter & ".BMP"
                         Exit Do
                     Catch ex As Exception
+                        If Not System.IO.File.Exists(SavePicture & counter & ".BMP") Then Throw
                         counter = counter + 1
                     End Try
                 Loop
@@ -248,6 +259,7 @@ Partial Public Class Converter
                             System.IO.File.Delete(SavePicture & counter & ".BMP")
                             Exit Do
                         Catch ex As Exception
+                            Exit Do
                         End Try
                     Loop
                 End If

@@ -25,12 +25,14 @@ Partial Public Class Converter
     Public Function ConvertBMP(ByVal BMPFullPath As String, ByVal imgFormat As ImageFormat) As Boolean
         Try
             Dim ImgBmp As New System.Drawing.Bitmap(BMPFullPath)
-            Dim strFileName As String
+            Using ImgBmp
+                Dim strFileName As String
 
-            strFileName = Path.GetDirectoryName(BMPFullPath)
-            strFileName = strFileName & Path.DirectorySeparatorChar & Path.GetFileNameWithoutExtension(BMPFullPath)
-            strFileName = strFileName & "" & imgFormat.ToString()
-            ImgBmp.Save(strFileName, imgFormat)
+                strFileName = Path.GetDirectoryName(BMPFullPath)
+                strFileName = strFileName & Path.DirectorySeparatorChar & Path.GetFileNameWithoutExtension(BMPFullPath)
+                strFileName = strFileName & "" & imgFormat.ToString()
+                ImgBmp.Save(strFileName, imgFormat)
+            End Using
 
             Return True
         Catch ex As Exception
