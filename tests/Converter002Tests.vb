@@ -76,8 +76,8 @@ Public Class Converter002Tests
         Assert.Equal(3, c.DCM.DCMmosaicCols)
         c.MosaicRowsText.Text = "4"
         c.MosaicColsText.Text = ""
-        Assert.IsType(Of InvalidCastException)(Assert.Throws(Of TargetInvocationException)(Sub() Run("MosaicCustom_Click")).InnerException)
-        Assert.Equal(4, c.DCM.DCMmosaicRows)
+        Run("MosaicCustom_Click")
+        Assert.Equal(2, c.DCM.DCMmosaicRows)
         Assert.Equal(3, c.DCM.DCMmosaicCols)
     End Sub
 

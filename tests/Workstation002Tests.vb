@@ -99,6 +99,10 @@ Public Class Workstation002Tests
         Assert.True(SharedForms.DInfo.Visible)
         Assert.Equal({1, 2}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols})
         f.Rows.EditValue = "2"
+        f.Cols.EditValue = "x"
+        Run("iMosSetCustom_ItemClick")
+        Assert.Equal({1, 2}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols})
+        f.Cols.EditValue = "3"
         Run("iMosSetCustom_ItemClick")
         Assert.Equal({2, 3}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols})
     End Sub

@@ -91,7 +91,8 @@ Partial Public Class Converter
 
     Private Sub MosaicCustom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MosaicCustom.Click
         ' CInt throws on empty or non-numeric text; if only the columns box is bad, rows are
-        ' already changed when the exception leaves.
+        ' already changed when it throws, so both boxes are checked first.
+        If Not IsNumeric(MosaicRowsText.Text) Or Not IsNumeric(MosaicColsText.Text) Then Exit Sub
         DCM.DCMmosaicRows = CInt(MosaicRowsText.Text)
         DCM.DCMmosaicFirstSlice = 1
         DCM.DCMmosaicLastSlice = 9999

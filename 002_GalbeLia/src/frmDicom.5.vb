@@ -55,7 +55,7 @@ Partial Public Class frmDicom
     Private Sub iMosSetCustom_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem22.ItemClick
         ' With either box empty, a blank notice is shown and the current layout is kept. Or
         ' evaluates both sides.
-        If Rows.EditValue = "" Or Cols.EditValue = "" Then
+        If Not IsNumeric(Rows.EditValue) Or Not IsNumeric(Cols.EditValue) Then
             DInfo.infotext.Text = ""
             DInfo.Show()
         Else
