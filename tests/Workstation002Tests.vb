@@ -205,17 +205,21 @@ Public Class Workstation002Tests
 
     <Fact>
     Public Sub SliceButtonsStepThroughTheSlices()
+        Run("LoadTimer_Tick")
         Run("ViewerNext_ItemClick")
         Run("ViewerNext_ItemClick")
-        Assert.Equal(3, f.axDicomViewer.DCMslice)
+        Assert.Equal({3, 3}, {f.axDicomViewer.DCMslice, f.navslice.Value})
         Run("ViewerPrev_ItemClick")
         Assert.Equal(2, f.axDicomViewer.DCMslice)
         Run("ViewerFirst_ItemClick")
         Assert.Equal(1, f.axDicomViewer.DCMslice)
         Run("ViewerLast_ItemClick")
-        Assert.Equal(3, f.axDicomViewer.DCMslice)
+        Assert.Equal({3, 3}, {f.axDicomViewer.DCMslice, f.navslice.Value})
         f.navslice.Value = 2
         Assert.Equal(2, f.axDicomViewer.DCMslice)
+        Run("ViewerFirst_ItemClick")
+        Run("ViewerNext_ItemClick")
+        Assert.Equal({2, 2}, {f.axDicomViewer.DCMslice, f.navslice.Value})
     End Sub
 
     <Fact>

@@ -100,7 +100,7 @@ Partial Public Class frmDicom
                     Exit Sub
                 End If
             End If
-            navslice.Value = 0
+            navslice.Value = 1
         Catch ex As Exception
         End Try
     End Sub
@@ -134,10 +134,10 @@ Partial Public Class frmDicom
         Try
 
             ' The image slice steps before the slider check, so it moves even when the slider
-            ' stays put at 1 or below.
+            ' stays put at its end.
             axDicomViewer.DCMslice = axDicomViewer.DCMslice + 1
             If 1 = 1 Then
-                If navslice.Value <= 1 Then
+                If navslice.Value >= navslice.Maximum Then
                     Exit Sub
                 Else
                     treepos = navslice
@@ -156,7 +156,7 @@ Partial Public Class frmDicom
             ' The image jumps to the last slice even when the slider check below exits early.
             axDicomViewer.DCMslice = axDicomViewer.DCMimageSlices
             If 1 = 1 Then
-                If navslice.Value <= 1 Then
+                If navslice.Value >= navslice.Maximum Then
                     Exit Sub
                 End If
             End If
