@@ -86,6 +86,10 @@ Public Class Workstation002Tests
         Assert.Equal(19600101.0.ToString("0.0"), f.lblDetail1.Text)
         Assert.Equal("19600101", f.lblDetail3.Text)
         Assert.Equal("CHEST", f.lblBoodyPart.Text)
+        ' An image whose header copies no text shows no field of the image picked before.
+        f.Filelist.Items.Add(multi)
+        f.Filelist.SelectedIndex = 1
+        Assert.Equal({"", ""}, {f.lblptname.Text, f.lblptID.Text})
     End Sub
 
     <Fact>

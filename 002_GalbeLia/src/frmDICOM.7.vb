@@ -22,9 +22,11 @@ Partial Public Class frmDicom
             axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
 
             Dim copied As Boolean = True
+            My.Computer.Clipboard.Clear()
+            AppGlobals.State.ClipboardText = ""
             copied = axDicomViewer.DCMcopyHeader2Clipboard
             ' The clipboard text is copied only when the clipboard holds text. Otherwise
-            ' ClipboardText keeps its earlier value, so the fields below are filled from the last
+            ' ClipboardText keeps the empty value set above, so no field is filled from the last
             ' header that was read.
             If My.Computer.Clipboard.ContainsText() Then
                 AppGlobals.State.ClipboardText = My.Computer.Clipboard.GetText()
