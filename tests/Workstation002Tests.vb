@@ -188,6 +188,10 @@ Public Class Workstation002Tests
         Run("tmrDisplay_Tick")
         Assert.Equal("header.txt", AppGlobals.State.CurrentImage.Summary)
         Assert.Equal("110header.txt", f.lblInfo1.Text)
+        f.barzoom.EditValue = "120"
+        Run("bbiZoom_ItemClick")
+        Run("tmrDisplay_Tick")
+        Assert.Equal({False, True}, {f.axDicomViewer.DCMbestFitZoom, 120 = f.axDicomViewer.DCMzoomPct})
     End Sub
 
     <Fact>

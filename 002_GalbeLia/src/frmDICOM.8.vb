@@ -83,7 +83,7 @@ Partial Public Class frmDicom
             Me.lblPtdbPsex.Text = AppGlobals.State.CurrentImage.Sex
             Me.lblstddate.Text = StringTable.Instance.GetText(94492) & AppGlobals.State.CurrentImage.DateOfCapture
             Me.lblDetail4.Text = StringTable.Instance.GetText(94508)
-            Me.lblDetail4.Text = AppGlobals.State.CurrentImage.AccessionNumber
+            Me.lblDetail4.Text &= AppGlobals.State.CurrentImage.AccessionNumber
             Me.lblDetail6.Text = StringTable.Instance.GetText(94520) & AppGlobals.State.CurrentImage.Cassette
             Me.lblstdes.Text = StringTable.Instance.GetText(94534) & AppGlobals.State.CurrentImage.StudyDescription
             Me.lbllocation.Text = StringTable.Instance.GetText(94548) & AppGlobals.State.CurrentImage.LocationIdentifier
@@ -130,6 +130,7 @@ Partial Public Class frmDicom
         'displays individual information on the top left corner of the current window
         Try
             'populate the register with the current filename
+            Dim shownFile As String = axDicomViewer.DCMfilename
             axDicomViewer.DCMfilename = Me.Filelist.Text
 
             ' If the current path does not exist, LoadedImage keeps the previously read image, and
@@ -139,8 +140,10 @@ Partial Public Class frmDicom
             End If
             AppGlobals.State.CurrentImage = AppGlobals.State.LoadedImage
             'change tool to best fit zoom
-            axDicomViewer.DCMbestFitZoom = True
-            Me.barzoom.EditValue = axDicomViewer.DCMzoomPct
+            If shownFile <> axDicomViewer.DCMfilename Then
+                axDicomViewer.DCMbestFitZoom = True
+                Me.barzoom.EditValue = axDicomViewer.DCMzoomPct
+            End If
 
             Me.lblInfo1.Text = StringTable.Instance.GetText(94680) & Me.Filelist.Items.Count & _
                     StringTable.Instance.GetText(94732) & StringTable.Instance.GetText(94740) & StringTable.Instance.GetText(94770) & _
