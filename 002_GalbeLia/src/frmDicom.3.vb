@@ -65,8 +65,10 @@ Partial Public Class frmDicom
 
                     NewFileName = My.Application.CommandLineArgs.Item(0)
                     axDicomViewer.DCMfilename = OldFileName
-                    NewFileName = My.Application.CommandLineArgs.Item(1)
-                    axDicomViewer.DCMfilename = OldFileName
+                    If My.Application.CommandLineArgs.Count > 1 Then
+                        NewFileName = My.Application.CommandLineArgs.Item(1)
+                        axDicomViewer.DCMfilename = OldFileName
+                    End If
                 End If
             End If
 
