@@ -52,7 +52,8 @@ Partial Public Class frmDicom
         Try
             Dim gearBitmap As Bitmap = My.Resources.gearheart
             Me.Icon = Icon.FromHandle(gearBitmap.GetHicon())
-            ' Any failure while opening the command-line file is swallowed here, so the remaining
+            gearBitmap.Dispose()
+            ' Any failure while opening the command-line file is shown here, and the remaining
             ' setup below still runs.
             Try
                 If My.Application.CommandLineArgs.Count > 0 Then
@@ -72,6 +73,8 @@ Partial Public Class frmDicom
                     Label6.Text = CStr(AppGlobals.State.ScreenArea.Height)
                 End If
             Catch ex As Exception
+                frmerror.err.Text &= ex.ToString
+                frmerror.Show()
             End Try
 
             BarStaticItem1.Caption = AppGlobals.State.Title

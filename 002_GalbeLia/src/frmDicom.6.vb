@@ -22,7 +22,7 @@ Partial Public Class frmDicom
 
 
     Private Sub DicomPlayToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
-        ' Any exception here is dropped by the empty Catch, and every step after the one that
+        ' Any exception here is shown in the error window, and every step after the one that
         ' failed is skipped, so the converter can open with only some settings copied.
         Try
             Converter.txtSourceFile.Text = axDicomViewer.DCMfilename
@@ -49,6 +49,8 @@ Partial Public Class frmDicom
             Converter.DCM.DCMmosaicRows = axDicomViewer.DCMmosaicRows
 
         Catch ex As Exception
+            frmerror.err.Text &= ex.ToString
+            frmerror.Show()
 
         End Try
 
@@ -141,6 +143,8 @@ Partial Public Class frmDicom
             Converter.DCM.DCMmosaicRows = axDicomViewer.DCMmosaicRows
 
         Catch ex As Exception
+            frmerror.err.Text &= ex.ToString
+            frmerror.Show()
 
         End Try
 
