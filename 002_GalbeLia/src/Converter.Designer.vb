@@ -319,7 +319,7 @@ Partial Class Converter
         Me.DCMhotKeys.Name = "DCMhotKeys"
         Me.DCMhotKeys.Location = New System.Drawing.Point(206, 390)
         Me.DCMhotKeys.Size = New System.Drawing.Size(98, 24)
-        Me.DCMhotKeys.Text = "Info"
+        Me.DCMhotKeys.Text = "|<"
         '
         'DCMinfotext
         '
