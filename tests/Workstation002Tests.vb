@@ -86,6 +86,10 @@ Public Class Workstation002Tests
         Assert.Equal(19600101.0.ToString("0.0"), f.lblDetail1.Text)
         Assert.Equal("19600101", f.lblDetail3.Text)
         Assert.Equal("CHEST", f.lblBoodyPart.Text)
+        ' An image whose header copies no text shows no field of the image picked before.
+        f.Filelist.Items.Add(multi)
+        f.Filelist.SelectedIndex = 1
+        Assert.Equal({"", ""}, {f.lblptname.Text, f.lblptID.Text})
     End Sub
 
     <Fact>
@@ -99,6 +103,10 @@ Public Class Workstation002Tests
         Assert.True(SharedForms.DInfo.Visible)
         Assert.Equal({1, 2}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols})
         f.Rows.EditValue = "2"
+        f.Cols.EditValue = "x"
+        Run("iMosSetCustom_ItemClick")
+        Assert.Equal({1, 2}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols})
+        f.Cols.EditValue = "3"
         Run("iMosSetCustom_ItemClick")
         Assert.Equal({2, 3}, {f.axDicomViewer.DCMmosaicRows, f.axDicomViewer.DCMmosaicCols})
     End Sub
@@ -180,6 +188,10 @@ Public Class Workstation002Tests
         Run("tmrDisplay_Tick")
         Assert.Equal("header.txt", AppGlobals.State.CurrentImage.Summary)
         Assert.Equal("110header.txt", f.lblInfo1.Text)
+        f.barzoom.EditValue = "120"
+        Run("bbiZoom_ItemClick")
+        Run("tmrDisplay_Tick")
+        Assert.Equal({False, True}, {f.axDicomViewer.DCMbestFitZoom, 120 = f.axDicomViewer.DCMzoomPct})
     End Sub
 
     <Fact>
@@ -201,17 +213,21 @@ Public Class Workstation002Tests
 
     <Fact>
     Public Sub SliceButtonsStepThroughTheSlices()
+        Run("LoadTimer_Tick")
         Run("ViewerNext_ItemClick")
         Run("ViewerNext_ItemClick")
-        Assert.Equal(3, f.axDicomViewer.DCMslice)
+        Assert.Equal({3, 3}, {f.axDicomViewer.DCMslice, f.navslice.Value})
         Run("ViewerPrev_ItemClick")
         Assert.Equal(2, f.axDicomViewer.DCMslice)
         Run("ViewerFirst_ItemClick")
         Assert.Equal(1, f.axDicomViewer.DCMslice)
         Run("ViewerLast_ItemClick")
-        Assert.Equal(3, f.axDicomViewer.DCMslice)
+        Assert.Equal({3, 3}, {f.axDicomViewer.DCMslice, f.navslice.Value})
         f.navslice.Value = 2
         Assert.Equal(2, f.axDicomViewer.DCMslice)
+        Run("ViewerFirst_ItemClick")
+        Run("ViewerNext_ItemClick")
+        Assert.Equal({2, 2}, {f.axDicomViewer.DCMslice, f.navslice.Value})
     End Sub
 
     <Fact>
