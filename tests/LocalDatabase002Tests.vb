@@ -70,6 +70,18 @@ Public Class LocalDatabase002Tests
         Return "Cancel"
     End Function
 
+    ' Picks the folder in the folder dialog, or cancels it for Nothing; other dialogs get the default answer.
+    Private Shared Function Choose(target As String) As Func(Of Form, String)
+        Return Function(dialog)
+                   Dim owner = dialog.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   Dim folderDialog = If(owner Is Nothing, Nothing, TryCast(owner.GetValue(dialog), FolderBrowserDialog))
+                   If folderDialog Is Nothing Then Return Nothing
+                   If target Is Nothing Then Return "Cancel"
+                   folderDialog.SelectedPath = target
+                   Return "OK"
+               End Function
+    End Function
+
     ' Types a file name into the save dialog and saves.
     Private Shared Function SaveAs(file As String) As Func(Of Form, String)
         Return Function(dialog)
@@ -148,21 +160,43 @@ Public Class LocalDatabase002Tests
     End Sub
 
     <Fact>
-    Public Sub CopyPutsEveryFileUnderThePathIntoTheFolder()
+    Public Sub CopyPutsEachFileUnderThePathIntoTheChosenFolderOnceAndACancelCopiesNothing()
         Header("a.dcm", "DOE^JANE", "ACC2", "2.1")
         Header(Path.Combine("sub", "b.dcm"), "DOE^JANE", "ACC2", "2.1")
-        Dim target = Directory.CreateDirectory(Path.Combine(folder, "copy")).FullName
-        Dim current = Environment.CurrentDirectory
+        Dim targets = {"copy", "copy2", "current"}.Select(Function(name) Directory.CreateDirectory(Path.Combine(folder, name)).FullName).ToArray()
+        Dim copied As Func(Of Integer, IEnumerable(Of String)) = Function(t) Directory.GetFiles(targets(t)).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f)
         form.txtPath.Text = images
+        Click("bbiCopyFiles_ItemClick", Choose(targets(0)))
+        Assert.Equal({"a.dcm", "b.dcm"}, copied(0))
+        ' A second copy lists and copies only its own path's files.
+        form.txtPath.Text = Path.Combine(images, "sub")
+        Click("bbiCopyFiles_ItemClick", Choose(targets(1)))
+        Assert.Equal({"b.dcm"}, copied(1))
+        Assert.Equal(1, form.lstFiles.Items.Count)
+        ' A cancelled folder dialog copies nothing, not even into the current directory.
+        Dim current = Environment.CurrentDirectory
         Try
-            ' The folder dialog is cancelled, so the copies land in the current directory.
-            Environment.CurrentDirectory = target
-            Click("bbiCopyFiles_ItemClick")
+            Environment.CurrentDirectory = targets(2)
+            Click("bbiCopyFiles_ItemClick", Choose(Nothing))
+            Click("btnCopyFiles_Click", Choose(Nothing))
         Finally
             Environment.CurrentDirectory = current
         End Try
-        Assert.Equal({"a.dcm", "b.dcm"}, Directory.GetFiles(target).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
-        Assert.Equal(2, form.lstFiles.Items.Count)
+        Assert.Empty(copied(2))
+    End Sub
+
+    ' Refresh deletes the named folder inside the base folder, never the folder above it.
+    <Fact>
+    Public Sub RefreshKeepsTheFolderAboveTheBaseFolder()
+        Dim current = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(images, "sub", "base")).FullName
+            form.txtFolderName.Text = ".."
+            Click("RefreshLocalDatabase")
+        Finally
+            Environment.CurrentDirectory = current
+        End Try
+        Assert.True(Directory.Exists(Path.Combine(images, "sub")))
     End Sub
 
     <Fact>

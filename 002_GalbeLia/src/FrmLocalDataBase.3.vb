@@ -112,16 +112,19 @@ Partial Public Class FrmLocalDataBase
             typedName = txtDatabaseName.Text
             dbName = typedName
             Try
-                SqlText = "" & dbName & ""
+                SqlText = "" & "@dbName" & ""
                 SqlCmd.CommandText = SqlText
                 SqlCmd.Connection = SqlConn
+                ' The typed name goes in as a parameter, which both statements use.
+                SqlCmd.Parameters.Clear()
+                SqlCmd.Parameters.AddWithValue("@dbName", dbName)
                 Try
                     SqlCmd.ExecuteNonQuery()
                 Catch ex As Exception
                     frmerror.err.Text &= ex.Message
                     frmerror.ShowDialog()
                 End Try
-                SqlText = "" & dbName & ""
+                SqlText = "" & "@dbName" & ""
                 SqlCmd.CommandText = SqlText
                 SqlCmd.Connection = SqlConn
                 Try
@@ -138,6 +141,8 @@ Partial Public Class FrmLocalDataBase
                 frmerror.ShowDialog()
             End Try
             Try
+                ' The name must be one folder inside the base folder: not empty, "." or "..", nor a path.
+                If txtFolderName.Text.Trim("."c, " "c) = "" OrElse txtFolderName.Text.IndexOfAny({"/"c, "\"c, ":"c}) >= 0 Then Throw New ArgumentException("Not a folder name: " & txtFolderName.Text)
                 Directory.Delete(BaseFolder & "" & txtFolderName.Text & "", True)
             Catch ex As Exception
                 frmerror.err.Text = ex.ToString()

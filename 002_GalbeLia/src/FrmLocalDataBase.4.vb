@@ -103,9 +103,12 @@ Partial Public Class FrmLocalDataBase
 
         FBD = New FolderBrowserDialog
         FBD.ShowDialog()
+        ' A cancelled dialog leaves the new dialog's path empty, and nothing is copied.
+        If FBD.SelectedPath = "" Then Exit Sub
 
         ' Lists every file under the folder, including subfolders. An empty or blank path makes
         ' GetFiles throw, and nothing here catches it.
+        lstFiles.Items.Clear()
         lstFiles.Items.AddRange(Directory.GetFiles(Value & "", "*.*", SearchOption.AllDirectories))
 
         For i = 0 To lstFiles.Items.Count - 1
@@ -113,6 +116,7 @@ Partial Public Class FrmLocalDataBase
             ' the last one.
             lstFiles.SelectedIndex = i
             FileName = Path.GetFileName(lstFiles.SelectedItem.ToString())
+            FileName = Path.DirectorySeparatorChar & FileName
             ' File.Copy without the overwrite flag throws if the target exists. That ends the
             ' loop, and the exception is not caught here.
             File.Copy(lstFiles.SelectedItem.ToString(), FBD.SelectedPath & "" & FileName)
@@ -237,12 +241,16 @@ Partial Public Class FrmLocalDataBase
 
         FBD = New FolderBrowserDialog
         FBD.ShowDialog()
+        ' A cancelled dialog leaves the new dialog's path empty, and nothing is copied.
+        If FBD.SelectedPath = "" Then Exit Sub
 
+        lstFiles.Items.Clear()
         lstFiles.Items.AddRange(Directory.GetFiles(Value & "", "*.*", SearchOption.AllDirectories))
 
         For i = 0 To lstFiles.Items.Count - 1
             lstFiles.SelectedIndex = i
             FileName = Path.GetFileName(lstFiles.SelectedItem.ToString())
+            FileName = Path.DirectorySeparatorChar & FileName
             File.Copy(lstFiles.SelectedItem.ToString(), FBD.SelectedPath & "" & FileName)
         Next
 
