@@ -35,6 +35,7 @@ Partial Class FrmLocalDataBase
                 AppGlobals.State.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
             End If
             dicomSender.ShowDialog()
+            dicomSender.Dispose()
         End If
     End Sub
 
@@ -178,9 +179,12 @@ Partial Class FrmLocalDataBase
                 ' value.
                 dicomSender.navslice.Maximum = dicomSender.Filelist.Items.Count
             Catch oExp As Exception
+                frmerror.err.Text &= oExp.Message
+                frmerror.ShowDialog()
             End Try
 
             dicomSender.ShowDialog()
+            dicomSender.Dispose()
         End If
     End Sub
 
