@@ -53,6 +53,16 @@ Public Class Database002Tests
         Assert.Equal("ROE^JOHN", Run("select Patient_Name from Study where Accession_No = @p0", "ACC1"))
     End Sub
 
+    ' A schema set that already holds the data set's schema behind another one of its namespace gets no second copy.
+    <Fact>
+    Public Sub TypedSchemaIsAddedToASchemaSetOnce()
+        Dim xs As New Xml.Schema.XmlSchemaSet()
+        xs.Add(New Xml.Schema.XmlSchema())
+        DataBaseDataSet.GetTypedDataSetSchema(xs)
+        DataBaseDataSet.GetTypedDataSetSchema(xs)
+        Assert.Equal(2, xs.Count)
+    End Sub
+
     <Fact>
     Public Sub OutputFolderUpdateStoresTheValueUnderItsKey()
         Run("insert into OutputDir (KeyName, Value) values (@p0, @p1)", "OutDir", "/old")

@@ -385,6 +385,7 @@ Partial Public Class DataBaseDataSet
                     End If
                     
                     s1.SetLength(0)
+                    dsSchema.Write(s1)
                 Loop
             Finally
                 If (Not (s1) Is Nothing) Then
