@@ -44,14 +44,12 @@ Public Class SideWindows002Tests
     Public Sub ImportWritesTheIniToTheRegistryAndExportWritesAFadThatReadsBack()
         Directory.CreateDirectory(folder)
         Dim ini = Path.Combine(folder, "pac.ini"), fad = Path.Combine(folder, "settings.fad")
-        Using w As New ResourceWriter(ini)
-            For Each key In {"CLIENT:CONFIG_FILE", "SERVER:IP_ADDR", "SERVER:DB_DIR", "SERVER:DB_IMG_DIR", "SERVER:SYSTEM_TEMP_DIR", "CLIENT:LOGIN_LOGO", "CLIENT:CENTER_NAME"}
-                w.AddResource(key, key.ToLower())
-            Next
-        End Using
+        ' A text .ini as the import's filter asks for; it lacks the login logo.
+        File.WriteAllLines(ini, {"[SERVER]", "IP_ADDR=10.0.0.5", "DB_DIR=/data/db", "DB_IMG_DIR=/data/img", "SYSTEM_TEMP_DIR=/data/tmp", "[CLIENT]", "CENTER_NAME=North Clinic"})
         Answering(ini, Sub() Handle(New frmsettingsimport(), "frmsettingsimport_Load"))
-        Assert.Equal("server:ip_addr", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Server ip address", Nothing))
-        Assert.Equal("client:center_name", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\Global Configurations", "CentreName", Nothing))
+        Assert.Equal("10.0.0.5", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Server ip address", Nothing))
+        Assert.Equal("", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Login logo", Nothing))
+        Assert.Equal("North Clinic", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\Global Configurations", "CentreName", Nothing))
         Assert.Contains("MessageBoxForm", seen)
 
         Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Selrelio\Settings", "gs_ReportPath", folder)

@@ -18,7 +18,7 @@ Public Class frmsettingsimport
         ofd.Filter = "PAC settings file (*.ini)|*.ini"
         ' On cancel nothing is written, but the confirmation below still appears.
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            rs = New System.Resources.ResourceSet(ofd.FileName)
+            rs = New IniResourceSet(ofd.FileName)
             ' The designer sets Maximum to 6, one step per value written below. If you add a
             ' value, raise Maximum too, or setting Value past it throws
             ' ArgumentOutOfRangeException.
@@ -76,10 +76,35 @@ Public Class frmsettingsimport
             With ProgressBar1
                 .Value = .Value + 1
             End With
+            rs.Dispose()
         End If
         ' Reached on both the import and the cancel path, so the form always closes itself.
         MsgBox("Settings imported.", MsgBoxStyle.OkOnly)
         Close()
     End Sub
+
+    ''' <summary>
+    ''' The chosen text .ini as a resource set: each KEY=VALUE line under [SECTION] is the entry
+    ''' "SECTION:KEY", and a key that the file lacks reads as empty.
+    ''' </summary>
+    Private Class IniResourceSet
+        Inherits System.Resources.ResourceSet
+
+        Public Sub New(ByVal fileName As String)
+            Dim section As String = ""
+            For Each fileLine As String In IO.File.ReadAllLines(fileName)
+                Dim line As String = fileLine.Trim()
+                If line.StartsWith("[") AndAlso line.EndsWith("]") Then
+                    section = line.Substring(1, line.Length - 2).Trim() & ":"
+                ElseIf line.Contains("=") AndAlso Not line.StartsWith(";") Then
+                    Table(section & line.Substring(0, line.IndexOf("="c)).Trim()) = line.Substring(line.IndexOf("="c) + 1).Trim()
+                End If
+            Next
+        End Sub
+
+        Public Overrides Function GetString(ByVal name As String, ByVal ignoreCase As Boolean) As String
+            Return If(MyBase.GetString(name, ignoreCase), "")
+        End Function
+    End Class
 
 End Class
