@@ -71,9 +71,13 @@ Public Class SideWindows002Tests
         Try
             Answering(Nothing, Sub() Handle(f, "SimpleButton6_Click"))
             Assert.Equal({"DInfo"}, seen.Distinct())
+            Assert.Equal("Settings saved.", DInfo.infotext.Text)
             Dim again As New frmsetings()
             Handle(again, "frmsetings_Load")
             Assert.Equal({"11112", "11112", folder, folder, "Station 1"}, {again.TextBox2.Text, again.lblport.Text, again.TextBox1.Text, again.lblpath.Text, again.TextBox5.Text})
+            ' Once started, the service button offers what its next click does.
+            Handle(again, "SimpleButton4_Click")
+            Assert.Equal({"Running", "&Stop"}, {again.SVstate.Text, again.SimpleButton4.Text})
         Finally
             Registry.CurrentUser.DeleteSubKeyTree("Software\My_PACS", False)
         End Try

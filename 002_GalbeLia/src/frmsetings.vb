@@ -36,7 +36,7 @@ Public Class frmsetings
         ' Only the exact text "Running" counts as started; any other state, including empty,
         ' offers Install && Start.
         If SVstate.Text = "Running" Then
-            SimpleButton4.Text = "&Browse"
+            SimpleButton4.Text = "&Stop"
         Else
             SimpleButton4.Text = "Install && Start"
         End If
@@ -70,7 +70,7 @@ Public Class frmsetings
         ' exactly; "&&" shows one ampersand.
         If SimpleButton4.Text = "Install && Start" Then
             StartService()
-            SimpleButton4.Text = "&Browse"
+            SimpleButton4.Text = "&Stop"
         Else
             StopService()
             SimpleButton4.Text = "Install && Start"
@@ -79,7 +79,7 @@ Public Class frmsetings
     '--------------------------------------------------------------Browse----------------------------------------------------------
 
     Private Sub SimpleButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton5.Click
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then Exit Sub
         TextBox1.Text = fd.SelectedPath
     End Sub
 
@@ -95,14 +95,12 @@ Public Class frmsetings
             My.Computer.Registry.SetValue(SettingsKey, "SVpath", sPath)
             SaveTemplate(TextBox4.Text)
             My.Computer.Registry.SetValue(SettingsKey, "displayname", TextBox5.Text)
+            DInfo.infotext.Text = "Settings saved."
+            DInfo.ShowDialog()
         Catch ex As Exception
             ' The message is appended, so earlier text on the shared error form remains.
             frmerror.err.Text &= ex.Message
             frmerror.ShowDialog()
-        Finally
-            ' Finally runs on success and on error, so this dialog always follows.
-            DInfo.infotext.Text = "error"
-            DInfo.ShowDialog()
         End Try
 
     End Sub
@@ -113,7 +111,7 @@ Public Class frmsetings
     End Sub
 
     Private Sub SimpleButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton8.Click
-        fd.ShowDialog()
+        If fd.ShowDialog() <> DialogResult.OK Then Exit Sub
         TextBox5.Text = fd.SelectedPath
     End Sub
 
