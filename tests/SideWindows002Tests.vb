@@ -107,6 +107,6 @@ Public Class SideWindows002Tests
         ModConexion.servidor = "nohost.invalid"
         Answering(Nothing, Sub() ModConexion.ComprobarConexion())
         Assert.Contains("frmerror", seen)
-        Assert.Equal("", frmerror.err.Text)
+        Assert.NotEqual("", frmerror.err.Text)
     End Sub
 End Class

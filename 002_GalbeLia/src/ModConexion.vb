@@ -27,6 +27,7 @@ Module ModConexion
             End If
         Catch ex As Exception
             frmerror.err.Text = ""
+            frmerror.err.Text &= ex.Message
             frmerror.ShowDialog()
             checkconection.Close()
         End Try
