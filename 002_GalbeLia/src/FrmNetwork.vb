@@ -30,17 +30,21 @@ Public Class FrmNetwork
                         Dim RootNode As System.Windows.Forms.TreeNode
                         RootNode = New System.Windows.Forms.TreeNode(Element2.Name)
                         Dim lType2 As String = Element2.SchemaClassName
+                        Element2.Dispose()
                         ' Other kinds of domain members are skipped; only computers are added.
                         If lType2 <> "Computer" Then Continue For
                         ADComputer.Nodes.Add(RootNode)
                     Next
+                    computers.Dispose()
                 End If
+                Element.Dispose()
             Next
         Catch ex As Exception
             ' Any failure ends the whole load, and the nodes added so far stay in the tree.
             frmerror.err.Text = ex.ToString
             frmerror.ShowDialog()
         Finally
+            entry.Dispose()
             entry = Nothing
         End Try
     End Sub
