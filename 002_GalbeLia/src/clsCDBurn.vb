@@ -26,7 +26,7 @@ Public Class clsCDBurn
 
         'Requires Windows XP
         os = Environment.OSVersion
-        If (os.Platform <> PlatformID.Win32NT) And (os.Version.Major < 5) And (os.Version.Minor < 1) Then
+        If (os.Platform <> PlatformID.Win32NT) OrElse (os.Version < New Version(5, 1)) Then
             Throw New Exception("Only supported on Windows XP or later")
         End If
 
