@@ -44,14 +44,12 @@ Public Class SideWindows002Tests
     Public Sub ImportWritesTheIniToTheRegistryAndExportWritesAFadThatReadsBack()
         Directory.CreateDirectory(folder)
         Dim ini = Path.Combine(folder, "pac.ini"), fad = Path.Combine(folder, "settings.fad")
-        Using w As New ResourceWriter(ini)
-            For Each key In {"CLIENT:CONFIG_FILE", "SERVER:IP_ADDR", "SERVER:DB_DIR", "SERVER:DB_IMG_DIR", "SERVER:SYSTEM_TEMP_DIR", "CLIENT:LOGIN_LOGO", "CLIENT:CENTER_NAME"}
-                w.AddResource(key, key.ToLower())
-            Next
-        End Using
+        ' A text .ini as the import's filter asks for; it lacks the login logo.
+        File.WriteAllLines(ini, {"[SERVER]", "IP_ADDR=10.0.0.5", "DB_DIR=/data/db", "DB_IMG_DIR=/data/img", "SYSTEM_TEMP_DIR=/data/tmp", "[CLIENT]", "CENTER_NAME=North Clinic"})
         Answering(ini, Sub() Handle(New frmsettingsimport(), "frmsettingsimport_Load"))
-        Assert.Equal("server:ip_addr", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Server ip address", Nothing))
-        Assert.Equal("client:center_name", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\Global Configurations", "CentreName", Nothing))
+        Assert.Equal("10.0.0.5", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Server ip address", Nothing))
+        Assert.Equal("", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\General", "Login logo", Nothing))
+        Assert.Equal("North Clinic", Registry.GetValue("HKEY_CURRENT_USER\Software\My Software\My PACS\Global Configurations", "CentreName", Nothing))
         Assert.Contains("MessageBoxForm", seen)
 
         Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Selrelio\Settings", "gs_ReportPath", folder)
@@ -73,9 +71,13 @@ Public Class SideWindows002Tests
         Try
             Answering(Nothing, Sub() Handle(f, "SimpleButton6_Click"))
             Assert.Equal({"DInfo"}, seen.Distinct())
+            Assert.Equal("Settings saved.", DInfo.infotext.Text)
             Dim again As New frmsetings()
             Handle(again, "frmsetings_Load")
             Assert.Equal({"11112", "11112", folder, folder, "Station 1"}, {again.TextBox2.Text, again.lblport.Text, again.TextBox1.Text, again.lblpath.Text, again.TextBox5.Text})
+            ' Once started, the service button offers what its next click does.
+            Handle(again, "SimpleButton4_Click")
+            Assert.Equal({"Running", "&Stop"}, {again.SVstate.Text, again.SimpleButton4.Text})
         Finally
             Registry.CurrentUser.DeleteSubKeyTree("Software\My_PACS", False)
         End Try
@@ -105,6 +107,6 @@ Public Class SideWindows002Tests
         ModConexion.servidor = "nohost.invalid"
         Answering(Nothing, Sub() ModConexion.ComprobarConexion())
         Assert.Contains("frmerror", seen)
-        Assert.Equal("", frmerror.err.Text)
+        Assert.NotEqual("", frmerror.err.Text)
     End Sub
 End Class
