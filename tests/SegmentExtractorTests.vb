@@ -22,12 +22,21 @@ Public Class SegmentExtractorTests
     Public Sub DoubleSegmentHasOneDecimalAndUnsignedNone()
         Assert.Equal((12.3).ToString("0.0"), SegmentExtractor.ExtractDoubleSegment(Header))
         Assert.Equal("12", SegmentExtractor.ExtractUnsignedSegment(Header))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal("12,3", SegmentExtractor.ExtractDoubleSegment(Header))
+            Assert.Equal("12", SegmentExtractor.ExtractUnsignedSegment(Header))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>
     Public Sub MissingSegmentGivesEmptyText()
         Assert.Equal("", SegmentExtractor.ExtractFourteenthSegment(Header))
         Assert.Equal("", SegmentExtractor.ExtractReplacedSegment("PID|1|DOE^JANExxxx" & vbCrLf))
+        Assert.Equal("", SegmentExtractor.ExtractFirstSegment("DTM|1" & vbCrLf))
     End Sub
 
     <Fact>

@@ -50,7 +50,7 @@ Module SegmentExtractor
             ' after the last break survives. For example, "A|x\rPID|y" keeps "PID|y".
             result = ExtractLastLine(key)
         Catch ex As Exception
-
+            result = ""
         End Try
         Return result.Trim
     End Function
@@ -184,6 +184,8 @@ Module SegmentExtractor
                 ' CDbl reads the text in the current culture, and "0.0" writes one decimal place
                 ' in that culture. For example, "7" gives "7.0" and "12.34" gives "12.3". If
                 ' parsing fails, formatted stays Nothing.
+                ' The header writes a decimal point, which CDbl reads only as the culture's separator.
+                key = key.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 formatted = CDbl(key).ToString("0.0")
             Catch ex As Exception
             End Try
@@ -371,6 +373,8 @@ Module SegmentExtractor
                 ' The number is formatted before the last-line step, so the whole key has to
                 ' parse, as in ExtractDoubleSegment. The formatted number is a single line, so
                 ' ExtractLastLine returns it unchanged.
+                ' The header writes a decimal point, which CDbl reads only as the culture's separator.
+                key = key.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 formatted = CDbl(key).ToString("0.0")
             Catch ex As Exception
             End Try
@@ -467,6 +471,8 @@ Module SegmentExtractor
             ' CULng rounds a fractional value to the nearest even integer. For example, "41.5" and
             ' "42.5" both give "42". Negative or non-numeric text throws here, and result is left
             ' as Nothing.
+            ' The header writes a decimal point, which CULng reads only as the culture's separator.
+            key = key.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             Dim keyAdd = CULng(key).ToString("0")
             key = keyAdd
             result = ExtractLastLine(key)
