@@ -155,6 +155,14 @@ Public Class Converter003Tests
             Run(c, "Timer1_Tick")
             Assert.Throws(Of NotSupportedException)(Sub() Run(c, "SimpleButton4_Click"))
             Assert.Equal(3, Directory.GetFiles(out).Length)
+            ' A save that keeps failing (the folder is gone) is reported, not retried for ever.
+            c.TextBox2.Text = Path.Combine(out, "gone") & Path.DirectorySeparatorChar
+            c.ComboBox1.Text = "Bmp"
+            Global.My.MyProject.Forms.frmerror.err.Text = ""
+            Using t = Closer()
+                Run(c, "SimpleButton4_Click")
+            End Using
+            Assert.NotEqual("", Global.My.MyProject.Forms.frmerror.err.Text)
         End Using
     End Sub
 
@@ -174,9 +182,23 @@ Public Class Converter003Tests
         Next
         Dim names = Directory.GetFiles(out).Select(AddressOf Path.GetFileName).ToList()
         Assert.Equal(Enumerable.Range(0, 5).Select(Function(i) i & ".Bmp"), names.Where(Function(n) n.EndsWith(".Bmp")).OrderBy(Function(n) n))
-        Assert.Equal(Enumerable.Range(5, 5).Select(Function(i) i & ".Png"), names.Where(Function(n) n.EndsWith(".Png")).OrderBy(Function(n) n))
+        ' The PNG files saved stay: their copy would bear their own name where names ignore case.
+        Assert.Equal(Enumerable.Range(5, 5).Select(Function(i) i & ".png"), names.Where(Function(n) n.EndsWith(".png")).OrderBy(Function(n) n))
         Assert.Equal(5, names.Where(Function(n) n.EndsWith(".Bmp")).Select(Function(n) Convert.ToBase64String(File.ReadAllBytes(Path.Combine(out, n)))).Distinct().Count())
         Assert.Equal(Enumerable.Range(10, 5).Select(Function(i) i & ".tif"), names.Where(Function(n) n.EndsWith(".tif")).OrderBy(Function(n) n))
+        ' A series loaded later (one slice) is exported with its own count, and a delete that keeps
+        ' failing (a folder bears the name) is reported; so is a save that keeps failing (no folder).
+        Dim one = Path.Combine(Dir, "one.png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(one)
+        End Using
+        c.DalmerixDicomConversion.DCMfilename = one
+        Directory.CreateDirectory(Path.Combine(out, "15.tiff"))
+        Run(c, "SimpleButton4_Click")
+        Assert.Equal({True, False}, {File.Exists(Path.Combine(out, "15.tif")), File.Exists(Path.Combine(out, "16.tif"))})
+        Directory.Delete(out, True)
+        Run(c, "SimpleButton4_Click")
+        Assert.False(Directory.Exists(out))
         c.Dispose() : t.Dispose()
     End Sub
 End Class

@@ -429,7 +429,7 @@ Public Class Converter
                                 Try
 
                                     ' The assignment is retried with the next number each time it
-                                    ' throws. The loop leaves only after one save succeeds, and cl
+                                    ' throws over a file of that name, else goes to the Catch below, and cl
                                     ' then names the file that was written.
                                     While (True)
                                         Try
@@ -439,11 +439,12 @@ Public Class Converter
                                             DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".bmp"
                                             Exit While
                                         Catch ex As Exception
+                                            If Not File.Exists(TextBox2.Text + CStr(cl) + ".bmp") Then Throw
                                             cl += 1
                                         End Try
                                     End While
                                     If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Emf) Then
-                                        ' Retries without delay until File.Delete no longer
+                                        ' A File.Delete that fails is passed on to the Catch below when it
                                         ' throws. It runs only when ConvertBMP returned True, so
                                         ' the source is deleted only after its copy was written.
                                         While (True)
@@ -452,6 +453,7 @@ Public Class Converter
                                                 File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                 Exit While
                                             Catch ex As Exception
+                                                Throw
                                             End Try
                                         End While
                                     End If
@@ -480,6 +482,7 @@ Public Class Converter
                                                 DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".emf"
                                                 Exit While
                                             Catch ex As Exception
+                                                If Not File.Exists(TextBox2.Text + CStr(cl) + ".emf") Then Throw
                                                 cl += 1
                                             End Try
                                         End While
@@ -490,6 +493,7 @@ Public Class Converter
                                                     File.Delete(TextBox2.Text + CStr(cl) + ".gif")
                                                     Exit While
                                                 Catch ex As Exception
+                                                    Throw
                                                 End Try
                                             End While
                                         End If
@@ -512,6 +516,7 @@ Public Class Converter
                                                     DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".png"
                                                     Exit While
                                                 Catch ex As Exception
+                                                    If Not File.Exists(TextBox2.Text + CStr(cl) + ".png") Then Throw
                                                     cl += 1
                                                 End Try
                                             End While
@@ -522,6 +527,7 @@ Public Class Converter
                                                         File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                         Exit While
                                                     Catch ex As Exception
+                                                        Throw
                                                     End Try
                                                 End While
                                             End If
@@ -547,6 +553,7 @@ Public Class Converter
                                                         DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".tiff"
                                                         Exit While
                                                     Catch ex As Exception
+                                                        If Not File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then Throw
                                                         cl += 1
                                                     End Try
                                                 End While
@@ -557,6 +564,7 @@ Public Class Converter
                                                             File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                             Exit While
                                                         Catch ex As Exception
+                                                            Throw
                                                         End Try
                                                     End While
                                                 End If
@@ -582,6 +590,7 @@ Public Class Converter
                                                             DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".wmf"
                                                             Exit While
                                                         Catch ex As Exception
+                                                            If Not File.Exists(TextBox2.Text + CStr(cl) + ".wmf") Then Throw
                                                             cl += 1
                                                         End Try
                                                     End While
@@ -592,7 +601,7 @@ Public Class Converter
                                                                 File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                                 Exit While
                                                             Catch ex As Exception
-
+                                                                Throw
                                                             End Try
                                                         End While
                                                     End If
@@ -618,6 +627,7 @@ Public Class Converter
                                                                 DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".exif"
                                                                 Exit While
                                                             Catch ex As Exception
+                                                                If Not File.Exists(TextBox2.Text + CStr(cl) + ".exif") Then Throw
                                                                 cl += 1
                                                             End Try
                                                         End While
@@ -628,7 +638,7 @@ Public Class Converter
                                                                     File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                                     Exit While
                                                                 Catch ex As Exception
-
+                                                                    Throw
                                                                 End Try
                                                             End While
                                                         End If

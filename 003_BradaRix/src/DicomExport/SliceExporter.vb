@@ -8,7 +8,7 @@ Friend Module SliceExporter
     Dim sFormat As String = ""
     ''' <summary>
     ''' Module fields are set once, on first use of the module, so this total is the slice count at
-    ''' that moment and later calls keep it even if another series is loaded.
+    ''' that moment; ExportSlices reads it again at each call, so a newly loaded series counts.
     ''' </summary>
     Dim iTotalFileCount As Int32 = My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices
     ''' <summary>
@@ -18,7 +18,7 @@ Friend Module SliceExporter
     Dim fileCount As Int32 = 0
     Dim iFileCount As Int32 = 0
     ''' <summary>
-    ''' The base name is also read only once, so later edits to the folder box do not reach later
+    ''' The base name is also read again at each call, so later edits to the folder box reach later
     ''' exports.
     ''' </summary>
     Dim sSaveFileName As String = My.Forms.Converter.TextBox2.Text
@@ -32,6 +32,8 @@ Friend Module SliceExporter
     ''' </summary>
     Public Function ExportSlices() As Object
         Dim islCount As Int32
+        iTotalFileCount = My.Forms.Converter.DalmerixDicomConversion.DCMimageSlices
+        sSaveFileName = My.Forms.Converter.TextBox2.Text
 
         My.Forms.Pgrconvert1.Show()
         ' TopMost keeps the progress window above the Converter form while the export runs.
@@ -123,13 +125,13 @@ Friend Module SliceExporter
                 ElseIf (My.Forms.Converter.comboBox1.Text = "JPEG") Then
                     Try
 ' If setting DCMsaveToFile throws, fileCount is bumped and the assignment is tried again under the
-' next number until it succeeds. The GoTo to fourth1 is the only way out of this loop.
+' next number while a file of that name is in the way; any other failure is rethrown.
 third1:                 Try
 
                             My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." : GoTo fourth1
 
                         Catch e1 As Exception
-
+                            If Not File.Exists(sSaveFileName + CStr(fileCount) + ".") Then Throw
                             ' A failed attempt uses up a number. A failure at 3 retries as
                             ' "scan4.", and the increment after the branch then gives the next
                             ' slice 5.
@@ -146,7 +148,7 @@ thirdtry1:                  Try
                                 GoTo fourttry1
 
                             Catch e1 As Exception
-
+                                Throw
 
                             End Try
 
@@ -182,7 +184,7 @@ third2:                 Try
                             My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".jpg" : GoTo fourth2
 
                         Catch e1 As Exception
-
+                            If Not File.Exists(sSaveFileName + CStr(fileCount) + ".jpg") Then Throw
                             fileCount = fileCount + 1
 
                         End Try
@@ -196,7 +198,7 @@ thirdtry2:                  Try
                                 GoTo fourttry2
 
                             Catch e1 As Exception
-
+                                Throw
 
                             End Try
 
@@ -234,7 +236,7 @@ third3:                 Try
                             My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "" : GoTo fourth3
 
                         Catch e1 As Exception
-
+                            If Not File.Exists(sSaveFileName + CStr(fileCount) + "") Then Throw
                             fileCount = fileCount + 1
 
                         End Try
@@ -248,7 +250,7 @@ thirdtry3:                  Try
                                 GoTo fourttry3
 
                             Catch e1 As Exception
-
+                                Throw
 
                             End Try
 
@@ -283,7 +285,7 @@ third4:                 Try
                             My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + "." + "png" : GoTo fourth4
 
                         Catch e1 As Exception
-
+                            If Not File.Exists(sSaveFileName + CStr(fileCount) + "." + "png") Then Throw
                             fileCount = fileCount + 1
 
                         End Try
@@ -297,7 +299,7 @@ thirdtry4:                  Try
                                 GoTo fourttry4
 
                             Catch e1 As Exception
-
+                                Throw
 
                             End Try
 
@@ -331,7 +333,7 @@ third5:                 Try
                             My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".tif" : GoTo fourth5
 
                         Catch e1 As Exception
-
+                            If Not File.Exists(sSaveFileName + CStr(fileCount) + ".tif") Then Throw
                             fileCount = fileCount + 1
 
                         End Try
@@ -344,7 +346,7 @@ thirdtry5:                  Try
                                 GoTo fourttry5
 
                             Catch e1 As Exception
-
+                                Throw
 
                             End Try
 
@@ -378,7 +380,7 @@ third6:                 Try
                             My.Forms.Converter.DalmerixDicomConversion.DCMsaveToFile = sSaveFileName + CStr(fileCount) + ".wmf" : GoTo fourth6
 
                         Catch e1 As Exception
-
+                            If Not File.Exists(sSaveFileName + CStr(fileCount) + ".wmf") Then Throw
                             fileCount = fileCount + 1
 
                         End Try
@@ -392,7 +394,7 @@ thirdtry6:                  Try
                                 GoTo fourttry6
 
                             Catch e1 As Exception
-
+                                Throw
 
                             End Try
 

@@ -10,7 +10,12 @@ Module ImageExporter
             ' The extension is the format name, so photo.jpg saved as Png becomes photo.Png beside
             ' it.
             MySaveFileName = MySaveFileName & "." & imgFormat.ToString
+            Using myBitmap
+            ' Where names ignore case, a name that differs only in case is the source itself: it is
+            ' already in that format, so no copy is made (False) and the caller keeps it.
+            If String.Compare(MySaveFileName, img, True) = 0 Then Return False
             myBitmap.Save(MySaveFileName, imgFormat)
+            End Using
             Return True
         Catch ex As Exception
             ' Appends to any error text already shown.
