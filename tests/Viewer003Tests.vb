@@ -89,6 +89,10 @@ Public Class Viewer003Tests
         Assert.Equal(hdr, V.DCMfilename)
         Assert.Equal({"DOE^JANE", "SMITHJOHN", "12.34", "12"}, {f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox4.Text})
         Assert.Equal(V.DCMzoomPct, CInt(f.ZoomBarEdit.EditValue))
+        ' An image with no header text leaves the fields empty, not showing the previous file's.
+        answer = tif
+        Run("OpenImage", True)
+        Assert.Equal({"", "", "", ""}, {f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox4.Text})
     End Sub
 
     <Fact>
@@ -99,11 +103,14 @@ Public Class Viewer003Tests
         ViewerState.IsDemoVersion = False
         Try
             Run("OpenDicomFile", True)
+            Assert.Equal(hdr, V.DCMfilename)
+            Assert.Equal("DOE^JANE", f.TextBox1.Text)
+            answer = tif
+            Run("OpenDicomFile", True)
         Finally
             ViewerState.IsDemoVersion = True
         End Try
-        Assert.Equal(hdr, V.DCMfilename)
-        Assert.Equal("DOE^JANE", f.TextBox1.Text)
+        Assert.Equal("", f.TextBox1.Text)
     End Sub
 
     <Fact>
@@ -117,6 +124,9 @@ Public Class Viewer003Tests
         Assert.Equal("SMITHJOHN", f.txtSeriesNumber.Text)
         Assert.Equal("CHEST", f.txtBodyPartExamined.Text)
         Assert.Equal("Accession#-CHEST", f.txtAccessNumber.Text)
+        f.Filelist.SelectedIndex = 0
+        Assert.Equal("No DICOM Header Found.", f.txtSeriesNumber.Text)
+        f.Filelist.SelectedIndex = 1
         Run("RefreshHeaderDisplay")
         Assert.Equal("Image Presentation Oreintation:" & V.DCMzoomPct, f.txtWindowWidth.Text)
     End Sub

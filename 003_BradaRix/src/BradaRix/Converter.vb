@@ -50,11 +50,13 @@ Public Class Converter
             openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
             openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
             Dim Value As Boolean = True
+            My.Computer.Clipboard.Clear()
+            ViewerState.ClipboardText = ""
             ' The property is read so that the control places the header on the clipboard for the
             ' lines below. The Boolean itself is not used.
             Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
             ' When the clipboard holds no text, ViewerState.ClipboardText keeps its earlier value.
-            ' The name, AID and DOB shown then come from the previous header.
+            ' That is the empty text set above, so no name, AID or DOB of a previous header is shown.
             If (My.Computer.Clipboard.ContainsText()) Then
                 ViewerState.ClipboardText = My.Computer.Clipboard.GetText
             End If
@@ -128,6 +130,8 @@ Public Class Converter
                 openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
                 openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
                 Dim Value As Boolean = True
+                My.Computer.Clipboard.Clear()
+                ViewerState.ClipboardText = ""
                 Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
                 If (My.Computer.Clipboard.ContainsText()) Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -296,6 +300,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -316,6 +322,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -334,6 +342,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -352,6 +362,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText

@@ -34,9 +34,11 @@ Partial Public Class frmDicom
                 ' editor showing what is on screen.
                 ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                 Dim hdr As Boolean = True
+                My.Computer.Clipboard.Clear()
+                ViewerState.ClipboardText = ""
                 hdr = DicomViewerControl.DCMcopyHeader2Clipboard
                 ' The header reaches this form only through the clipboard. If the clipboard holds
-                ' no text, copftest keeps its earlier value, so the fields can show the header of
+                ' no text, ClipboardText stays empty as set above, so no field shows the header of
                 ' the previous file.
                 If My.Computer.Clipboard.ContainsText = True Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -102,6 +104,8 @@ Partial Public Class frmDicom
                     Me.DicomViewerControl.DCMbestFitZoom = True
                     ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                     Dim hdr As Boolean = True
+                    My.Computer.Clipboard.Clear()
+                    ViewerState.ClipboardText = ""
                     hdr = DicomViewerControl.DCMcopyHeader2Clipboard
                     If My.Computer.Clipboard.ContainsText = True Then
                         ViewerState.ClipboardText = My.Computer.Clipboard.GetText

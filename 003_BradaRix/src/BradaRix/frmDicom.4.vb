@@ -169,11 +169,13 @@ Partial Public Class frmDicom
 
                 DicomViewerControl.DCMfilename = OpenDialog.FileName
                 Dim HasImage As Boolean = True
+                My.Computer.Clipboard.Clear()
+                ViewerState.ClipboardText = ""
                 ' This puts the whole header on the user's clipboard, replacing whatever was
                 ' there, and the header text is then read back as the source for the ribbon
                 ' fields.
                 HasImage = DicomViewerControl.DCMcopyHeader2Clipboard
-                ' If the clipboard holds no text, RecentFile keeps its earlier value, so the
+                ' If the clipboard holds no text, ClipboardText stays empty, so none of the
                 ' fields below show the previously opened file.
                 If My.Computer.Clipboard.ContainsText Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText

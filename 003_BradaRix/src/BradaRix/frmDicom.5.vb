@@ -23,11 +23,13 @@ Partial Public Class frmDicom
             DicomViewerControl.DCMcolorScheme = loadme
 
             Dim retcode As Boolean = True
+            My.Computer.Clipboard.Clear()
+            ClipboardText = ""
             ' The header reaches this form only through the clipboard. The return value is not
             ' checked.
             retcode = DicomViewerControl.DCMcopyHeader2Clipboard
 
-            ' If the clipboard holds no text, ClipboardText keeps its earlier value, and that earlier
+            ' If the clipboard holds no text, ClipboardText stays empty as set above, and that empty
             ' text is what gets parsed.
             If My.Computer.Clipboard.ContainsText() Then
                 ClipboardText = My.Computer.Clipboard.GetText()

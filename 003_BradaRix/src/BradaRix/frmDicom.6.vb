@@ -15,11 +15,13 @@ Partial Public Class frmDicom
             Me.DicomViewerControl.DCMfilename = CStr(Me.Filelist.SelectedItem)
 
             Dim bCopyHeader2Clipboard As Boolean = True
+            My.Computer.Clipboard.Clear()
+            ViewerState.ClipboardText = ""
             ' The clipboard read below takes the header text, so this property read has to come
             ' before it.
             bCopyHeader2Clipboard = Me.DicomViewerControl.DCMcopyHeader2Clipboard
 
-            ' If the clipboard holds no text, uriDICOM keeps its earlier value and the title shows
+            ' If the clipboard holds no text, ClipboardText stays empty and the title shows none of
             ' the previous file's details.
             If My.Computer.Clipboard.ContainsText Then ViewerState.ClipboardText = My.Computer.Clipboard.GetText
 

@@ -2,6 +2,7 @@ Namespace qLWFAErsLUnRtk8YgF
 Module ClipboardStudyReader
     Function LoadClipboardText(ByVal strstudyid As String)
         Dim chbcopyHeader As Boolean = True
+        My.Computer.Clipboard.Clear()
         chbcopyHeader = My.Forms.frmDicom.DicomViewerControl.DCMcopyHeader2Clipboard
         If My.Computer.Clipboard.ContainsText() Then
             ' Clipboard text, when present, overrides the passed id; otherwise the argument is
