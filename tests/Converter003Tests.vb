@@ -98,6 +98,9 @@ Public Class Converter003Tests
             c.row.Text = "2" : c.cols.Text = "3"
             Run(c, "SimpleButton1_Click")
             Assert.Equal({2, 3}, {v.DCMmosaicRows, v.DCMmosaicCols})
+            c.cols.Text = ""
+            Run(c, "SimpleButton1_Click")
+            Assert.Equal({2, 3}, {v.DCMmosaicRows, v.DCMmosaicCols})
         End Using
     End Sub
 

@@ -136,6 +136,7 @@ Public Class Viewer003Tests
         GetType(frmDicom).GetField("CachedTextFour", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, tif)
         Run("PopulateFileList")
         Assert.Empty(f.Filelist.Items)
+        Assert.Equal(0, f.prg1.Maximum)
         f.Filelist.Items.Add(tif)
         f.Filelist.SelectedIndex = 0
         Run("LoadSelectedFile")
@@ -163,10 +164,12 @@ Public Class Viewer003Tests
         f.ColsEdit.EditValue = "4"
         Run("ApplyCustomMosaic")
         Assert.Equal({2, 4}, {V.DCMmosaicRows, V.DCMmosaicCols})
-        f.ColsEdit.EditValue = ""
-        Run("ApplyCustomMosaic", True)
-        Assert.Equal("", Shown(Of DInfo)().infotext.Text)
-        Assert.Equal({2, 4}, {V.DCMmosaicRows, V.DCMmosaicCols})
+        For Each bad In {"", "x"}
+            f.ColsEdit.EditValue = bad
+            Run("ApplyCustomMosaic", True)
+            Assert.Equal("", Shown(Of DInfo)().infotext.Text)
+            Assert.Equal({2, 4}, {V.DCMmosaicRows, V.DCMmosaicCols})
+        Next
     End Sub
 
     <Fact>
@@ -211,6 +214,7 @@ Public Class Viewer003Tests
         V.DCMfilename = tif
         Run("NextSlice")
         Assert.Equal(2, V.DCMslice)
+        Assert.Equal(1, f.NavigationSlice.Value)
         Run("ResetSliceSlider")
         Assert.Equal(3, V.DCMslice)
         Run("PreviousSlice")

@@ -234,9 +234,10 @@ Public Class Converter
 
     ''' <summary>
     ''' The "00" mask limits each box to two digits, so rows and columns lie in 0 to 99. An empty
-    ''' box makes CInt throw, and this handler has no Try.
+    ''' box leaves the layout as it was.
     ''' </summary>
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+        If row.Text = "" Or cols.Text = "" Then Exit Sub
         DalmerixDicomConversion.DCMmosaicRows = CInt(row.Text)
         DalmerixDicomConversion.DCMmosaicFirstSlice = 1
         DalmerixDicomConversion.DCMmosaicLastSlice = 9999

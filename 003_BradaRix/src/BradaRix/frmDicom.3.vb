@@ -320,8 +320,9 @@ Partial Public Class frmDicom
 
     Private Sub ApplyCustomMosaic(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem22.ItemClick
         ' An empty row or column box shows the user-error dialog and leaves the layout as it was.
+        ' So does text that is not a number.
         ' Any other text is converted implicitly when it is assigned below.
-        If ((RowsEdit.EditValue = "") Or (ColsEdit.EditValue = "")) Then
+        If (Not IsNumeric(RowsEdit.EditValue) Or Not IsNumeric(ColsEdit.EditValue)) Then
             DInfo.infotext.Text = p_User_Error
             DInfo.ShowDialog()
         Else
@@ -384,7 +385,7 @@ Partial Public Class frmDicom
     Private Sub NextSlice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem36.ItemClick
         Try
             Me.DicomViewerControl.DCMslice = Me.DicomViewerControl.DCMslice + 1
-            If NavigationSlice.Value > 1 Then
+            If NavigationSlice.Value < NavigationSlice.Maximum Then
                 NavigationSlice.Value = NavigationSlice.Value + 1
             End If
         Catch ex As Exception

@@ -7,10 +7,10 @@ Partial Public Class frmDicom
 
     Private Sub ResetSliceSlider(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem37.ItemClick
         Try
-            ' Jumps to the last slice. The slider moves to its Maximum only when it is above 1,
+            ' Jumps to the last slice. The slider moves to its Maximum unless it is there already,
             ' and any failure is ignored.
             DicomViewerControl.DCMslice = DicomViewerControl.DCMimageSlices
-            If NavigationSlice.Value > 1 Then
+            If NavigationSlice.Value < NavigationSlice.Maximum Then
                 NavigationSlice.Value = NavigationSlice.Maximum
             End If
         Catch ex As Exception

@@ -98,6 +98,7 @@ Partial Public Class frmDicom
             Me.prg1.Maximum = Me.Filelist.Items.Count
 
         Catch ex As Exception
+            Me.prg1.Maximum = Me.Filelist.Items.Count
 
         End Try
 
