@@ -89,6 +89,10 @@ Public Class Viewer003Tests
         Assert.Equal(hdr, V.DCMfilename)
         Assert.Equal({"DOE^JANE", "SMITHJOHN", "12.34", "12"}, {f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox4.Text})
         Assert.Equal(V.DCMzoomPct, CInt(f.ZoomBarEdit.EditValue))
+        ' An image with no header text leaves the fields empty, not showing the previous file's.
+        answer = tif
+        Run("OpenImage", True)
+        Assert.Equal({"", "", "", ""}, {f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox4.Text})
     End Sub
 
     <Fact>
@@ -99,11 +103,14 @@ Public Class Viewer003Tests
         ViewerState.IsDemoVersion = False
         Try
             Run("OpenDicomFile", True)
+            Assert.Equal(hdr, V.DCMfilename)
+            Assert.Equal("DOE^JANE", f.TextBox1.Text)
+            answer = tif
+            Run("OpenDicomFile", True)
         Finally
             ViewerState.IsDemoVersion = True
         End Try
-        Assert.Equal(hdr, V.DCMfilename)
-        Assert.Equal("DOE^JANE", f.TextBox1.Text)
+        Assert.Equal("", f.TextBox1.Text)
     End Sub
 
     <Fact>
@@ -117,6 +124,9 @@ Public Class Viewer003Tests
         Assert.Equal("SMITHJOHN", f.txtSeriesNumber.Text)
         Assert.Equal("CHEST", f.txtBodyPartExamined.Text)
         Assert.Equal("Accession#-CHEST", f.txtAccessNumber.Text)
+        f.Filelist.SelectedIndex = 0
+        Assert.Equal("No DICOM Header Found.", f.txtSeriesNumber.Text)
+        f.Filelist.SelectedIndex = 1
         Run("RefreshHeaderDisplay")
         Assert.Equal("Image Presentation Oreintation:" & V.DCMzoomPct, f.txtWindowWidth.Text)
     End Sub
@@ -126,6 +136,7 @@ Public Class Viewer003Tests
         GetType(frmDicom).GetField("CachedTextFour", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, tif)
         Run("PopulateFileList")
         Assert.Empty(f.Filelist.Items)
+        Assert.Equal(0, f.prg1.Maximum)
         f.Filelist.Items.Add(tif)
         f.Filelist.SelectedIndex = 0
         Run("LoadSelectedFile")
@@ -153,10 +164,12 @@ Public Class Viewer003Tests
         f.ColsEdit.EditValue = "4"
         Run("ApplyCustomMosaic")
         Assert.Equal({2, 4}, {V.DCMmosaicRows, V.DCMmosaicCols})
-        f.ColsEdit.EditValue = ""
-        Run("ApplyCustomMosaic", True)
-        Assert.Equal("", Shown(Of DInfo)().infotext.Text)
-        Assert.Equal({2, 4}, {V.DCMmosaicRows, V.DCMmosaicCols})
+        For Each bad In {"", "x"}
+            f.ColsEdit.EditValue = bad
+            Run("ApplyCustomMosaic", True)
+            Assert.Equal("", Shown(Of DInfo)().infotext.Text)
+            Assert.Equal({2, 4}, {V.DCMmosaicRows, V.DCMmosaicCols})
+        Next
     End Sub
 
     <Fact>
@@ -201,6 +214,7 @@ Public Class Viewer003Tests
         V.DCMfilename = tif
         Run("NextSlice")
         Assert.Equal(2, V.DCMslice)
+        Assert.Equal(1, f.NavigationSlice.Value)
         Run("ResetSliceSlider")
         Assert.Equal(3, V.DCMslice)
         Run("PreviousSlice")

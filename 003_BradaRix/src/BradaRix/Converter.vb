@@ -50,11 +50,13 @@ Public Class Converter
             openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
             openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
             Dim Value As Boolean = True
+            My.Computer.Clipboard.Clear()
+            ViewerState.ClipboardText = ""
             ' The property is read so that the control places the header on the clipboard for the
             ' lines below. The Boolean itself is not used.
             Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
             ' When the clipboard holds no text, ViewerState.ClipboardText keeps its earlier value.
-            ' The name, AID and DOB shown then come from the previous header.
+            ' That is the empty text set above, so no name, AID or DOB of a previous header is shown.
             If (My.Computer.Clipboard.ContainsText()) Then
                 ViewerState.ClipboardText = My.Computer.Clipboard.GetText
             End If
@@ -128,6 +130,8 @@ Public Class Converter
                 openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
                 openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
                 Dim Value As Boolean = True
+                My.Computer.Clipboard.Clear()
+                ViewerState.ClipboardText = ""
                 Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
                 If (My.Computer.Clipboard.ContainsText()) Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -230,9 +234,10 @@ Public Class Converter
 
     ''' <summary>
     ''' The "00" mask limits each box to two digits, so rows and columns lie in 0 to 99. An empty
-    ''' box makes CInt throw, and this handler has no Try.
+    ''' box leaves the layout as it was.
     ''' </summary>
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+        If row.Text = "" Or cols.Text = "" Then Exit Sub
         DalmerixDicomConversion.DCMmosaicRows = CInt(row.Text)
         DalmerixDicomConversion.DCMmosaicFirstSlice = 1
         DalmerixDicomConversion.DCMmosaicLastSlice = 9999
@@ -296,6 +301,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -316,6 +323,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -334,6 +343,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -352,6 +363,8 @@ Public Class Converter
         openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
         openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
+        My.Computer.Clipboard.Clear()
+        ViewerState.ClipboardText = ""
         Value = DalmerixDicomConversion.DCMcopyHeader2Clipboard
         If (My.Computer.Clipboard.ContainsText()) Then
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -429,7 +442,7 @@ Public Class Converter
                                 Try
 
                                     ' The assignment is retried with the next number each time it
-                                    ' throws. The loop leaves only after one save succeeds, and cl
+                                    ' throws over a file of that name, else goes to the Catch below, and cl
                                     ' then names the file that was written.
                                     While (True)
                                         Try
@@ -439,11 +452,12 @@ Public Class Converter
                                             DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".bmp"
                                             Exit While
                                         Catch ex As Exception
+                                            If Not File.Exists(TextBox2.Text + CStr(cl) + ".bmp") Then Throw
                                             cl += 1
                                         End Try
                                     End While
                                     If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Emf) Then
-                                        ' Retries without delay until File.Delete no longer
+                                        ' A File.Delete that fails is passed on to the Catch below when it
                                         ' throws. It runs only when ConvertBMP returned True, so
                                         ' the source is deleted only after its copy was written.
                                         While (True)
@@ -452,6 +466,7 @@ Public Class Converter
                                                 File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                 Exit While
                                             Catch ex As Exception
+                                                Throw
                                             End Try
                                         End While
                                     End If
@@ -480,6 +495,7 @@ Public Class Converter
                                                 DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".emf"
                                                 Exit While
                                             Catch ex As Exception
+                                                If Not File.Exists(TextBox2.Text + CStr(cl) + ".emf") Then Throw
                                                 cl += 1
                                             End Try
                                         End While
@@ -490,6 +506,7 @@ Public Class Converter
                                                     File.Delete(TextBox2.Text + CStr(cl) + ".gif")
                                                     Exit While
                                                 Catch ex As Exception
+                                                    Throw
                                                 End Try
                                             End While
                                         End If
@@ -512,6 +529,7 @@ Public Class Converter
                                                     DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".png"
                                                     Exit While
                                                 Catch ex As Exception
+                                                    If Not File.Exists(TextBox2.Text + CStr(cl) + ".png") Then Throw
                                                     cl += 1
                                                 End Try
                                             End While
@@ -522,6 +540,7 @@ Public Class Converter
                                                         File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                         Exit While
                                                     Catch ex As Exception
+                                                        Throw
                                                     End Try
                                                 End While
                                             End If
@@ -547,6 +566,7 @@ Public Class Converter
                                                         DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".tiff"
                                                         Exit While
                                                     Catch ex As Exception
+                                                        If Not File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then Throw
                                                         cl += 1
                                                     End Try
                                                 End While
@@ -557,6 +577,7 @@ Public Class Converter
                                                             File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                             Exit While
                                                         Catch ex As Exception
+                                                            Throw
                                                         End Try
                                                     End While
                                                 End If
@@ -582,6 +603,7 @@ Public Class Converter
                                                             DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".wmf"
                                                             Exit While
                                                         Catch ex As Exception
+                                                            If Not File.Exists(TextBox2.Text + CStr(cl) + ".wmf") Then Throw
                                                             cl += 1
                                                         End Try
                                                     End While
@@ -592,7 +614,7 @@ Public Class Converter
                                                                 File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                                 Exit While
                                                             Catch ex As Exception
-
+                                                                Throw
                                                             End Try
                                                         End While
                                                     End If
@@ -618,6 +640,7 @@ Public Class Converter
                                                                 DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".exif"
                                                                 Exit While
                                                             Catch ex As Exception
+                                                                If Not File.Exists(TextBox2.Text + CStr(cl) + ".exif") Then Throw
                                                                 cl += 1
                                                             End Try
                                                         End While
@@ -628,7 +651,7 @@ Public Class Converter
                                                                     File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
                                                                     Exit While
                                                                 Catch ex As Exception
-
+                                                                    Throw
                                                                 End Try
                                                             End While
                                                         End If

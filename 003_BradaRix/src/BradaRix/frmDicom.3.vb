@@ -34,9 +34,11 @@ Partial Public Class frmDicom
                 ' editor showing what is on screen.
                 ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                 Dim hdr As Boolean = True
+                My.Computer.Clipboard.Clear()
+                ViewerState.ClipboardText = ""
                 hdr = DicomViewerControl.DCMcopyHeader2Clipboard
                 ' The header reaches this form only through the clipboard. If the clipboard holds
-                ' no text, copftest keeps its earlier value, so the fields can show the header of
+                ' no text, ClipboardText stays empty as set above, so no field shows the header of
                 ' the previous file.
                 If My.Computer.Clipboard.ContainsText = True Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -102,6 +104,8 @@ Partial Public Class frmDicom
                     Me.DicomViewerControl.DCMbestFitZoom = True
                     ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                     Dim hdr As Boolean = True
+                    My.Computer.Clipboard.Clear()
+                    ViewerState.ClipboardText = ""
                     hdr = DicomViewerControl.DCMcopyHeader2Clipboard
                     If My.Computer.Clipboard.ContainsText = True Then
                         ViewerState.ClipboardText = My.Computer.Clipboard.GetText
@@ -316,8 +320,9 @@ Partial Public Class frmDicom
 
     Private Sub ApplyCustomMosaic(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem22.ItemClick
         ' An empty row or column box shows the user-error dialog and leaves the layout as it was.
+        ' So does text that is not a number.
         ' Any other text is converted implicitly when it is assigned below.
-        If ((RowsEdit.EditValue = "") Or (ColsEdit.EditValue = "")) Then
+        If (Not IsNumeric(RowsEdit.EditValue) Or Not IsNumeric(ColsEdit.EditValue)) Then
             DInfo.infotext.Text = p_User_Error
             DInfo.ShowDialog()
         Else
@@ -380,7 +385,7 @@ Partial Public Class frmDicom
     Private Sub NextSlice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem36.ItemClick
         Try
             Me.DicomViewerControl.DCMslice = Me.DicomViewerControl.DCMslice + 1
-            If NavigationSlice.Value > 1 Then
+            If NavigationSlice.Value < NavigationSlice.Maximum Then
                 NavigationSlice.Value = NavigationSlice.Value + 1
             End If
         Catch ex As Exception
