@@ -24,6 +24,7 @@ Public Class Workstation002Tests
         answer.Dispose()
         f.Dispose()
         SharedForms.DInfo.Close()
+        SharedForms.frmerror.Close()
         Directory.Delete(folder, True)
     End Sub
 

@@ -100,8 +100,8 @@ Public Class Converter
             ' Set False on every tick, so the overlay checkbox changes only Label16's visibility.
             DalmerixDicomConversion.DCMoverlayOn = False
             ' The export target for Pdf, Ps and Eps. A folder C:\out\ and format Pdf give
-            ' C:\out\.Pdf.
-            Label5.Text = TextBox2.Text & "." & ComboBox1.Text
+            ' C:\out\1.Pdf, numbered by cl as the other formats are.
+            Label5.Text = TextBox2.Text & cl & "." & ComboBox1.Text
 
 
         Catch searc As Exception
@@ -421,11 +421,13 @@ Public Class Converter
                     ' Assigning DCMsaveToFile writes the current slice to the path in Label5
                     ' before the DInfo dialog opens modally.
                     DalmerixDicomConversion.DCMsaveToFile = Label5.Text
+                    cl += 1
                     DInfo.Label1.Text = "Saving selected slices to Pdf Files"
                     DInfo.ShowDialog()
                 Else
                     If ComboBox1.Text = ("Ps") Then
                         DalmerixDicomConversion.DCMsaveToFile = Label5.Text
+                        cl += 1
                         DInfo.Label1.Text = "Saving selected slices to Ps Files"
                         DInfo.ShowDialog()
 
@@ -434,6 +436,7 @@ Public Class Converter
 
 
                             DalmerixDicomConversion.DCMsaveToFile = Label5.Text
+                            cl += 1
                             DInfo.Label1.Text = "Saving selected slices to Eps Files"
                             DInfo.ShowDialog()
                         Else

@@ -11,10 +11,10 @@ Module ImageExporter
             ' it.
             MySaveFileName = MySaveFileName & "." & imgFormat.ToString
             Using myBitmap
-            ' Where names ignore case, a name that differs only in case is the source itself: it is
-            ' already in that format, so no copy is made (False) and the caller keeps it.
-            If String.Compare(MySaveFileName, img, True) = 0 Then Return False
-            myBitmap.Save(MySaveFileName, imgFormat)
+                ' Where names ignore case, a name that differs only in case is the source itself: it is
+                ' already in that format, so no copy is made (False) and the caller keeps it.
+                If String.Compare(MySaveFileName, img, True) = 0 Then Return False
+                myBitmap.Save(MySaveFileName, imgFormat)
             End Using
             Return True
         Catch ex As Exception
