@@ -6,7 +6,7 @@ Namespace ConfigurationStore
         Public ReadOnly ExpectedLicenseKey As String = ChrW(0)
         Public ReadOnly oyYcGivYk As String = ChrW(0)
         Private Const IncomingKey As String = "HKEY_LOCAL_MACHINE\SOFTWARE\DicomPacs\Incoming"
-        Public Property Oky9fooux As String
+        Public Property IncomingPort As String
             Get
                 Return CStr(My.Computer.Registry.GetValue(IncomingKey, "ports", Nothing))
             End Get
@@ -14,7 +14,7 @@ Namespace ConfigurationStore
                 My.Computer.Registry.SetValue(IncomingKey, "ports", value)
             End Set
         End Property
-        Public Property NCtuSAbkx As String
+        Public Property AeTitle As String
             Get
                 Return CStr(My.Computer.Registry.GetValue(IncomingKey, "AET", Nothing))
             End Get
@@ -22,7 +22,7 @@ Namespace ConfigurationStore
                 My.Computer.Registry.SetValue(IncomingKey, "AET", value)
             End Set
         End Property
-        Public Property aq As String
+        Public Property StorageFolder As String
             Get
                 Return CStr(My.Computer.Registry.GetValue(IncomingKey, "Server", Nothing))
             End Get
@@ -30,7 +30,7 @@ Namespace ConfigurationStore
                 My.Computer.Registry.SetValue(IncomingKey, "Server", value)
             End Set
         End Property
-        Public Property P6QIIBQ5v As String
+        Public Property IncomingFolder As String
             Get
                 Return CStr(My.Computer.Registry.GetValue(IncomingKey, "location", Nothing))
             End Get

@@ -5,13 +5,13 @@ Partial Public Class Wizard
     Inherits System.Windows.Forms.Form
 
     Private _storageFolder As String
-    Private _pendingQuery As String
+    Private _connectionString As String
     Private _sqlConnection As New SqlConnection
 
     Private Sub OnWizardLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        _pendingQuery = "Data Source=.\SQLEXPRESS;Initial Catalog=PACS;Integrated Security=True"
+        _connectionString = "Data Source=.\SQLEXPRESS;Initial Catalog=PACS;Integrated Security=True"
         _storageFolder = "C:\PACS\Storage"
-        _sqlConnection.ConnectionString = _pendingQuery
+        _sqlConnection.ConnectionString = _connectionString
         MySettingsHost.DefaultSettings.FirstTime = "Yes"
         spinedit.Text = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\DicomPacs\Incoming", "ports", "104"))
         ' GetValue gives "104" only when the value is absent; an empty stored value, or a missing
@@ -62,7 +62,7 @@ Partial Public Class Wizard
         Process.Start(My.Application.Info.DirectoryPath & "")
     End Sub
 
-    Private Sub ModeRadioChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
+    Private Sub DatabaseOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         ' Exactly one of the two option groups is enabled at any time.
         If RadioButton3.Checked = True Then
             GroupBox12.Enabled = True

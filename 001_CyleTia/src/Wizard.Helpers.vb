@@ -1,7 +1,7 @@
-' The wizard's helpers that the decompiled files call.
+' The wizard's helpers: page hiding and the small steps that its handlers call.
 Partial Public Class Wizard
 
-    Private Sub initialize()
+    Private Sub HideAllPages()
         For Each page As Panel In New Panel() {PPort, AePanel, Pstorage, pincoming, pdatabase, ContentPanel, KeyStorePanel, Pinsert, ReadyPanel}
             page.Visible = False
         Next

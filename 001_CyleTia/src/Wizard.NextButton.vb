@@ -6,7 +6,7 @@ Partial Public Class Wizard
     ''' Next-button handler that advances the wizard one step, or fills the summary page when
     ''' already at step 10.
     ''' </summary>
-    Private Sub ApplyConfiguration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, SimpleButton2.Click
+    Private Sub NextStepClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, SimpleButton2.Click
         ' Step 10 is the summary page, so it copies the entered values into the labels instead of
         ' advancing.
         If _currentStep = 10 Then
@@ -26,9 +26,9 @@ Partial Public Class Wizard
                 Label54.Text = ""
             End If
         Else
-            ' The counter is incremented before cases() so the next page is shown.
+            ' The counter is incremented before ShowCurrentStep() so the next page is shown.
             _currentStep += 1
-            cases()
+            ShowCurrentStep()
         End If
 
         If _currentStep = 10 Then
@@ -42,34 +42,34 @@ Partial Public Class Wizard
         If _isDone = True Then
             If FirstModeRadio.Checked = True Then
                 _currentStep = 10
-                cases()
+                ShowCurrentStep()
             ElseIf SecondModeRadio.Checked = True Then
                 _currentStep = 8
-                cases()
+                ShowCurrentStep()
                 _isDone = True
             ElseIf ThirdModeRadio.Checked = True Then
                 _currentStep = 9
-                cases()
+                ShowCurrentStep()
             End If
         End If
 
         ' Settings are stored before the registry is touched, so a registry failure does not lose
         ' them.
         If Button1.Text = "Finish" Then
-            ConfigurationStore.LicenseStrings.Oky9fooux = spinedit.Text
-            ConfigurationStore.LicenseStrings.NCtuSAbkx = AeTextBox.Text
-            ConfigurationStore.LicenseStrings.aq = txtstorage.Text
-            ConfigurationStore.LicenseStrings.P6QIIBQ5v = txtincoming.Text
+            ConfigurationStore.LicenseStrings.IncomingPort = spinedit.Text
+            ConfigurationStore.LicenseStrings.AeTitle = AeTextBox.Text
+            ConfigurationStore.LicenseStrings.StorageFolder = txtstorage.Text
+            ConfigurationStore.LicenseStrings.IncomingFolder = txtincoming.Text
             ReadSharedValue(txtdatabase.Text)
             GetApplicationSettings()
             Try
-                Dim [ctype] As String
+                Dim storedExtension As String
                 ' The date values are written only while the Extension value is not "xls"; later
                 ' runs keep the first run's dates.
-                [ctype] = CType(My.Computer.Registry.GetValue("", "Extension", ""), String)
-                If Not ([ctype] = "xls") Then
-                    Dim dname As DateTime = Date.Now.Date
-                    Dim d As String = dname.ToString()
+                storedExtension = CType(My.Computer.Registry.GetValue("", "Extension", ""), String)
+                If Not (storedExtension = "xls") Then
+                    Dim runDate As DateTime = Date.Now.Date
+                    Dim d As String = runDate.ToString()
                     Dim extension As RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Extension")
                     My.Computer.Registry.SetValue("", "doc", d)
                     My.Computer.Registry.SetValue("", "Extension", "xls")

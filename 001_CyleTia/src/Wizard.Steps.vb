@@ -36,10 +36,10 @@ Partial Public Class Wizard
     ''' Runs the page for _currentStep and always returns Nothing. Each GoTo either lowers the step
     ''' or jumps to 8 or 10, which never jump again, so the loop always ends.
     ''' </summary>
-    Function cases()
-label1:
+    Function ShowCurrentStep()
+ShowStep:
         ' Runs again on every GoTo, so it sees the already-adjusted step.
-        initialize()
+        HideAllPages()
         Select Case _currentStep
             Case 1
                 PPort.Dock = DockStyle.Fill
@@ -63,7 +63,7 @@ label1:
                 If AeTextBox.Text = Nothing Then
                     ValidationErrorProvider.SetError(AeTextBox, "")
                     _currentStep -= 1
-                    GoTo label1
+                    GoTo ShowStep
                 End If
                 ValidationErrorProvider.Clear()
                 Pstorage.Dock = DockStyle.Fill
@@ -76,7 +76,7 @@ label1:
                 If txtstorage.Text = Nothing Then
                     ValidationErrorProvider.SetError(txtstorage, "")
                     _currentStep -= 1
-                    GoTo label1
+                    GoTo ShowStep
                 End If
                 ValidationErrorProvider.Clear()
                 pincoming.Dock = DockStyle.Fill
@@ -105,7 +105,7 @@ label1:
                 If txtincoming.Text = Nothing Then
                     ValidationErrorProvider.SetError(txtincoming, "")
                     _currentStep -= 1
-                    GoTo label1
+                    GoTo ShowStep
                 End If
                 ValidationErrorProvider.Clear()
                 pdatabase.Dock = DockStyle.Fill
@@ -118,7 +118,7 @@ label1:
                 If txtdatabase.Text = Nothing Then
                     ValidationErrorProvider.SetError(txtdatabase, "")
                     _currentStep -= 1
-                    GoTo label1
+                    GoTo ShowStep
                 End If
                 ValidationErrorProvider.Clear()
                 ContentPanel.Dock = DockStyle.Fill
@@ -142,7 +142,7 @@ label1:
                     ' 10 is shown.
                     If _hasError Then
                         _currentStep = 10
-                        GoTo label1
+                        GoTo ShowStep
                     End If
                 Else
                     txtlic.Text = _licenseKey
@@ -156,7 +156,7 @@ label1:
                         PictureBox1.Image = My.Resources.ico_alpha_SysInfo_Unit1_ilInfoStates2_16x16
                         _isConfirmed = False
                     End If
-                    GoTo label1
+                    GoTo ShowStep
                 End If
 
             Case 8
