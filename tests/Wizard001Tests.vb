@@ -48,7 +48,7 @@ Public Class Wizard001Tests
         Assert.Equal("104", w.spinedit.Text)
         Assert.Equal("PACS_SCP", w.AeTextBox.Text)
         Assert.StartsWith("Data Source=.\SQLEXPRESS;AttachDbFilename=", w.txtdefaultdatabase.Text)
-        Assert.Equal("Yes", MySettingsHost.DefaultSettings.FirstTime)
+        Assert.Equal("Yes", CyleTia.My.Settings.FirstTime)
     End Sub
 
     ' Each empty field keeps the user on its page; page 4 reads a registry key whose name is blanked,

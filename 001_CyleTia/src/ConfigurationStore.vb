@@ -40,8 +40,3 @@ Namespace ConfigurationStore
         End Property
     End Module
 End Namespace
-
-Class MySettingsHost
-    Public Shared ReadOnly DefaultSettings As New MySettingsHost
-    Public FirstTime As String
-End Class

@@ -12,7 +12,7 @@ Partial Public Class Wizard
         _connectionString = "Data Source=.\SQLEXPRESS;Initial Catalog=PACS;Integrated Security=True"
         _storageFolder = "C:\PACS\Storage"
         _sqlConnection.ConnectionString = _connectionString
-        MySettingsHost.DefaultSettings.FirstTime = "Yes"
+        My.Settings.FirstTime = "Yes"
         spinedit.Text = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\DicomPacs\Incoming", "ports", "104"))
         ' GetValue gives "104" only when the value is absent; an empty stored value, or a missing
         ' key read through CStr, still yields "", so this covers both.

@@ -15,8 +15,8 @@ Partial Public Class Wizard
         Return value
     End Function
 
-    Private Function GetApplicationSettings() As MySettingsHost
-        Return MySettingsHost.DefaultSettings
+    Private Function GetApplicationSettings() As My.MySettings
+        Return My.Settings
     End Function
 
     Private Function GetExceptionText(ByVal ex As Exception) As String
