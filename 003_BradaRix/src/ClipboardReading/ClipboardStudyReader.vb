@@ -1,4 +1,4 @@
-Namespace qLWFAErsLUnRtk8YgF
+Namespace ClipboardReading
 Module ClipboardStudyReader
     Function LoadClipboardText(ByVal strstudyid As String)
         Dim chbcopyHeader As Boolean = True
