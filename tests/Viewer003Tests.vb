@@ -264,7 +264,7 @@ Public Class Viewer003Tests
         V.DCMfilename = tif
         For Each ext In {"bmp", "gif", "jpg", "png", "tif"}
             answer = Path.Combine(folder, "view." & ext)
-            Run("ImportDicomFile", True)
+            Run("SaveViewAs", True)
             Assert.True(File.Exists(answer), ext)
         Next
         Assert.Equal("File Saved!", Shown(Of DInfo)().Label1.Text)

@@ -79,7 +79,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub ImportDicomFile(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
+    Private Sub SaveViewAs(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         SaveDialog.Filter = "Bitmap Files (.bmp)|*.bmp|" & "GIF (*.gif)|*.gif|" & _
                          "JPEG (*.jpg)|*.jpg|" & "PNG (*.png)|*.png|" & "TIFF (*.tif)|*.tif"
 
@@ -97,7 +97,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub ImportImageFile(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
+    Private Sub SaveViewAsTiff(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
         SaveDialog.Filter = "TIFF (*.tif)|*.tif"
 
         SaveDialog.ShowDialog()
@@ -111,7 +111,7 @@ Partial Public Class frmDicom
         End If
     End Sub
 
-    Private Sub ImportOverlayFile(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
+    Private Sub SaveViewAsPng(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         SaveDialog.Filter = "PNG (*.png)|*.png"
 
         SaveDialog.ShowDialog()
