@@ -215,7 +215,7 @@ Public Class Viewer003Tests
         Run("NextSlice")
         Assert.Equal(2, V.DCMslice)
         Assert.Equal(1, f.NavigationSlice.Value)
-        Run("ResetSliceSlider")
+        Run("LastSlice")
         Assert.Equal(3, V.DCMslice)
         Run("PreviousSlice")
         Assert.Equal(2, V.DCMslice)
@@ -237,7 +237,7 @@ Public Class Viewer003Tests
         Assert.Equal(File.ReadAllText(hdr), Clipboard.GetText())
         Run("ToggleHeader")
         Assert.Equal("Show Header", f.HeaderOnOffButton.Caption)
-        Run("CopyOnShowChanged")
+        Run("CopyHeaderOrImage")
         Assert.True(Clipboard.ContainsImage())
     End Sub
 
@@ -305,7 +305,7 @@ Public Class Viewer003Tests
     <Fact>
     Public Sub HelpAndLinksRestOnHiddenStrings()
         Shown(Of frmerror)().err.Text = "x"
-        Run("OpenHelpFolder", True)
+        Run("OpenHelpFile", True)
         Assert.Equal("", Shown(Of frmerror)().err.Text)
         Assert.IsType(Of InvalidOperationException)(Assert.Throws(Of TargetInvocationException)(Sub() Run("OpenHelpLink")).InnerException)
         Assert.IsType(Of InvalidOperationException)(Assert.Throws(Of TargetInvocationException)(Sub() Run("OpenWebsite")).InnerException)

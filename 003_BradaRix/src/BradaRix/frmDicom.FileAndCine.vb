@@ -5,7 +5,7 @@ Namespace BradaRix
 Partial Public Class frmDicom
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub ResetSliceSlider(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem37.ItemClick
+    Private Sub LastSlice(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem37.ItemClick
         Try
             ' Jumps to the last slice. The slider moves to its Maximum unless it is there already,
             ' and any failure is ignored.
@@ -271,7 +271,7 @@ Partial Public Class frmDicom
 
     End Sub
 
-    Private Sub HideStatusItem(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbSlideShowStart.ItemClick
+    Private Sub HideSlideShowButton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbSlideShowStart.ItemClick
 
         bbSlideShowStart.Visible = False
 

@@ -227,7 +227,7 @@ Partial Public Class frmDicom
         ConfigForm.ShowDialog()
     End Sub
 
-    Private Sub OpenHelpFolder(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles Btnhelp.ItemClick
+    Private Sub OpenHelpFile(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles Btnhelp.ItemClick
         Try
             Process.Start(My.Application.Info.DirectoryPath & p_Help_File)
         Catch ex As Exception
@@ -241,7 +241,7 @@ Partial Public Class frmDicom
     ''' <summary>
     ''' Copies the header when the header is shown, and the image otherwise.
     ''' </summary>
-    Private Sub CopyOnShowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem23.ItemClick
+    Private Sub CopyHeaderOrImage(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem23.ItemClick
         Dim test2 As Boolean
         If Me.DicomViewerControl.DCMshowHeader = True Then
             test2 = DicomViewerControl.DCMcopyHeader2Clipboard
