@@ -10,7 +10,7 @@ Public Class SegmentExtractorTests
 
     <Fact>
     Public Sub PlainSegmentKeepsTheComponentMarks()
-        Assert.Equal("DOE^JANE", SegmentExtractor.ExtractSecondSegment(Header))
+        Assert.Equal("DOE^JANE", SegmentExtractor.ExtractPatientName(Header))
     End Sub
 
     <Fact>

@@ -23,7 +23,7 @@ Partial Public Class FrmLocalDataBase
         Dim accession As String = "" & SegmentExtractor.ExtractSixteenthSegment(header)
         Dim study = DataBaseDataSet1.Study.FirstOrDefault(Function(s) s(DataBaseDataSet1.Study.Accession_NoColumn).ToString() = accession)
         If study Is Nothing Then
-            study = DataBaseDataSet1.Study.AddStudyRow("" & SegmentExtractor.ExtractReplacedSegment(header), "" & SegmentExtractor.ExtractSixthSegment(header), "" & SegmentExtractor.ExtractSecondSegment(header), "" & SegmentExtractor.ExtractAlternateDoubleSegment(header), "" & SegmentExtractor.ExtractSeventeenthSegment(header), "", "" & SegmentExtractor.ExtractFifteenthSegment(header), accession, "" & SegmentExtractor.ExtractEighteenthSegment(header), "")
+            study = DataBaseDataSet1.Study.AddStudyRow("" & SegmentExtractor.ExtractReplacedSegment(header), "" & SegmentExtractor.ExtractSixthSegment(header), "" & SegmentExtractor.ExtractPatientName(header), "" & SegmentExtractor.ExtractAlternateDoubleSegment(header), "" & SegmentExtractor.ExtractSeventeenthSegment(header), "", "" & SegmentExtractor.ExtractFifteenthSegment(header), accession, "" & SegmentExtractor.ExtractEighteenthSegment(header), "")
         End If
         Dim seriesId As String = "" & SegmentExtractor.ExtractFirstSegment(header)
         Dim series = study.GetSeriesRows().FirstOrDefault(Function(s) s(DataBaseDataSet1.Series.Series_IDColumn).ToString() = seriesId)

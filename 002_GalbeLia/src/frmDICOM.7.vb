@@ -53,7 +53,7 @@ Partial Public Class frmDicom
 
             ' Each getter gets the same HeaderText snapshot, so all fields come from one clipboard
             ' read.
-            lblptname.Text = SegmentParsing.SegmentExtractor.ExtractSecondSegment(AppGlobals.State.HeaderText)
+            lblptname.Text = SegmentParsing.SegmentExtractor.ExtractPatientName(AppGlobals.State.HeaderText)
             If lblptname.Text = "" Then
                 lblptname.Text = ""
             ElseIf lblptname.Text = "" Then

@@ -61,7 +61,7 @@ Public Class Converter
                 ViewerState.ClipboardText = My.Computer.Clipboard.GetText
             End If
             ViewerState.HeaderText = ViewerState.ClipboardText
-            openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+            openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
             openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
             openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -137,7 +137,7 @@ Public Class Converter
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
                 ViewerState.HeaderText = ViewerState.ClipboardText
-                openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
                 openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
                 openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -308,7 +308,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -330,7 +330,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -350,7 +350,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
@@ -370,7 +370,7 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
         openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
         openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 

@@ -181,7 +181,7 @@ Partial Public Class frmDicom
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
                 ViewerState.HeaderText = ViewerState.ClipboardText
-                TextBox1.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                TextBox1.Text = SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
                 TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
                 TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
                 TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)

@@ -45,7 +45,7 @@ Partial Public Class frmDicom
                 End If
                 ViewerState.HeaderText = ViewerState.ClipboardText
 
-                TextBox1.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                TextBox1.Text = SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
                 TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
                 TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
                 TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)
@@ -112,7 +112,7 @@ Partial Public Class frmDicom
                     End If
                     ViewerState.HeaderText = ViewerState.ClipboardText
 
-                    TextBox1.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                    TextBox1.Text = SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
                     TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
                     TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
                     TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)

@@ -59,7 +59,7 @@ Module SegmentExtractor
     ''' Like ExtractFirstSegment, but for PID lines. If anything inside the Try throws, result stays
     ''' Nothing and Nothing is returned.
     ''' </summary>
-    Function ExtractSecondSegment(message As String)
+    Function ExtractPatientName(message As String)
         Dim result As String
         Try
             Dim txt = ""
