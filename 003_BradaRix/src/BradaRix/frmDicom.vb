@@ -471,7 +471,7 @@ Partial Public Class frmDicom
         Return RibbonPageGroup7
     End Function
 
-    Friend Function GetWindowLevelEdit() As DevExpress.XtraBars.BarEditItem
+    Friend Function GetCinespeedEdit() As DevExpress.XtraBars.BarEditItem
         Return CinespeedEdit
     End Function
 

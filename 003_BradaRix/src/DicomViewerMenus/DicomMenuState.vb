@@ -18,7 +18,7 @@ Module DicomMenuState
             .GetStudyBar().Enabled = False
             .GetSeriesBar().Enabled = False
             .GetImageBar().Enabled = False
-            .GetWindowLevelEdit().Enabled = False
+            .GetCinespeedEdit().Enabled = False
             .GetFitPageButton().Enabled = False
             .GetConnectButton().Enabled = False
             .GetSettingsButton().Enabled = False
@@ -50,7 +50,7 @@ Module DicomMenuState
             .GetStudyBar().Enabled = True
             .GetSeriesBar().Enabled = True
             .GetImageBar().Enabled = True
-            .GetWindowLevelEdit().Enabled = True
+            .GetCinespeedEdit().Enabled = True
             .GetFitPageButton().Enabled = True
             .GetConnectButton().Enabled = True
             .GetSettingsButton().Enabled = True
