@@ -133,7 +133,7 @@ Public Class Viewer003Tests
 
     <Fact>
     Public Sub FileListSearchesRestOnHiddenStringsAndLoadingFromTheListSetsTheTitle()
-        GetType(frmDicom).GetField("CachedTextFour", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, tif)
+        GetType(frmDicom).GetField("StartupFilePath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, tif)
         Run("PopulateFileList")
         Assert.Empty(f.Filelist.Items)
         Assert.Equal(0, f.prg1.Maximum)
@@ -195,7 +195,7 @@ Public Class Viewer003Tests
     Public Sub FourColourSchemesAreStored()
         For Each s In {("SetGrayScheme", 1, 0), ("SetDefaultScheme", 2, 0), ("SetOverlayScheme", -2, 1), ("ResetColorScheme", -1, 1)}
             Run(s.Item1, sender:=f)
-            Assert.Equal({s.Item2, s.Item3, s.Item2}, {V.DCMcolorScheme, V.DCMoverlayColor, ViewerState.loadme})
+            Assert.Equal({s.Item2, s.Item3, s.Item2}, {V.DCMcolorScheme, V.DCMoverlayColor, ViewerState.SavedColorScheme})
         Next
     End Sub
 

@@ -263,7 +263,7 @@ Partial Public Class frmDicom
             DicomViewerControl.DCMbestFitZoom = True
             ZoomBarEdit.EditValue = DicomViewerControl.DCMzoomPct
 
-            DicomViewerControl.DCMcolorScheme = ViewerState.loadme
+            DicomViewerControl.DCMcolorScheme = ViewerState.SavedColorScheme
         Catch ex As Exception
 
         End Try

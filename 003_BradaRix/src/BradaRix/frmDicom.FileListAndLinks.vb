@@ -77,7 +77,7 @@ Partial Public Class frmDicom
 
 
         Try
-            Dim prStr As String = CachedTextFour
+            Dim prStr As String = StartupFilePath
             Dim ImageFileFolder As String
             ImageFileFolder = Path.GetDirectoryName(prStr)
 

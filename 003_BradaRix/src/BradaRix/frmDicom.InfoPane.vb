@@ -18,9 +18,9 @@ Partial Public Class frmDicom
             ' percentage.
             DicomViewerControl.DCMbestFitZoom = True
             ZoomBarEdit.EditValue = DicomViewerControl.DCMzoomPct
-            ' Reapplies the scheme kept in loadme, so a reset or chosen scheme carries
+            ' Reapplies the scheme kept in SavedColorScheme, so a reset or chosen scheme carries
             ' over to each newly loaded file.
-            DicomViewerControl.DCMcolorScheme = loadme
+            DicomViewerControl.DCMcolorScheme = SavedColorScheme
 
             Dim retcode As Boolean = True
             My.Computer.Clipboard.Clear()
@@ -202,7 +202,7 @@ Partial Public Class frmDicom
     Private Sub ResetColorScheme(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem33.ItemClick
         DicomViewerControl.DCMoverlayColor = 1
         DicomViewerControl.DCMcolorScheme = -1
-        loadme = DicomViewerControl.DCMcolorScheme
+        SavedColorScheme = DicomViewerControl.DCMcolorScheme
     End Sub
 
     Private Sub LaunchExternalTool(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem40.ItemClick

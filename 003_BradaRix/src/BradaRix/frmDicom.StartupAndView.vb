@@ -88,19 +88,19 @@ Partial Public Class frmDicom
             Me.Icon = Icon.FromHandle(b.GetHicon())
             Try
                 If My.Application.CommandLineArgs.Count > 0 Then
-                    CachedTextFour = My.Application.CommandLineArgs(0)
+                    StartupFilePath = My.Application.CommandLineArgs(0)
                     ' If the argument has no "^", words(1) throws. The inner Catch swallows that,
                     ' and loading carries on with no image.
-                    Dim words As String() = CachedTextFour.Split("^")
+                    Dim words As String() = StartupFilePath.Split("^")
                     If words(1) = p_Blackbox_Code Then
 
                     Else
                         End
                     End If
                     ViewerState.uricommandline = words(0)
-                    CachedTextFour = ViewerState.uricommandline
+                    StartupFilePath = ViewerState.uricommandline
                     DicomViewerControl.DCMfilename = words(0)
-                    DicomViewerControl.DCMfilename = CachedTextFour
+                    DicomViewerControl.DCMfilename = StartupFilePath
                     Me.DicomViewerControl.DCMbestFitZoom = True
                     ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
                     Dim hdr As Boolean = True
@@ -123,9 +123,9 @@ Partial Public Class frmDicom
                 End If
                 Me.DicomViewerControl.DCMbestFitZoom = True
                 ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct
-                ' The stored scheme is applied before it is read back into loadme further down, so
+                ' The stored scheme is applied before it is read back into SavedColorScheme further down, so
                 ' a scheme chosen earlier survives the reload.
-                Me.DicomViewerControl.DCMcolorScheme = ViewerState.loadme
+                Me.DicomViewerControl.DCMcolorScheme = ViewerState.SavedColorScheme
                 DicomViewerControl.DCMbestFitZoom = True
                 Dim hdr2 As Boolean = True
                 hdr2 = DicomViewerControl.DCMcopyHeader2Clipboard
@@ -144,7 +144,7 @@ Partial Public Class frmDicom
             ' This is the same value SetToolPan sets, so pan is the starting tool.
             DicomViewerControl.DCMtool = 4
             DicomViewerControl.DCMoverlayOn = False
-            ViewerState.loadme = DicomViewerControl.DCMcolorScheme
+            ViewerState.SavedColorScheme = DicomViewerControl.DCMcolorScheme
             OpenDialog.FileName = ""
             ' My.Application.Info.DirectoryPath has no trailing separator, so p_Help_File has to
             ' begin with one.
@@ -160,7 +160,7 @@ Partial Public Class frmDicom
     End Sub
 
     ''' <summary>
-    ''' Each scheme handler stores the scheme in ViewerState.loadme so that OnFormLoad can apply it
+    ''' Each scheme handler stores the scheme in ViewerState.SavedColorScheme so that OnFormLoad can apply it
     ''' again.
     ''' </summary>
     Private Sub SetGrayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem30.ItemClick
@@ -169,19 +169,19 @@ Partial Public Class frmDicom
         ' CachedTextOne is set only here, so the info dialog shows it empty until the gray scheme
         ' has been chosen.
         CachedTextOne = sender.ToString
-        ViewerState.loadme = DicomViewerControl.DCMcolorScheme
+        ViewerState.SavedColorScheme = DicomViewerControl.DCMcolorScheme
     End Sub
 
     Private Sub SetDefaultScheme(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem31.ItemClick
         Me.DicomViewerControl.DCMcolorScheme = 2
         Me.DicomViewerControl.DCMoverlayColor = 0
-        ViewerState.loadme = DicomViewerControl.DCMcolorScheme
+        ViewerState.SavedColorScheme = DicomViewerControl.DCMcolorScheme
     End Sub
 
     Private Sub SetOverlayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem32.ItemClick
         Me.DicomViewerControl.DCMcolorScheme = -2
         Me.DicomViewerControl.DCMoverlayColor = 1
-        ViewerState.loadme = DicomViewerControl.DCMcolorScheme
+        ViewerState.SavedColorScheme = DicomViewerControl.DCMcolorScheme
     End Sub
 
     Private Sub SetToolPan(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem25.ItemClick

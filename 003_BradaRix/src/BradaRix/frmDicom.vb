@@ -373,7 +373,7 @@ Partial Public Class frmDicom
 
     Private CachedTextTwo As String
     Private CachedTextThree As String
-    Private CachedTextFour As String
+    Private StartupFilePath As String
     ''' <summary>
     ''' Public and writable from outside the form, and Nothing until assigned.
     ''' </summary>

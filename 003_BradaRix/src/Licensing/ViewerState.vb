@@ -11,7 +11,7 @@ Namespace Licensing
         ' A result no extractor returns: a field equal to it is absent from the file.
         Public gblNotFound As String
         ' The stored colour scheme.
-        Public loadme As Integer
+        Public SavedColorScheme As Integer
         Public uricommandline As String
         Public MyDocumentFolder As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         Public APPTITLE_XRAY As String = My.Application.Info.Title
