@@ -168,13 +168,13 @@ Partial Public Class frmDicom
             If OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 DicomViewerControl.DCMfilename = OpenDialog.FileName
-                Dim HasImage As Boolean = True
+                Dim HeaderCopied As Boolean = True
                 My.Computer.Clipboard.Clear()
                 ViewerState.ClipboardText = ""
                 ' This puts the whole header on the user's clipboard, replacing whatever was
                 ' there, and the header text is then read back as the source for the ribbon
                 ' fields.
-                HasImage = DicomViewerControl.DCMcopyHeader2Clipboard
+                HeaderCopied = DicomViewerControl.DCMcopyHeader2Clipboard
                 ' If the clipboard holds no text, ClipboardText stays empty, so none of the
                 ' fields below show the previously opened file.
                 If My.Computer.Clipboard.ContainsText Then

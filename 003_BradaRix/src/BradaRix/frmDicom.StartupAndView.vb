@@ -242,11 +242,11 @@ Partial Public Class frmDicom
     ''' Copies the header when the header is shown, and the image otherwise.
     ''' </summary>
     Private Sub CopyHeaderOrImage(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem23.ItemClick
-        Dim test2 As Boolean
+        Dim CopySucceeded As Boolean
         If Me.DicomViewerControl.DCMshowHeader = True Then
-            test2 = DicomViewerControl.DCMcopyHeader2Clipboard
+            CopySucceeded = DicomViewerControl.DCMcopyHeader2Clipboard
         Else
-            test2 = DicomViewerControl.DCMcopyImage2Clipboard
+            CopySucceeded = DicomViewerControl.DCMcopyImage2Clipboard
         End If
     End Sub
 
