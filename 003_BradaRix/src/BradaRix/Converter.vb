@@ -13,7 +13,7 @@ Public Class Converter
     Private openFileDialog1 As OpenFileDialog
     Private folderBrowserDialog1 As FolderBrowserDialog
     Public path As String
-    Dim openf As String
+    Dim headerSummary As String
     ''' <summary>
     ''' Messages are appended with no separator. The text is cleared only after it has been shown,
     ''' so each click starts from empty.
@@ -47,8 +47,8 @@ Public Class Converter
         Try
             ' Slice and count are followed directly by the window values. For example, slice 3 of
             ' 40 with width 400 and center 40 gives "3/40W:400,L:40".
-            openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
-            openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
+            headerSummary = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
+            headerSummary &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
             Dim Value As Boolean = True
             My.Computer.Clipboard.Clear()
             ViewerState.ClipboardText = ""
@@ -61,11 +61,11 @@ Public Class Converter
                 ViewerState.ClipboardText = My.Computer.Clipboard.GetText
             End If
             ViewerState.HeaderText = ViewerState.ClipboardText
-            openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
-            openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
-            openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
+            headerSummary += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
+            headerSummary += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+            headerSummary += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
-            Label16.Text = openf
+            Label16.Text = headerSummary
         Catch searc As Exception
 
         End Try
@@ -74,7 +74,7 @@ Public Class Converter
     ''' The number used in exported file names. It starts at 1 and is never reset, so numbering
     ''' carries on across clicks for the life of the form.
     ''' </summary>
-    Dim cl As Integer = 1
+    Dim fileNumber As Integer = 1
     ''' <summary>
     ''' Timer1 is enabled in the designer with the default 100 ms interval. The error markers and
     ''' the allsli state are therefore refreshed continuously rather than on edit.
@@ -100,8 +100,8 @@ Public Class Converter
             ' Set False on every tick, so the overlay checkbox changes only Label16's visibility.
             DalmerixDicomConversion.DCMoverlayOn = False
             ' The export target for Pdf, Ps and Eps. A folder C:\out\ and format Pdf give
-            ' C:\out\1.Pdf, numbered by cl as the other formats are.
-            Label5.Text = TextBox2.Text & cl & "." & ComboBox1.Text
+            ' C:\out\1.Pdf, numbered by fileNumber as the other formats are.
+            Label5.Text = TextBox2.Text & fileNumber & "." & ComboBox1.Text
 
 
         Catch searc As Exception
@@ -127,8 +127,8 @@ Public Class Converter
                 ' The zoom track bar accepts only 5 to 900. A percentage outside that range
                 ' throws, and the empty Catch then skips the header refresh below.
                 zoom.Value = DalmerixDicomConversion.DCMzoomPct
-                openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
-                openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
+                headerSummary = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
+                headerSummary &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
                 Dim Value As Boolean = True
                 My.Computer.Clipboard.Clear()
                 ViewerState.ClipboardText = ""
@@ -137,11 +137,11 @@ Public Class Converter
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
                 ViewerState.HeaderText = ViewerState.ClipboardText
-                openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
-                openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
-                openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
+                headerSummary += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
+                headerSummary += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+                headerSummary += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
-                Label16.Text = openf
+                Label16.Text = headerSummary
             End If
         Catch searc As Exception
 
@@ -298,8 +298,8 @@ Public Class Converter
     Private Sub SimpleButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton5.Click
         DalmerixDicomConversion.DCMslice = 1
 
-        openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
-        openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
+        headerSummary = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
+        headerSummary &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
         My.Computer.Clipboard.Clear()
         ViewerState.ClipboardText = ""
@@ -308,11 +308,11 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
-        openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
-        openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
-        Label16.Text = openf
+        Label16.Text = headerSummary
     End Sub
 
     Private Sub SimpleButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton6.Click
@@ -320,8 +320,8 @@ Public Class Converter
         ' reports.
         DalmerixDicomConversion.DCMslice -= 1
 
-        openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
-        openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
+        headerSummary = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
+        headerSummary &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
         My.Computer.Clipboard.Clear()
         ViewerState.ClipboardText = ""
@@ -330,18 +330,18 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
-        openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
-        openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
-        Label16.Text = openf
+        Label16.Text = headerSummary
     End Sub
 
     Private Sub SimpleButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton7.Click
         DalmerixDicomConversion.DCMslice += 1
 
-        openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
-        openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
+        headerSummary = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
+        headerSummary &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
         My.Computer.Clipboard.Clear()
         ViewerState.ClipboardText = ""
@@ -350,18 +350,18 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
-        openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
-        openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
-        Label16.Text = openf
+        Label16.Text = headerSummary
     End Sub
 
     Private Sub SimpleButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton8.Click
         ' Slices are numbered 1 to DCMimageSlices, as SimpleButton5 also assumes by setting 1.
         DalmerixDicomConversion.DCMslice = DalmerixDicomConversion.DCMimageSlices
-        openf = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
-        openf &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
+        headerSummary = DalmerixDicomConversion.DCMslice & "/" & DalmerixDicomConversion.DCMimageSlices
+        headerSummary &= "W:" & DalmerixDicomConversion.DCMwinWidth & "," & "L:" & DalmerixDicomConversion.DCMwinCenter
         Dim Value As Boolean = True
         My.Computer.Clipboard.Clear()
         ViewerState.ClipboardText = ""
@@ -370,11 +370,11 @@ Public Class Converter
             ViewerState.ClipboardText = My.Computer.Clipboard.GetText
         End If
         ViewerState.HeaderText = ViewerState.ClipboardText
-        openf += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
-        openf += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
-        openf += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "PName:" & SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "AID:" & SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
+        headerSummary += vbCrLf & "DOB:" & SegmentExtractor.ExtractAlternateDoubleSegment(ViewerState.HeaderText)
 
-        Label16.Text = openf
+        Label16.Text = headerSummary
     End Sub
     Private Sub zoom_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoom.Scroll
         ' Setting an explicit zoom turns best fit off. Otherwise the control would keep fitting
@@ -421,13 +421,13 @@ Public Class Converter
                     ' Assigning DCMsaveToFile writes the current slice to the path in Label5
                     ' before the DInfo dialog opens modally.
                     DalmerixDicomConversion.DCMsaveToFile = Label5.Text
-                    cl += 1
+                    fileNumber += 1
                     DInfo.Label1.Text = "Saving selected slices to Pdf Files"
                     DInfo.ShowDialog()
                 Else
                     If ComboBox1.Text = ("Ps") Then
                         DalmerixDicomConversion.DCMsaveToFile = Label5.Text
-                        cl += 1
+                        fileNumber += 1
                         DInfo.Label1.Text = "Saving selected slices to Ps Files"
                         DInfo.ShowDialog()
 
@@ -436,7 +436,7 @@ Public Class Converter
 
 
                             DalmerixDicomConversion.DCMsaveToFile = Label5.Text
-                            cl += 1
+                            fileNumber += 1
                             DInfo.Label1.Text = "Saving selected slices to Eps Files"
                             DInfo.ShowDialog()
                         Else
@@ -445,36 +445,36 @@ Public Class Converter
                                 Try
 
                                     ' The assignment is retried with the next number each time it
-                                    ' throws over a file of that name, else goes to the Catch below, and cl
+                                    ' throws over a file of that name, else goes to the Catch below, and fileNumber
                                     ' then names the file that was written.
                                     While (True)
                                         Try
                                             ' Written as a numbered bmp, then converted by
-                                            ' ConvertBMP. With TextBox2 C:\out\ and cl 3,
+                                            ' ConvertBMP. With TextBox2 C:\out\ and fileNumber 3,
                                             ' C:\out\3.bmp becomes C:\out\3.Emf.
-                                            DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".bmp"
+                                            DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(fileNumber) + ".bmp"
                                             Exit While
                                         Catch ex As Exception
-                                            If Not File.Exists(TextBox2.Text + CStr(cl) + ".bmp") Then Throw
-                                            cl += 1
+                                            If Not File.Exists(TextBox2.Text + CStr(fileNumber) + ".bmp") Then Throw
+                                            fileNumber += 1
                                         End Try
                                     End While
-                                    If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Emf) Then
+                                    If ConvertBMP(TextBox2.Text + CStr(fileNumber) + ".bmp", Imaging.ImageFormat.Emf) Then
                                         ' A File.Delete that fails is passed on to the Catch below when it
                                         ' throws. It runs only when ConvertBMP returned True, so
                                         ' the source is deleted only after its copy was written.
                                         While (True)
                                             Try
 
-                                                File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
+                                                File.Delete(TextBox2.Text + CStr(fileNumber) + ".bmp")
                                                 Exit While
                                             Catch ex As Exception
                                                 Throw
                                             End Try
                                         End While
                                     End If
-                                    If File.Exists(TextBox2.Text + CStr(cl) + ".emf") Then
-                                        Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
+                                    If File.Exists(TextBox2.Text + CStr(fileNumber) + ".emf") Then
+                                        Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(fileNumber)
                                     End If
                                 Catch ex As Exception
                                     ' Messages accumulate in frmerror.err across failures.
@@ -486,7 +486,7 @@ Public Class Converter
                                 ' Both the file number and the slice advance after each
                                 ' single-slice export. Each click therefore writes the next slice
                                 ' under the next number, e.g. 3.bmp, then 4.bmp.
-                                cl += 1
+                                fileNumber += 1
                                 DalmerixDicomConversion.DCMslice += 1
 
                             Else
@@ -495,33 +495,33 @@ Public Class Converter
 
                                         While (True)
                                             Try
-                                                DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".emf"
+                                                DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(fileNumber) + ".emf"
                                                 Exit While
                                             Catch ex As Exception
-                                                If Not File.Exists(TextBox2.Text + CStr(cl) + ".emf") Then Throw
-                                                cl += 1
+                                                If Not File.Exists(TextBox2.Text + CStr(fileNumber) + ".emf") Then Throw
+                                                fileNumber += 1
                                             End Try
                                         End While
-                                        If ConvertBMP(TextBox2.Text + CStr(cl) + ".gif", Imaging.ImageFormat.Gif) Then
+                                        If ConvertBMP(TextBox2.Text + CStr(fileNumber) + ".gif", Imaging.ImageFormat.Gif) Then
                                             While (True)
                                                 Try
 
-                                                    File.Delete(TextBox2.Text + CStr(cl) + ".gif")
+                                                    File.Delete(TextBox2.Text + CStr(fileNumber) + ".gif")
                                                     Exit While
                                                 Catch ex As Exception
                                                     Throw
                                                 End Try
                                             End While
                                         End If
-                                        If File.Exists(TextBox2.Text + CStr(cl) + ".gif") Then
-                                            Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
+                                        If File.Exists(TextBox2.Text + CStr(fileNumber) + ".gif") Then
+                                            Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(fileNumber)
                                         End If
                                     Catch ex As Exception
                                         frmerror.err.Text = frmerror.err.Text + ex.Message
                                         frmerror.ShowDialog()
                                         Pgrconvert1.Close()
                                     End Try
-                                    cl += 1
+                                    fileNumber += 1
                                     DalmerixDicomConversion.DCMslice += 1
 
                                 Else
@@ -529,33 +529,33 @@ Public Class Converter
                                         Try
                                             While (True)
                                                 Try
-                                                    DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".png"
+                                                    DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(fileNumber) + ".png"
                                                     Exit While
                                                 Catch ex As Exception
-                                                    If Not File.Exists(TextBox2.Text + CStr(cl) + ".png") Then Throw
-                                                    cl += 1
+                                                    If Not File.Exists(TextBox2.Text + CStr(fileNumber) + ".png") Then Throw
+                                                    fileNumber += 1
                                                 End Try
                                             End While
-                                            If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Png) Then
+                                            If ConvertBMP(TextBox2.Text + CStr(fileNumber) + ".bmp", Imaging.ImageFormat.Png) Then
                                                 While (True)
                                                     Try
 
-                                                        File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
+                                                        File.Delete(TextBox2.Text + CStr(fileNumber) + ".bmp")
                                                         Exit While
                                                     Catch ex As Exception
                                                         Throw
                                                     End Try
                                                 End While
                                             End If
-                                            If File.Exists(TextBox2.Text + CStr(cl) + ".png") Then
-                                                Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
+                                            If File.Exists(TextBox2.Text + CStr(fileNumber) + ".png") Then
+                                                Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(fileNumber)
                                             End If
                                         Catch ex As Exception
                                             frmerror.err.Text = frmerror.err.Text + ex.Message
                                             frmerror.ShowDialog()
                                             Pgrconvert1.Close()
                                         End Try
-                                        cl += 1
+                                        fileNumber += 1
                                         DalmerixDicomConversion.DCMslice += 1
 
                                     Else
@@ -566,33 +566,33 @@ Public Class Converter
                                             Try
                                                 While (True)
                                                     Try
-                                                        DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".tiff"
+                                                        DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(fileNumber) + ".tiff"
                                                         Exit While
                                                     Catch ex As Exception
-                                                        If Not File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then Throw
-                                                        cl += 1
+                                                        If Not File.Exists(TextBox2.Text + CStr(fileNumber) + ".tiff") Then Throw
+                                                        fileNumber += 1
                                                     End Try
                                                 End While
-                                                If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Tiff) Then
+                                                If ConvertBMP(TextBox2.Text + CStr(fileNumber) + ".bmp", Imaging.ImageFormat.Tiff) Then
                                                     While (True)
                                                         Try
 
-                                                            File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
+                                                            File.Delete(TextBox2.Text + CStr(fileNumber) + ".bmp")
                                                             Exit While
                                                         Catch ex As Exception
                                                             Throw
                                                         End Try
                                                     End While
                                                 End If
-                                                If File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then
-                                                    Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
+                                                If File.Exists(TextBox2.Text + CStr(fileNumber) + ".tiff") Then
+                                                    Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(fileNumber)
                                                 End If
                                             Catch ex As Exception
                                                 frmerror.err.Text = frmerror.err.Text + ex.Message
                                                 frmerror.ShowDialog()
                                                 Pgrconvert1.Close()
                                             End Try
-                                            cl += 1
+                                            fileNumber += 1
                                             DalmerixDicomConversion.DCMslice += 1
 
                                         Else
@@ -603,33 +603,33 @@ Public Class Converter
                                                 Try
                                                     While (True)
                                                         Try
-                                                            DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".wmf"
+                                                            DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(fileNumber) + ".wmf"
                                                             Exit While
                                                         Catch ex As Exception
-                                                            If Not File.Exists(TextBox2.Text + CStr(cl) + ".wmf") Then Throw
-                                                            cl += 1
+                                                            If Not File.Exists(TextBox2.Text + CStr(fileNumber) + ".wmf") Then Throw
+                                                            fileNumber += 1
                                                         End Try
                                                     End While
-                                                    If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Wmf) Then
+                                                    If ConvertBMP(TextBox2.Text + CStr(fileNumber) + ".bmp", Imaging.ImageFormat.Wmf) Then
                                                         While (True)
                                                             Try
 
-                                                                File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
+                                                                File.Delete(TextBox2.Text + CStr(fileNumber) + ".bmp")
                                                                 Exit While
                                                             Catch ex As Exception
                                                                 Throw
                                                             End Try
                                                         End While
                                                     End If
-                                                    If File.Exists(TextBox2.Text + CStr(cl) + ".tiff") Then
-                                                        Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
+                                                    If File.Exists(TextBox2.Text + CStr(fileNumber) + ".tiff") Then
+                                                        Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(fileNumber)
                                                     End If
                                                 Catch ex As Exception
                                                     frmerror.err.Text = frmerror.err.Text + ex.Message
                                                     frmerror.ShowDialog()
                                                     Pgrconvert1.Close()
                                                 End Try
-                                                cl += 1
+                                                fileNumber += 1
                                                 DalmerixDicomConversion.DCMslice += 1
 
                                             Else
@@ -640,33 +640,33 @@ Public Class Converter
                                                     Try
                                                         While (True)
                                                             Try
-                                                                DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(cl) + ".exif"
+                                                                DalmerixDicomConversion.DCMsaveToFile = TextBox2.Text + CStr(fileNumber) + ".exif"
                                                                 Exit While
                                                             Catch ex As Exception
-                                                                If Not File.Exists(TextBox2.Text + CStr(cl) + ".exif") Then Throw
-                                                                cl += 1
+                                                                If Not File.Exists(TextBox2.Text + CStr(fileNumber) + ".exif") Then Throw
+                                                                fileNumber += 1
                                                             End Try
                                                         End While
-                                                        If ConvertBMP(TextBox2.Text + CStr(cl) + ".bmp", Imaging.ImageFormat.Exif) Then
+                                                        If ConvertBMP(TextBox2.Text + CStr(fileNumber) + ".bmp", Imaging.ImageFormat.Exif) Then
                                                             While (True)
                                                                 Try
 
-                                                                    File.Delete(TextBox2.Text + CStr(cl) + ".bmp")
+                                                                    File.Delete(TextBox2.Text + CStr(fileNumber) + ".bmp")
                                                                     Exit While
                                                                 Catch ex As Exception
                                                                     Throw
                                                                 End Try
                                                             End While
                                                         End If
-                                                        If File.Exists(TextBox2.Text + CStr(cl) + ".exif") Then
-                                                            Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(cl)
+                                                        If File.Exists(TextBox2.Text + CStr(fileNumber) + ".exif") Then
+                                                            Pgrconvert1.Text = Pgrconvert1.Text + "Converting Slice" + CStr(fileNumber)
                                                         End If
                                                     Catch ex As Exception
                                                         frmerror.err.Text = frmerror.err.Text + ex.Message
                                                         frmerror.ShowDialog()
                                                         Pgrconvert1.Close()
                                                     End Try
-                                                    cl += 1
+                                                    fileNumber += 1
                                                     DalmerixDicomConversion.DCMslice += 1
 
                                                 End If
