@@ -279,7 +279,7 @@ Partial Public Class frmDicom
             Dim Zoom As Integer
             Dim Tool As Integer = DicomViewerControl.DCMtool
             Zoom = DicomViewerControl.DCMzoomPct
-            ' The spin edit counts from 1 and the combo from 0, so a value of 3 selects index 2.
+            ' The spin edit counts from 1 and the list from 0, so a value of 3 selects index 2.
             ' An out-of-range value throws before anything is restored.
             Filelist.SelectedIndex = CInt(speCurrentDICOM.Value - 1)
             DicomViewerControl.DCMcolorScheme = Color

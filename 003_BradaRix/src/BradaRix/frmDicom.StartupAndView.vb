@@ -166,7 +166,7 @@ Partial Public Class frmDicom
     Private Sub SetGrayScheme(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem30.ItemClick
         Me.DicomViewerControl.DCMcolorScheme = 1
         Me.DicomViewerControl.DCMoverlayColor = 0
-        ' CachedTextOne is set only here, so the info dialog shows it empty until the gray scheme
+        ' CachedTextOne is set only here, so the info dialog shows ViewerVersion until the gray scheme
         ' has been chosen.
         CachedTextOne = sender.ToString
         ViewerState.SavedColorScheme = DicomViewerControl.DCMcolorScheme
