@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Linq
 Imports System.Reflection
 
-' The Converter's jobs through its own handlers, on files made here: a 5-frame TIFF and an HL7-style header text.
+' What the Converter does, through its own handlers, on files made here: a 5-frame TIFF and an HL7-style header text.
 Public Class Converter003Tests
     Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "conv003_" & Guid.NewGuid().ToString("N"))
 
