@@ -133,7 +133,7 @@ Public Class Viewer003Tests
 
     <Fact>
     Public Sub FileListSearchesRestOnHiddenStringsAndLoadingFromTheListSetsTheTitle()
-        GetType(frmDicom).GetField("CachedTextFour", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, tif)
+        GetType(frmDicom).GetField("StartupFilePath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, tif)
         Run("PopulateFileList")
         Assert.Empty(f.Filelist.Items)
         Assert.Equal(0, f.prg1.Maximum)
@@ -195,7 +195,7 @@ Public Class Viewer003Tests
     Public Sub FourColourSchemesAreStored()
         For Each s In {("SetGrayScheme", 1, 0), ("SetDefaultScheme", 2, 0), ("SetOverlayScheme", -2, 1), ("ResetColorScheme", -1, 1)}
             Run(s.Item1, sender:=f)
-            Assert.Equal({s.Item2, s.Item3, s.Item2}, {V.DCMcolorScheme, V.DCMoverlayColor, ViewerState.loadme})
+            Assert.Equal({s.Item2, s.Item3, s.Item2}, {V.DCMcolorScheme, V.DCMoverlayColor, ViewerState.SavedColorScheme})
         Next
     End Sub
 
@@ -215,7 +215,7 @@ Public Class Viewer003Tests
         Run("NextSlice")
         Assert.Equal(2, V.DCMslice)
         Assert.Equal(1, f.NavigationSlice.Value)
-        Run("ResetSliceSlider")
+        Run("LastSlice")
         Assert.Equal(3, V.DCMslice)
         Run("PreviousSlice")
         Assert.Equal(2, V.DCMslice)
@@ -237,7 +237,7 @@ Public Class Viewer003Tests
         Assert.Equal(File.ReadAllText(hdr), Clipboard.GetText())
         Run("ToggleHeader")
         Assert.Equal("Show Header", f.HeaderOnOffButton.Caption)
-        Run("CopyOnShowChanged")
+        Run("CopyHeaderOrImage")
         Assert.True(Clipboard.ContainsImage())
     End Sub
 
@@ -264,7 +264,7 @@ Public Class Viewer003Tests
         V.DCMfilename = tif
         For Each ext In {"bmp", "gif", "jpg", "png", "tif"}
             answer = Path.Combine(folder, "view." & ext)
-            Run("ImportDicomFile", True)
+            Run("SaveViewAs", True)
             Assert.True(File.Exists(answer), ext)
         Next
         Assert.Equal("File Saved!", Shown(Of DInfo)().Label1.Text)
@@ -305,7 +305,7 @@ Public Class Viewer003Tests
     <Fact>
     Public Sub HelpAndLinksRestOnHiddenStrings()
         Shown(Of frmerror)().err.Text = "x"
-        Run("OpenHelpFolder", True)
+        Run("OpenHelpFile", True)
         Assert.Equal("", Shown(Of frmerror)().err.Text)
         Assert.IsType(Of InvalidOperationException)(Assert.Throws(Of TargetInvocationException)(Sub() Run("OpenHelpLink")).InnerException)
         Assert.IsType(Of InvalidOperationException)(Assert.Throws(Of TargetInvocationException)(Sub() Run("OpenWebsite")).InnerException)

@@ -373,7 +373,7 @@ Partial Public Class frmDicom
 
     Private CachedTextTwo As String
     Private CachedTextThree As String
-    Private CachedTextFour As String
+    Private StartupFilePath As String
     ''' <summary>
     ''' Public and writable from outside the form, and Nothing until assigned.
     ''' </summary>
@@ -471,7 +471,7 @@ Partial Public Class frmDicom
         Return RibbonPageGroup7
     End Function
 
-    Friend Function GetWindowLevelEdit() As DevExpress.XtraBars.BarEditItem
+    Friend Function GetCinespeedEdit() As DevExpress.XtraBars.BarEditItem
         Return CinespeedEdit
     End Function
 

@@ -5,7 +5,7 @@ Namespace BradaRix
 Partial Public Class frmDicom
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub ResetSliceSlider(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem37.ItemClick
+    Private Sub LastSlice(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem37.ItemClick
         Try
             ' Jumps to the last slice. The slider moves to its Maximum unless it is there already,
             ' and any failure is ignored.
@@ -79,7 +79,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub ImportDicomFile(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
+    Private Sub SaveViewAs(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         SaveDialog.Filter = "Bitmap Files (.bmp)|*.bmp|" & "GIF (*.gif)|*.gif|" & _
                          "JPEG (*.jpg)|*.jpg|" & "PNG (*.png)|*.png|" & "TIFF (*.tif)|*.tif"
 
@@ -97,7 +97,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub ImportImageFile(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
+    Private Sub SaveViewAsTiff(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
         SaveDialog.Filter = "TIFF (*.tif)|*.tif"
 
         SaveDialog.ShowDialog()
@@ -111,7 +111,7 @@ Partial Public Class frmDicom
         End If
     End Sub
 
-    Private Sub ImportOverlayFile(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
+    Private Sub SaveViewAsPng(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         SaveDialog.Filter = "PNG (*.png)|*.png"
 
         SaveDialog.ShowDialog()
@@ -168,20 +168,20 @@ Partial Public Class frmDicom
             If OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 DicomViewerControl.DCMfilename = OpenDialog.FileName
-                Dim HasImage As Boolean = True
+                Dim HeaderCopied As Boolean = True
                 My.Computer.Clipboard.Clear()
                 ViewerState.ClipboardText = ""
                 ' This puts the whole header on the user's clipboard, replacing whatever was
                 ' there, and the header text is then read back as the source for the ribbon
                 ' fields.
-                HasImage = DicomViewerControl.DCMcopyHeader2Clipboard
+                HeaderCopied = DicomViewerControl.DCMcopyHeader2Clipboard
                 ' If the clipboard holds no text, ClipboardText stays empty, so none of the
                 ' fields below show the previously opened file.
                 If My.Computer.Clipboard.ContainsText Then
                     ViewerState.ClipboardText = My.Computer.Clipboard.GetText
                 End If
                 ViewerState.HeaderText = ViewerState.ClipboardText
-                TextBox1.Text = SegmentExtractor.ExtractSecondSegment(ViewerState.HeaderText)
+                TextBox1.Text = SegmentExtractor.ExtractPatientName(ViewerState.HeaderText)
                 TextBox2.Text = SegmentExtractor.ExtractReplacedSegment(ViewerState.HeaderText)
                 TextBox3.Text = SegmentExtractor.ExtractSixthSegment(ViewerState.HeaderText)
                 TextBox4.Text = SegmentExtractor.ExtractUnsignedSegment(ViewerState.HeaderText)
@@ -263,7 +263,7 @@ Partial Public Class frmDicom
             DicomViewerControl.DCMbestFitZoom = True
             ZoomBarEdit.EditValue = DicomViewerControl.DCMzoomPct
 
-            DicomViewerControl.DCMcolorScheme = ViewerState.loadme
+            DicomViewerControl.DCMcolorScheme = ViewerState.SavedColorScheme
         Catch ex As Exception
 
         End Try
@@ -271,7 +271,7 @@ Partial Public Class frmDicom
 
     End Sub
 
-    Private Sub HideStatusItem(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbSlideShowStart.ItemClick
+    Private Sub HideSlideShowButton(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbSlideShowStart.ItemClick
 
         bbSlideShowStart.Visible = False
 
