@@ -14,7 +14,7 @@ Partial Public Class DataBaseDataSet
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me.TableName = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(23100)
+            Me.TableName = DataSetResources.SchemaStrings.Lookup(23100)
             Me.BeginInit
             Me.InitClass
             Me.EndInit
@@ -126,16 +126,16 @@ Partial Public Class DataBaseDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
-            Me.columnPatient_ID = MyBase.Columns(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(23118))
-            Me.columnFPath = MyBase.Columns(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(23142))
+            Me.columnPatient_ID = MyBase.Columns(DataSetResources.SchemaStrings.Lookup(23118))
+            Me.columnFPath = MyBase.Columns(DataSetResources.SchemaStrings.Lookup(23142))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Private Sub InitClass()
-            Me.columnPatient_ID = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(23156), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnPatient_ID = New Global.System.Data.DataColumn(DataSetResources.SchemaStrings.Lookup(23156), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPatient_ID)
-            Me.columnFPath = New Global.System.Data.DataColumn(J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(23180), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnFPath = New Global.System.Data.DataColumn(DataSetResources.SchemaStrings.Lookup(23180), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFPath)
             Me.columnPatient_ID.MaxLength = 2147483647
             Me.columnFPath.MaxLength = 2147483647

@@ -91,23 +91,23 @@ Partial Public Class DataBaseDataSet
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As DataBaseDataSet = New DataBaseDataSet()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            any1.Namespace = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H6006)
+            any1.Namespace = DataSetResources.SchemaStrings.Lookup(&H6006)
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue
             any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any1)
             Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            any2.Namespace = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H604A)
+            any2.Namespace = DataSetResources.SchemaStrings.Lookup(&H604A)
             any2.MinOccurs = New Decimal(1)
             any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any2)
             Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
-            attribute1.Name = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H60A0)
+            attribute1.Name = DataSetResources.SchemaStrings.Lookup(&H60A0)
             attribute1.FixedValue = ds.Namespace
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
-            attribute2.Name = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H60B6)
-            attribute2.FixedValue = J2rxh9OJMc4ba9rWGnc.WuDEdNzCVchpSjrL5t.h49FaoJnfN(&H60D4)
+            attribute2.Name = DataSetResources.SchemaStrings.Lookup(&H60B6)
+            attribute2.FixedValue = DataSetResources.SchemaStrings.Lookup(&H60D4)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
