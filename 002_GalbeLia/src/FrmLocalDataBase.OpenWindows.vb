@@ -13,29 +13,29 @@ Partial Class FrmLocalDataBase
     Inherits System.Windows.Forms.Form
 
     Private Sub dicomviewer(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnOpen.ItemClick
-        Dim dicomSender As frmDicom
+        Dim viewerWindow As frmDicom
         ' With no file path, only the notice is shown and no viewer is created.
         If txtPath.Text = "" Then
             DInfo.infotext.Text = StringResources.GetString(49052)
             DInfo.Show()
         Else
-            dicomSender = New frmDicom
-            dicomSender.axDicomViewer.DCMfilename = txtPath.Text
-            dicomSender.axDicomViewer.DCMbestFitZoom = True
+            viewerWindow = New frmDicom
+            viewerWindow.axDicomViewer.DCMfilename = txtPath.Text
+            viewerWindow.axDicomViewer.DCMbestFitZoom = True
             ' This reads the control's zoom after the file and best-fit are set, so the zoom box
             ' shows the percentage in effect at that point.
-            dicomSender.barzoom.EditValue = dicomSender.axDicomViewer.DCMzoomPct
-            dicomSender.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
-            dicomSender.axDicomViewer.DCMbestFitZoom = True
+            viewerWindow.barzoom.EditValue = viewerWindow.axDicomViewer.DCMzoomPct
+            viewerWindow.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
+            viewerWindow.axDicomViewer.DCMbestFitZoom = True
             Dim copyHeader As Boolean = True
-            copyHeader = dicomSender.axDicomViewer.DCMcopyHeader2Clipboard
+            copyHeader = viewerWindow.axDicomViewer.DCMcopyHeader2Clipboard
             ' CBool treats a stored scheme of zero as off, so the index is only replaced for a
             ' non-zero setting. This runs after the viewer's colour scheme was assigned above.
             If CBool(My.Settings.ColorScheme) Then
                 AppGlobals.State.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
             End If
-            dicomSender.ShowDialog()
-            dicomSender.Dispose()
+            viewerWindow.ShowDialog()
+            viewerWindow.Dispose()
         End If
     End Sub
 
@@ -140,20 +140,20 @@ Partial Class FrmLocalDataBase
     End Sub
 
     Private Sub dicomcopy(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Dim dicomSender As frmDicom
+        Dim viewerWindow As frmDicom
         Dim folder As String
         If txtPath.Text = "" Then
             DInfo.infotext.Text = StringResources.GetString(49434)
             DInfo.Show()
         Else
-            dicomSender = New frmDicom
-            dicomSender.axDicomViewer.DCMfilename = txtPath.Text
-            dicomSender.axDicomViewer.DCMbestFitZoom = True
-            dicomSender.barzoom.EditValue = dicomSender.axDicomViewer.DCMzoomPct
-            dicomSender.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
-            dicomSender.axDicomViewer.DCMbestFitZoom = True
+            viewerWindow = New frmDicom
+            viewerWindow.axDicomViewer.DCMfilename = txtPath.Text
+            viewerWindow.axDicomViewer.DCMbestFitZoom = True
+            viewerWindow.barzoom.EditValue = viewerWindow.axDicomViewer.DCMzoomPct
+            viewerWindow.axDicomViewer.DCMcolorScheme = AppGlobals.State.ColorScheme
+            viewerWindow.axDicomViewer.DCMbestFitZoom = True
             Dim copyHeader As Boolean = True
-            copyHeader = dicomSender.axDicomViewer.DCMcopyHeader2Clipboard
+            copyHeader = viewerWindow.axDicomViewer.DCMcopyHeader2Clipboard
             If CBool(My.Settings.ColorScheme) Then
                 AppGlobals.State.ColorSchemeIndex = CInt(My.Settings.ColorScheme)
             End If
@@ -163,28 +163,28 @@ Partial Class FrmLocalDataBase
                 ' The search for the study's images starts from the folder that holds the selected
                 ' file.
                 folder = Path.GetDirectoryName(fileName)
-                dicomSender.Filelist.Items.Clear()
+                viewerWindow.Filelist.Items.Clear()
                 ' Each search appends to the list, so files appear in the order of these six
                 ' calls, not sorted across folders. If one folder does not exist, GetFiles throws,
                 ' the later calls are skipped, and the dialog still opens with the files found so
                 ' far.
-                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49482), StringResources.GetString(49488), SearchOption.AllDirectories))
-                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49502), StringResources.GetString(49508), SearchOption.AllDirectories))
-                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49522), StringResources.GetString(49528), SearchOption.AllDirectories))
-                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49542), StringResources.GetString(49548), SearchOption.AllDirectories))
-                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49562), StringResources.GetString(49568), SearchOption.AllDirectories))
-                dicomSender.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49582), StringResources.GetString(49588), SearchOption.AllDirectories))
+                viewerWindow.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49482), StringResources.GetString(49488), SearchOption.AllDirectories))
+                viewerWindow.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49502), StringResources.GetString(49508), SearchOption.AllDirectories))
+                viewerWindow.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49522), StringResources.GetString(49528), SearchOption.AllDirectories))
+                viewerWindow.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49542), StringResources.GetString(49548), SearchOption.AllDirectories))
+                viewerWindow.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49562), StringResources.GetString(49568), SearchOption.AllDirectories))
+                viewerWindow.Filelist.Items.AddRange(Directory.GetFiles(folder & StringResources.GetString(49582), StringResources.GetString(49588), SearchOption.AllDirectories))
                 ' The maximum equals the file count, so 40 files give a maximum of 40. It is set
                 ' only when all six searches succeed; otherwise the scroll bar keeps its designer
                 ' value.
-                dicomSender.navslice.Maximum = dicomSender.Filelist.Items.Count
+                viewerWindow.navslice.Maximum = viewerWindow.Filelist.Items.Count
             Catch oExp As Exception
                 frmerror.err.Text &= oExp.Message
                 frmerror.ShowDialog()
             End Try
 
-            dicomSender.ShowDialog()
-            dicomSender.Dispose()
+            viewerWindow.ShowDialog()
+            viewerWindow.Dispose()
         End If
     End Sub
 

@@ -58,10 +58,10 @@ Partial Public Class FrmLocalDataBase
 #Region "Rename"
     Private Sub BtnPCNRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave2.ItemClick
         If txtPath.Text <> "" Then
-            Dim ff As New SaveFileDialog
-            If ff.ShowDialog = DialogResult.OK Then
+            Dim renameDialog As New SaveFileDialog
+            If renameDialog.ShowDialog = DialogResult.OK Then
                 Try
-                    File.Move(txtPath.Text, ff.FileName)
+                    File.Move(txtPath.Text, renameDialog.FileName)
                     DInfo.infotext.Text = ""
                     DInfo.ShowDialog()
                 Catch ex As Exception
