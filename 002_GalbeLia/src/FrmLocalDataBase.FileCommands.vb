@@ -31,7 +31,7 @@ Partial Public Class FrmLocalDataBase
             SqlText = "Update OutputDir set Value = @Value where KeyName = @KeyName"
             SqlCmd.CommandText = SqlText
             SqlCmd.Connection = SqlConn
-            ' Cmd is shared with other code, so parameters left from an earlier use are removed
+            ' SqlCmd is shared with other code, so parameters left from an earlier use are removed
             ' before the two named ones are added again.
             SqlCmd.Parameters.Clear()
             SqlCmd.Parameters.AddWithValue("@Value", Value)
