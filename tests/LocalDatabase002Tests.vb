@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports GalbeLia
 Imports Mono.Data.Sqlite
 
-' The local-database window's jobs, each through its own handlers, on a database file in a temp folder.
+' What the local-database window does, each task through its own handlers, on a database file in a temp folder.
 Public Class LocalDatabase002Tests
     Implements IDisposable
 
