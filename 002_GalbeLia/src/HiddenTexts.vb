@@ -1,9 +1,9 @@
-' Stand-in for the hidden texts the main window reads as Laboratories.pactext and Fullscreen.Bars(n).Text: every text is empty.
-Module Laboratories
+' Stand-in for the hidden texts the main window reads as StatusTexts.pactext (its status caption) and CaptionTexts.Bars(n).Text (its bar captions): every text is empty.
+Module StatusTexts
     Friend ReadOnly pactext As String = ""
 End Module
 
-Module Fullscreen
+Module CaptionTexts
     Friend Class Bar
         Friend ReadOnly Text As String = ""
     End Class

@@ -73,26 +73,26 @@ Partial Public Class frmDicom
             End If
 
             Try
-                Status.Caption = CStr(Laboratories.pactext)
+                Status.Caption = CStr(StatusTexts.pactext)
             Catch ex As Exception
 
             End Try
             If Not BarButtonItem29.Down Then
-                Me.BarButtonItem29.Caption = Fullscreen.Bars(1).Text
+                Me.BarButtonItem29.Caption = CaptionTexts.Bars(1).Text
             Else
-                Me.BarButtonItem29.Caption = Fullscreen.Bars(2).Text
+                Me.BarButtonItem29.Caption = CaptionTexts.Bars(2).Text
             End If
 
             If axDicomViewer.DCMshowHeader Then
-                HeaderONorOff.Caption = Fullscreen.Bars(4).Text
+                HeaderONorOff.Caption = CaptionTexts.Bars(4).Text
             Else
-                HeaderONorOff.Caption = Fullscreen.Bars(5).Text
+                HeaderONorOff.Caption = CaptionTexts.Bars(5).Text
             End If
 
             If Not axDicomViewer.DCMbestFitZoom Then
-                BarButtonItem12.Caption = Fullscreen.Bars(6).Text
+                BarButtonItem12.Caption = CaptionTexts.Bars(6).Text
             Else
-                BarButtonItem12.Caption = Fullscreen.Bars(7).Text
+                BarButtonItem12.Caption = CaptionTexts.Bars(7).Text
             End If
 
             ' The toolbar is switched off on every tick, so it stays hidden even if something
@@ -113,9 +113,9 @@ Partial Public Class frmDicom
             End Try
 
             Try
-                TF.Caption = CStr(Fullscreen.Bars(8).Text + CStr(axDicomViewer.DCMimageSlices))
-                CF.Caption = CStr(Fullscreen.Bars(7).Text + CStr(axDicomViewer.DCMslice))
-                txtfileN.Caption = CStr(Fullscreen.Bars(9).Text + axDicomViewer.DCMfilename)
+                TF.Caption = CStr(CaptionTexts.Bars(8).Text + CStr(axDicomViewer.DCMimageSlices))
+                CF.Caption = CStr(CaptionTexts.Bars(7).Text + CStr(axDicomViewer.DCMslice))
+                txtfileN.Caption = CStr(CaptionTexts.Bars(9).Text + axDicomViewer.DCMfilename)
             Catch xd As Exception
             End Try
 
