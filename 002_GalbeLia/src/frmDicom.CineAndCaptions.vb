@@ -14,7 +14,7 @@ Partial Public Class frmDicom
     End Sub
 
     Private Sub ButadvsliceZoom2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem47.ItemClick
-        NosHijosMezeno(frmAdvSlice)
+        ShowOwnedWindow(frmAdvSlice)
     End Sub
 
     ''' <summary>

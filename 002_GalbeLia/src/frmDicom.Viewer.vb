@@ -67,7 +67,7 @@ Partial Public Class frmDicom
         frmAdvSlice.Show()
     End Sub
 
-    Private Sub NosHijosMezeno(ByVal child As Form)
+    Private Sub ShowOwnedWindow(ByVal child As Form)
         child.Show(Me)
     End Sub
 End Class
