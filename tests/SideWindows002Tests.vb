@@ -53,7 +53,7 @@ Public Class SideWindows002Tests
         Assert.Contains("MessageBoxForm", seen)
 
         Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Selrelio\Settings", "gs_ReportPath", folder)
-        Answering(fad, Sub() Handle(New frmSettingsExport(), "btnExport_Click"))
+        Answering(fad, Sub() Handle(New frmSettingsExport(), "frmSettingsExport_Load"))
         Using r As New ResourceSet(fad)
             Assert.Equal(folder, r.GetString("gs_ReportPath"))
         End Using

@@ -13,7 +13,7 @@ Public Class frmSettingsExport
     ''' Handles the form's Load event rather than a button click, so the dialog appears as soon as
     ''' the form opens.
     ''' </summary>
-    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmSettingsExport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim SaveFileDialog1 As SaveFileDialog
         Dim oResourceWriter As ResourceWriter
 
