@@ -74,7 +74,7 @@ Partial Public Class frmDicom
 
     ''''''''''''''''''''''''''''''''''''''''''''''''
 
-    Private Sub AutoArrangeAllWindowsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
+    Private Sub OpenWithPreferences_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         Try
             If op1.ShowDialog() = DialogResult.OK Then
 
@@ -178,7 +178,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub ToggleWaveViewRendering_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem10.ItemClick
+    Private Sub Quit_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem10.ItemClick
         End
     End Sub
 
