@@ -111,7 +111,7 @@ Partial Class frmDicom
         Me.BarEditItem30 = New DevExpress.XtraBars.BarEditItem()
         Me.BarEditItem31 = New DevExpress.XtraBars.BarEditItem()
         Me.CopyTagsBar1 = New DevExpress.XtraBars.BarEditItem()
-        Me.DicomSendImageToolStripMenuItem1 = New DevExpress.XtraBars.BarEditItem()
+        Me.SavePaintImagesItem = New DevExpress.XtraBars.BarEditItem()
         Me.RibbonPage8 = New DevExpress.XtraBars.Ribbon.RibbonPage()
         Me.RibbonPageGroup18 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
         Me.Btnhelp = New DevExpress.XtraBars.BarButtonItem()
@@ -347,8 +347,8 @@ Partial Class frmDicom
         Me.RibbonPageGroup16.ItemLinks.Add(Me.BarEditItem31)
         Me.CopyTagsBar1.Caption = "Save headers"
         Me.RibbonPageGroup16.ItemLinks.Add(Me.CopyTagsBar1)
-        Me.DicomSendImageToolStripMenuItem1.Caption = "Save paint images"
-        Me.RibbonPageGroup16.ItemLinks.Add(Me.DicomSendImageToolStripMenuItem1)
+        Me.SavePaintImagesItem.Caption = "Save paint images"
+        Me.RibbonPageGroup16.ItemLinks.Add(Me.SavePaintImagesItem)
         Me.RibbonPage8.Text = "Help"
         Me.RibbonPage8.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup18})
         Me.RibbonPageGroup18.Text = "Help"
@@ -453,6 +453,6 @@ Partial Class frmDicom
     Friend WithEvents tmrSaveImageParams As System.Windows.Forms.Timer
     Friend WithEvents tmrIdle As System.Windows.Forms.Timer
     Friend WithEvents CopyTagsBar1 As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents DicomSendImageToolStripMenuItem1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents SavePaintImagesItem As DevExpress.XtraBars.BarEditItem
 
 End Class

@@ -90,7 +90,7 @@ Partial Public Class frmDicom
                 BarEditItem30.EditValue = AppGlobals.State.CurrentPrefs.copyHeaders2Clipboard
                 BarEditItem31.EditValue = AppGlobals.State.CurrentPrefs.ShowHeaderTags
                 CopyTagsBar1.EditValue = AppGlobals.State.CurrentPrefs.SaveHeaders2Tags
-                DicomSendImageToolStripMenuItem1.EditValue = AppGlobals.State.CurrentPrefs.SavePaintImages
+                SavePaintImagesItem.EditValue = AppGlobals.State.CurrentPrefs.SavePaintImages
             End If
 
             ' This runs whether or not the dialog returned OK, and an empty file name skips the
@@ -168,7 +168,7 @@ Partial Public Class frmDicom
     End Sub
 
 
-    Private Sub Size_Box_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navslice.ValueChanged
+    Private Sub navslice_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles navslice.ValueChanged
         axDicomViewer.DCMslice = navslice.Value
     End Sub
 
