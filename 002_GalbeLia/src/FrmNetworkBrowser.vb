@@ -1,4 +1,4 @@
-' Plainest network-browser window: the list of files to send (its own issue completes it).
+' The network-browser window: the list of files to send.
 Public Class FrmNetworkBrowser
     Inherits System.Windows.Forms.Form
 

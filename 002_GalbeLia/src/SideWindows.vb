@@ -1,4 +1,4 @@
-' The side windows that the handlers open and that no file held: plain forms with only the members their callers use.
+' The side windows that the handlers open: plain forms with only the members their callers use.
 Public Class FrmIncomingSCP : Inherits Form
     Friend sd As Boolean
 End Class

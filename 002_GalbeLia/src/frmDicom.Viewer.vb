@@ -1,4 +1,4 @@
-' The main window's viewer helpers that its handlers call and no file held.
+' The main window's viewer helpers that its handlers call.
 Partial Public Class frmDicom
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
