@@ -13,8 +13,8 @@ Partial Public Class Converter
         oDCM.DCMslice -= 1
         InfoText = CStr(DCM.DCMslice) & "" & CStr(DCM.DCMimageSlices)
         InfoText = InfoText & "" & CStr(DCM.DCMwinWidth) & "" & CStr(DCM.DCMwinCenter)
-        ' Only a reading that passes IsValidValue replaces the stored one. An invalid reading
-        ' leaves LastValidValue unchanged.
+        ' CurrentDate takes Now only when its text parses back as a date. Otherwise it keeps
+        ' its earlier value.
         If IsDate(Now.ToString()) Then
             CurrentDate = CDate(Now.ToString())
         End If

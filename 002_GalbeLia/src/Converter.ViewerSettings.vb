@@ -150,8 +150,8 @@ Partial Public Class Converter
         ' Builds text such as "1/24 W: 400 C: 40 X: 10 Y: 20 Z: 5" for a 24-slice image.
         ClipBoard = DCM.DCMslice & "/" & DCM.DCMimageSlices
         ClipBoard = ClipBoard & " W: " & DCM.DCMwinWidth & " C: " & DCM.DCMwinCenter
-        ' The position is read only when the cursor has one; otherwise LastPosition takes the
-        ' previous CurrentPosition, so X, Y and Z may describe an earlier point.
+        ' CurrentDate takes Now only when its text parses back as a date; otherwise it keeps
+        ' an earlier value, so X, Y and Z (day, month, year) may describe an earlier date.
         If IsDate(Now.ToString()) Then
             CurrentDate = CDate(Now.ToString())
         End If
