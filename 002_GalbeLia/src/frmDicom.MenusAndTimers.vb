@@ -110,7 +110,7 @@ Partial Public Class frmDicom
             tool = axDicomViewer.DCMtool
             zoomPct = axDicomViewer.DCMzoomPct
 
-            ' The Maximum of trkImages holds the file count set by tmrRefreshImages, so Maximum -
+            ' The Maximum of scrollImage holds the file count set by tmrRefreshImages, so Maximum -
             ' 1 selects the last file. With an empty list this is -1, and any exception it raises
             ' is swallowed here.
             Me.Filelist.SelectedIndex = Me.scrollImage.Maximum - 1
@@ -189,7 +189,7 @@ Partial Public Class frmDicom
 
             ' The list is rebuilt from scratch on every tick. If any GetFiles call throws, for
             ' example because a folder is missing, the list keeps only the entries added so far
-            ' and trkImages.Maximum keeps its old value.
+            ' and scrollImage.Maximum keeps its old value.
             Me.Filelist.Items.Clear()
 
             ' AllDirectories makes each search include every subfolder under the data folder.
