@@ -1,4 +1,4 @@
-' The main window's viewer helpers that its handlers call and no file held.
+' The main window's viewer helpers that its handlers call.
 Partial Public Class frmDicom
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
@@ -67,7 +67,7 @@ Partial Public Class frmDicom
         frmAdvSlice.Show()
     End Sub
 
-    Private Sub NosHijosMezeno(ByVal child As Form)
+    Private Sub ShowOwnedWindow(ByVal child As Form)
         child.Show(Me)
     End Sub
 End Class
