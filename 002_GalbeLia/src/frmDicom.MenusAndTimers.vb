@@ -17,7 +17,7 @@ Partial Public Class frmDicom
         Try
             Me.uctViewer1.mnuProperties.Show()
         Catch ex As Exception
-            ' The error text is appended to txtError, so it builds up across repeated failures
+            ' The error text is appended to the error window's text, so it builds up across repeated failures
             ' until cleared.
             Dim ofrm As BradaRix.frmerror = Me.uctViewer1.ParentForm
             ofrm.err.Text &= ex.ToString()
@@ -29,7 +29,7 @@ Partial Public Class frmDicom
         'Used to change the screenshot color setting
         'can be Grayscale, Autoselect or Color
         axDicomViewer.DCMoverlayColor = 1
-        ' The same value is copied into AppState so that both settings stay in step.
+        ' The same value is copied into AppGlobals.State so that both settings stay in step.
         axDicomViewer.DCMcolorScheme = -1
         AppGlobals.State.ColorScheme = axDicomViewer.DCMcolorScheme
     End Sub

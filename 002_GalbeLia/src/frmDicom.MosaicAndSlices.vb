@@ -95,10 +95,8 @@ Partial Public Class frmDicom
         Try
             ' The image jumps to slice 1 even when the slider check below exits early.
             axDicomViewer.DCMslice = 1
-            If 1 = 1 Then
-                If navslice.Value <= 1 Then
-                    Exit Sub
-                End If
+            If navslice.Value <= 1 Then
+                Exit Sub
             End If
             navslice.Value = 1
         Catch ex As Exception
@@ -112,17 +110,15 @@ Partial Public Class frmDicom
             ' The image slice steps before the slider check, so it moves even when the slider
             ' stays put at 1 or below.
             axDicomViewer.DCMslice = axDicomViewer.DCMslice - 1
-            If 1 = 1 Then
-                If navslice.Value <= 1 Then
-                    Exit Sub
-                Else
-                    ' treepos refers to the same TrackBar as navslice, so this moves the ribbon
-                    ' slider itself.
-                    treepos = navslice
-                    ' Going below Minimum throws, and the Catch swallows it, leaving the slider
-                    ' where it was.
-                    treepos.Value = treepos.Value - 1
-                End If
+            If navslice.Value <= 1 Then
+                Exit Sub
+            Else
+                ' treepos refers to the same TrackBar as navslice, so this moves the ribbon
+                ' slider itself.
+                treepos = navslice
+                ' Going below Minimum throws, and the Catch swallows it, leaving the slider
+                ' where it was.
+                treepos.Value = treepos.Value - 1
             End If
 
         Catch ex As Exception
@@ -136,15 +132,13 @@ Partial Public Class frmDicom
             ' The image slice steps before the slider check, so it moves even when the slider
             ' stays put at its end.
             axDicomViewer.DCMslice = axDicomViewer.DCMslice + 1
-            If 1 = 1 Then
-                If navslice.Value >= navslice.Maximum Then
-                    Exit Sub
-                Else
-                    treepos = navslice
-                    ' Going past Maximum throws, and the Catch swallows it, leaving the slider
-                    ' where it was.
-                    treepos.Value = treepos.Value + 1
-                End If
+            If navslice.Value >= navslice.Maximum Then
+                Exit Sub
+            Else
+                treepos = navslice
+                ' Going past Maximum throws, and the Catch swallows it, leaving the slider
+                ' where it was.
+                treepos.Value = treepos.Value + 1
             End If
         Catch ex As Exception
         End Try
@@ -155,10 +149,8 @@ Partial Public Class frmDicom
 
             ' The image jumps to the last slice even when the slider check below exits early.
             axDicomViewer.DCMslice = axDicomViewer.DCMimageSlices
-            If 1 = 1 Then
-                If navslice.Value >= navslice.Maximum Then
-                    Exit Sub
-                End If
+            If navslice.Value >= navslice.Maximum Then
+                Exit Sub
             End If
             navslice.Value = navslice.Maximum
 
@@ -178,13 +170,11 @@ Partial Public Class frmDicom
 
     Private Sub Viewer_Clipboard_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem27.ItemClick
         Dim bCopied As Boolean
-        If 1 = 1 Then
-            ' Copies the header when it is displayed, otherwise the image.
-            If axDicomViewer.DCMshowHeader Then
-                bCopied = axDicomViewer.DCMcopyHeader2Clipboard
-            Else
-                bCopied = axDicomViewer.DCMcopyImage2Clipboard
-            End If
+        ' Copies the header when it is displayed, otherwise the image.
+        If axDicomViewer.DCMshowHeader Then
+            bCopied = axDicomViewer.DCMcopyHeader2Clipboard
+        Else
+            bCopied = axDicomViewer.DCMcopyImage2Clipboard
         End If
     End Sub
 
