@@ -77,9 +77,8 @@ Partial Public Class frmDicom
 
 
         Try
-            Dim prStr As String = StartupFilePath
             Dim ImageFileFolder As String
-            ImageFileFolder = Path.GetDirectoryName(prStr)
+            ImageFileFolder = Path.GetDirectoryName(StartupFilePath)
 
 
             ' Clearing first keeps repeated calls from adding the same files twice. A file that

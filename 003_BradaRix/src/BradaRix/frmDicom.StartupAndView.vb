@@ -137,7 +137,7 @@ Partial Public Class frmDicom
 
 
             BarStaticItem40.Caption = ViewerState.MyDocumentFolder
-            BarStaticItem52.Caption = CStr(ViewerState.APPTITLE_XRAY)
+            BarStaticItem52.Caption = ViewerState.APPTITLE_XRAY
             DicomViewerControl.DCMbestFitZoom = True
             DicomViewerControl.DCMtoolbar = False
             ZoomBarEdit.EditValue = Me.DicomViewerControl.DCMzoomPct

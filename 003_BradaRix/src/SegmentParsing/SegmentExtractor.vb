@@ -473,8 +473,7 @@ Module SegmentExtractor
             ' as Nothing.
             ' The header writes a decimal point, which CULng reads only as the culture's separator.
             key = key.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
-            Dim keyAdd = CULng(key).ToString("0")
-            key = keyAdd
+            key = CULng(key).ToString("0")
             result = ExtractLastLine(key)
             result = result.Trim
         Catch ex As Exception
